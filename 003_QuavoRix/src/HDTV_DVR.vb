@@ -1,0 +1,561 @@
+Imports System.Text
+Imports System.IO
+Imports System.Net.Sockets
+Public Class HDTV_DVR
+    Public DVRSctl As Label
+    Public DVRGOctl As Label
+    'item status
+    Public _itemnum As Integer 'Actual Record Count
+
+    'show status
+    Public _showitemnum As Integer 'Actual Record count for show
+    Public _page As Integer 'Invisible to user
+    Public _showpage As Integer 'User friendly name for actual page
+    Public _showitemsperpage As Integer
+    Public _pagecount As Integer 'Invisible to user - actual number of pages
+    Public _showpagecount As Integer 'User friendly number of pages
+
+    Public _showcount As Integer
+    Public _firstshow As Integer
+    Public _lastshow As Integer
+
+    Public _NowPlaying As Boolean
+
+    Protected _StringHeight As Single
+    Protected _StringWidth As Single
+
+    'clean dataset
+    Public _recordings As New DataSet()
+    Public DVRS As XMLDVRService = New XMLDVRService()
+
+    Const GBPERCENT As Decimal = 0.14
+
+    Public Sub New()
+        InitializeComponent()
+
+        AddHandler DVRMenu.MouseDown, AddressOf DVRMenu_MouseDown
+        AddHandler DVR_Header.MouseDown, AddressOf DVR_Header_MouseDown
+        AddHandler DiskArray.MouseDown, AddressOf DiskArray_MouseDown
+        AddHandler TitlePanel.MouseDown, AddressOf TitlePanel_MouseDown
+        AddHandler guidetop_description.MouseDown, AddressOf guidetop_description_MouseDown
+        AddHandler HeaderPanel.MouseDown, AddressOf HeaderPanel_MouseDown
+        AddHandler DVR_Space.MouseDown, AddressOf DVR_Space_MouseDown
+    End Sub
+
+    Public Function SpaceAvailabe() As Integer
+        'account for required 10G for the 80 and 20G for all
+        Dim likelyspace As Integer = 20 'just to be safe
+
+        ' Each flag has its own Try, so if one read fails the others are still counted.
+        Try
+            If MyGlobal.UserInfo.DVR80 = True Then
+                likelyspace += 60
+            End If
+
+        Catch ex As Exception
+
+        End Try
+
+        Try
+            If MyGlobal.UserInfo.DVR500 = True Then
+                likelyspace += 420
+            End If
+        Catch ex As Exception
+        End Try
+
+        Try
+            If MyGlobal.UserInfo.DVR1000 = True Then
+                likelyspace += 500
+            End If
+        Catch ex As Exception
+        End Try
+
+        Return likelyspace
+    End Function
+
+    Public Sub ClearItem(ByVal _item As Label)
+        Try
+            _item.Text = Nothing
+            _item.Tag = Nothing
+            _item.TabIndex = Nothing
+            _item.Image = Nothing
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Public Function SpaceUsed() As Decimal
+        Try
+
+        Dim result As Decimal
+        result = DVRS.GBUsed()
+
+            Return result
+        Catch ex As Exception
+            ' On failure the used space reads as 0, not an exception.
+            Return 0.0
+        Finally
+        End Try
+    End Function
+
+
+    Public Function RecordingImage(ByVal _showheight As Integer) As System.Drawing.Image
+
+        Dim MP4 As New Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
+        Dim _width As Integer
+        Dim _height As Integer
+        Dim _thumbheight As Integer
+        Dim ratio As Decimal
+        Dim _thumbwidth As Integer
+        Dim _mp4thumb As System.Drawing.Image
+
+        Try
+            'calculate correct thumbnail size
+            _width = My.Resources.mp4_poster.Width
+            _height = My.Resources.mp4_poster.Height
+            _thumbheight = _showheight
+            ' Scaling the width by the same ratio keeps the poster's aspect. For example, a
+            ' 200x300 poster at height 60 gives ratio 0.2 and width 40.
+            ratio = _thumbheight / _height
+            _thumbwidth = System.Convert.ToInt32(ratio * _width)
+
+            _mp4thumb = My.Resources.mp4_poster.GetThumbnailImage(_thumbwidth, _thumbheight, MP4, IntPtr.Zero)
+
+            Return _mp4thumb
+        Catch ex As Exception
+            Return Nothing
+        Finally
+            _mp4thumb = Nothing
+            _width = 0
+            _height = 0
+            _thumbwidth = 0
+            _thumbheight = 0
+            ratio = Nothing
+            MP4 = Nothing
+        End Try
+    End Function
+
+    Public Function ShowTimeImage(ByVal _date As Date, ByVal _width As Single, ByVal _height As Single, ByVal _color As Brush, ByVal _channel As String) As System.Drawing.Image
+
+        Try
+            Dim MP4 As New Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
+            'exception: illegal parameters
+            Dim _mp4thumb As System.Drawing.Image = My.Resources.TimeTile.GetThumbnailImage(_width, _height, MP4, IntPtr.Zero)
+
+            Dim g As Drawing.Graphics = Drawing.Graphics.FromImage(_mp4thumb)
+
+            g.SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighQuality
+
+            Dim _fontinfo As String = "Arial"
+            ' The font size is 1.6% of the menu width, rounded by CInt. At 929 pixels that is
+            ' 14.864, which becomes 15.
+            Dim _fontsize As Single = CInt(DVRMenu.Width * 0.016)
+
+            ' StringHeight must be measured before DrawString, which reads it to centre the text
+            ' vertically.
+            Call SetStringSize(_date.ToShortDateString, _fontinfo, _fontsize)
+            g.DrawString(_channel + ": " + _date.ToShortDateString, New System.Drawing.Font(_fontinfo, _fontsize, FontStyle.Regular), _color, New System.Drawing.Point(0, CInt(0.0F + _height / 2 - StringHeight / 2)))
+
+            Return _mp4thumb
+        Catch ex As Exception
+            Return Nothing
+        Finally
+
+        End Try
+    End Function
+
+    Public Function ThumbnailCallback() As Boolean
+        ' Returning False means thumbnail creation is never aborted.
+        Return False
+    End Function
+
+    Public Property StringHeight() As Single
+        Get
+            Return _StringHeight
+        End Get
+        Set(ByVal Value As Single)
+            _StringHeight = Value
+        End Set
+    End Property
+
+    Public Property StringWidth() As Single
+        Get
+            Return _StringWidth
+        End Get
+        Set(ByVal Value As Single)
+            _StringWidth = Value
+        End Set
+    End Property
+
+    Private Sub SetStringSize(ByVal Text As String, ByVal FontFamilyName As String, ByVal FontSize As Single)
+        Dim _font As New Font(FontFamilyName, FontSize)
+        ' A 1x1 bitmap is enough to get a Graphics for measuring. Both it and the Graphics are
+        ' disposed after the size is read.
+        Dim image As Bitmap = New Bitmap(1, 1, Imaging.PixelFormat.Format32bppArgb)
+        Dim g As Graphics = Graphics.FromImage(image)
+        Dim x As SizeF = g.MeasureString(Text, _font)
+        StringWidth = x.Width
+        StringHeight = x.Height
+        g.Dispose()
+        image.Dispose()
+    End Sub
+
+    Public Function BuildURL(ByVal _file As String) As String
+
+        'file received by database is folder\\generator.log.ts
+        'file converted to webserver wants file folder/generator.log.ts
+        Try
+            Dim tsurl As New StringBuilder
+
+            ' ".sip" and "sipport" in TargetHost are placeholders, filled in with the broadcast IP
+            ' and port before the path is added.
+            Dim _host As String = MyGlobal.UserInfo.TargetHost.Replace(".sip", MyGlobal.UserInfo.BroadcastIP).Replace("sipport", MyGlobal.UserInfo.BroadcastPort)
+
+            tsurl.Append(_host)
+            tsurl.Append("/tsbroadcast")
+
+            'converting
+            Dim _dbfile As String = _file.ToString.Replace("\", "\\") '  folder\\generator.log.ts
+            ' Split gets a one-character separator here, so each doubled backslash yields an empty
+            ' piece between two names. For example, "a\b" becomes "a\\b" and splits into {"a", "",
+            ' "b"}.
+            Dim _urlfile() As String = _dbfile.Split("\\") ' [0]  folder, [1]  generator.log.ts
+
+            ' Only pieces from index 3 onward become path segments. Each one is appended after a
+            ' "/", empty pieces included.
+            For i = 3 To _urlfile.Length - 1
+                tsurl.Append("/" & _urlfile(i))
+            Next
+
+            'return url with correct target host, port and path
+            Return tsurl.ToString.Replace("\\", "/")
+
+        Catch ex As Exception
+            Dim LogError As ErrorLogger = New ErrorLogger()
+            LogError.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " " & Application.ProductVersion)
+            ' Callers get this string, not an exception, so any code that consumes a URL has to
+            ' check for it.
+            Return "problem in url"
+        Finally
+        End Try
+    End Function
+
+    'fill current ods
+    Public Sub SetODS()
+
+        Try
+            ' Comparing to Nothing is also true for "", so empty rows are never highlighted.
+            If DVRSctl.Text = Nothing Then
+                Exit Sub
+            End If
+
+            'set backcolor of highlighted item
+            DVRSctl.BackgroundImage = My.Resources.vivid_gradient
+            DVRSctl.ForeColor = Color.Black
+            'Check for currently playing recording
+            If Nothing <> DVRSctl.AccessibleName Then
+                'clock
+                DVRSctl.Image = ShowTimeImage(DVRSctl.AccessibleName, DVRSctl.Image.Width, DVRSctl.Image.Height, Brushes.Black, DVRSctl.AccessibleDefaultActionDescription)
+            End If
+            guidetop_description.Text = DVRSctl.AccessibleDescription 'need a better way to understand this practice intent
+
+        Catch ex As Exception
+            Dim LogError As ErrorLogger = New ErrorLogger()
+            LogError.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " v" & Application.ProductVersion)
+        End Try
+
+    End Sub
+
+    Public Sub WrapText(ByVal _label As Label)
+        Try
+            'Get the label size to see if text fits or not
+            Dim stringlayout As SizeF = New System.Drawing.SizeF(_label.Width - 20, 5000)
+
+            'Returns the height and width of string under the given font
+            Dim gObj As Graphics = Graphics.FromHwnd(_label.Handle())
+            Dim sizeRet As SizeF = gObj.MeasureString(_label.Text, _label.Font, stringlayout)
+
+            gObj.Dispose()
+
+            'See if top of second line is past the bottom of the label
+            If _label.Height < sizeRet.Height Then
+                _label.Height = sizeRet.Height
+
+            End If
+        Catch ex As Exception
+            Dim LogError As ErrorLogger = New ErrorLogger()
+            LogError.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " v" & Application.ProductVersion)
+        End Try
+    End Sub
+
+    Public ReadOnly Property DVRSctl_MediaID() As Integer
+        Get
+            ' Tag is split on single backslashes: piece 1 is the broadcast ID, 2 the media ID and
+            ' 3 the URL. A Tag that is Nothing or has fewer pieces throws here.
+            Dim _targetnodes As String = Me.DVRSctl.Tag.ToString
+            Dim nodes() As String = _targetnodes.Split("\")
+            Return CInt(nodes(2))
+        End Get
+
+    End Property
+
+    Public ReadOnly Property DVRSctl_BroadcastID() As Integer
+        Get
+            Dim _targetnodes As String = Me.DVRSctl.Tag.ToString
+            Dim nodes() As String = _targetnodes.Split("\")
+            Return CInt(nodes(1))
+        End Get
+    End Property
+
+    Public ReadOnly Property DVRSctl_DVRID() As Integer
+        Get
+            Dim _targetnodes As String = Me.DVRSctl.Tag.ToString
+            Dim nodes() As String = _targetnodes.Split("\")
+            ' The DVR ID comes from TabIndex, not Tag. ClearItem sets TabIndex to 0, so an emptied
+            ' row reports ID 0.
+            Return CInt(Me.DVRSctl.TabIndex)
+        End Get
+    End Property
+
+    Public ReadOnly Property DVRSctl_URL() As String
+        Get
+            Dim _targetnodes As String = Me.DVRSctl.Tag.ToString
+            Dim nodes() As String = _targetnodes.Split("\")
+            ' Anything after a fourth backslash is dropped, so the URL piece must not contain one.
+            Return nodes(3)
+        End Get
+    End Property
+
+    'clear current ods 
+    Public Sub clearODS(Optional ByVal _navdirection As String = Nothing)
+
+        Try
+            Select Case _navdirection
+                Case "down"
+                    ' With "down", Row1 keeps its highlight. With "up", the row holding the last
+                    ' show keeps it. With no direction the row is always cleared.
+                    If DVRSctl.Name = "Row1" Then
+                        Exit Sub
+                    End If
+
+                Case "up"
+                    If DVRSctl_DVRID = _lastshow Then
+                        Exit Sub
+                    End If
+            End Select
+
+            DVRSctl.BackgroundImage = Nothing
+            DVRSctl.ForeColor = Color.White
+
+            If Nothing <> DVRSctl.AccessibleName Then
+                'clock
+                DVRSctl.Image = ShowTimeImage(DVRSctl.AccessibleName, DVRSctl.Image.Width, DVRSctl.Image.Height, Brushes.White, DVRSctl.AccessibleDefaultActionDescription)
+            End If
+
+        Catch ex As Exception
+        End Try
+
+    End Sub
+
+    Public Sub NavDown()
+        Try
+
+            Dim _tabindex As Integer
+            Dim _label As Label
+
+            Select Case DVRSctl.Name
+                Case "Row" + (6).ToString
+                    ' From the bottom row, moving down goes to paging, not to another row.
+                    Nav("dwn")
+
+                Case Else
+
+                    _tabindex = Convert.ToInt32(DVRSctl.Name.Replace("Row", ""))
+
+                    ' This stops the highlight from moving below the row holding the last show.
+                    If _tabindex <> 6 And DVRSctl_DVRID <> _lastshow Then
+
+                        _label = CType(DVRMenu.Controls("Row" & Convert.ToString(_tabindex + 1)), Label)
+
+                        ' The old row must be cleared before DVRSctl is reassigned, otherwise it
+                        ' keeps the highlight.
+                        clearODS("down")
+                        DVRSctl = _label
+
+                        SetODS()
+
+                    End If
+
+
+            End Select
+
+        Catch ex As Exception
+            Dim logger As New ErrorLogger
+            logger.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " v" & Application.ProductVersion)
+        Finally
+        End Try
+
+    End Sub
+
+    Public Sub NavUp()
+
+        Try
+            Dim _totalrecords As Integer = Me.DVRMenu.RowCount
+
+            Dim _tabindex As Integer
+            Dim _label As Label
+
+            _tabindex = Convert.ToInt32(DVRSctl.Name.Replace("Row", ""))
+            If _tabindex <> 1 Then
+                'Nav to Row(prev#) if its there
+            Else
+                ' _firstshow is used as a row number here. Only when Row1 is not the first show
+                ' does moving up turn to the previous page.
+                If DVRSctl.Name = "Row" + _firstshow.ToString Then
+                    'Dont move up
+                    Exit Sub
+                Else
+                    'nav to upbtn and display previous page
+                    Nav("moremenu")
+                    Exit Sub
+                End If
+
+            End If
+
+            _label = CType(DVRMenu.Controls("Row" & Convert.ToString(_tabindex - 1)), Label)
+
+            clearODS("up")
+            DVRSctl = _label
+
+            SetODS()
+
+        Catch ex As Exception
+            Dim logger As New ErrorLogger
+            logger.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " " & Application.ProductVersion)
+        End Try
+
+    End Sub
+
+    Public Sub ExitScreen()
+        Try
+            Me.Hide()
+        Catch ex As Exception
+        Finally
+        End Try
+    End Sub
+
+    Public Sub Sort(ByVal _direction As Object)
+
+        Dim _sorttext As Integer
+        Dim _grouporder As String = Nothing
+
+        Try
+            _sorttext = Me.DVR_Sort.Tag
+
+            clearODS()
+
+            Select Case _direction
+                Case "down"
+
+                    ' The sort index cycles through 0..2 in both directions, wrapping at each end.
+                    _sorttext = _sorttext - 1
+                    If _sorttext < 0 Then
+                        _sorttext = 2
+                    End If
+
+                Case "up"
+
+                    _sorttext = _sorttext + 1
+                    If _sorttext > 2 Then
+                        _sorttext = 0
+                    End If
+            End Select
+
+            Me.DVR_Sort.Tag = _sorttext
+            Select Case _sorttext
+
+                Case 0
+                    ' The group order passed on is the sort index plus one: Title 1, Channel 2,
+                    ' Date 3.
+                    _grouporder = 1
+                    Me.DVR_Sort.Text = "Sort Order: (Title)"
+
+                Case 1
+                    _grouporder = 2
+                    Me.DVR_Sort.Text = "Sort Order: (Channel)"
+
+                Case 2
+                    _grouporder = 3
+                    Me.DVR_Sort.Text = "Sort Order: (Date)"
+            End Select
+
+            'Update
+            BuildShows(1, False, _grouporder, False)
+
+        Catch ex As Exception
+            Dim LogError As ErrorLogger = New ErrorLogger()
+            LogError.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " v" & Application.ProductVersion)
+        Finally
+            _sorttext = Nothing
+            _grouporder = Nothing
+        End Try
+
+
+    End Sub
+
+    Public Function PercentUsed() As Decimal
+        Try
+
+            Dim result As Decimal
+            ' This is a fraction, not a percentage. For example, 14 used of 80 gives 0.175. The
+            ' divisor is never below 20, so it cannot be zero. If it fails, the function returns
+            ' the Decimal default of 0.
+            result = SpaceUsed() / SpaceAvailabe()
+
+            Return result
+        Catch ex As Exception
+
+        Finally
+        End Try
+    End Function
+
+    Private Sub DVR_Space_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles DVR_Space.Paint
+        'also set paint loop to refresh every 2 seconds for download completed to update
+        Me.DVR_Space.Text = "Space Used: " & PercentUsed() & "% "
+
+    End Sub
+
+    Private Sub DiskArray_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles DiskArray.Paint
+
+        Dim _sb As New StringBuilder
+        _sb.Append("  Used MB")
+
+        Try
+            If MyGlobal.UserInfo.DVR80 = True Then
+                _sb.Append("  1 x 500 Blu-ray DVR")
+            Else
+                _sb.Append("  None")
+            End If
+
+            If MyGlobal.UserInfo.DVR500 = True Then
+                _sb.Append(" 6 x 80 GB Hard Drives")
+            Else
+                _sb.Append("  None")
+            End If
+
+            If MyGlobal.UserInfo.DVR1000 = True Then
+                _sb.Append("Upgrade to Blu-ray Recorder")
+            Else
+                _sb.Append("  None")
+            End If
+
+        Catch ex As Exception
+
+        End Try
+
+        Me.DiskArray.Text = _sb.ToString()
+
+    End Sub
+
+End Class

@@ -1,0 +1,53 @@
+Imports System.Windows.Forms
+
+Partial Public Class HDTV_Guide_Short
+    Public Sub New()
+        InitializeComponent()
+        ' A click on a child control never reaches the form's MouseDown, so each control is wired
+        ' separately.
+        AddHandler MouseDown, AddressOf HDTV_Guide_Short_MouseDown
+        AddHandler TitlePanel.MouseDown, AddressOf TitlePanel_MouseDown
+        AddHandler _title.MouseDown, AddressOf _title_MouseDown
+        AddHandler _channel.MouseDown, AddressOf _channel_MouseDown
+        AddHandler _Description.MouseDown, AddressOf _Description_MouseDown
+    End Sub
+    Private Sub GuideTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GuideTimer.Tick
+        ' Hiding raises VisibleChanged, which stops the timer, so it ticks once per showing.
+        Hide()
+    End Sub
+    Private Sub HDTV_Guide_Short_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyClass.SizeChanged
+        SizeText()
+    End Sub
+    Private Sub HDTV_Guide_Short_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyClass.VisibleChanged
+        Try
+            If Visible Then
+                ' Restarting here gives each showing a fresh six-second countdown.
+                GuideTimer.Enabled = True
+                GuideTimer.Start()
+                _title.Text = Nothing
+                _Description.Text = Nothing
+                _channel.Text = Nothing
+                GetMediaInfo()
+            Else
+                GuideTimer.Enabled = False
+                GuideTimer.Stop()
+            End If
+        Catch ex As Exception
+            Dim el As New ErrorLogger
+            el.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName & " Ver " & Application.ProductVersion)
+        End Try
+    End Sub
+    Private Sub _channel_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles _channel.Paint
+        Try
+            Dim mySize As SizeF
+            mySize = New SizeF
+            mySize = e.Graphics.MeasureString(_channel.Text, _channel.Font)
+            ' Width is 1.5 times the measured text, so 100 pixels of text gives a 150-pixel label.
+            ' Because the label docks right, the filling title label shrinks to match.
+            _channel.Width = CInt(mySize.Width * 1.5)
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,116 @@
+Imports System.Windows.Forms
+
+Public Class OnDemandProgressBarTime
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        InitializeComponent()
+        ' HideTimer ticks 4000 ms after its last start.
+        AddHandler HideTimer.Tick, AddressOf HideTimer_Tick
+    End Sub
+
+    ''' <summary>
+    ''' Runs only while the form is visible; no Interval is set, so it ticks at the default 100 ms.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Try
+            SetPosition()
+        Catch ex As Exception
+            Dim ez As New ErrorLogger
+            ez.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName + " V" + Application.ProductVersion)
+        Finally
+        End Try
+      
+    End Sub
+
+    Sub Pause()
+        Try
+            ' _ff shows pause, play or fast-forward; _rew is used only for rewind.
+            _ff.Visible = True
+            _rew.Visible = False
+            _ff.BackgroundImage = My.Resources.pause
+            SizeMe()
+            ' Paused mode stops HideTimer without restarting it.
+            If HideTimer.Enabled Then
+                HideTimer.Stop()
+                HideTimer.Enabled = False
+            End If
+        Catch ex As Exception
+            'probably file problem so ignore
+        End Try
+        
+    End Sub
+    Sub FastForward()
+        Try
+
+       
+        _ff.Visible = True
+        _rew.Visible = False
+        _ff.BackgroundImage = My.Resources.fastforward
+        SizeMe()
+        ' Stop before Start restarts the full 4000 ms interval, so each call pushes the next tick
+        ' back.
+        If HideTimer.Enabled Then
+            HideTimer.Stop()
+        Else
+            HideTimer.Enabled = True
+        End If
+        HideTimer.Start()
+        Catch ex As Exception
+
+        End Try
+    End Sub
+    Sub Rewind()
+        Try
+       
+        _rew.Visible = True
+        _ff.Visible = False
+        _rew.BackgroundImage = My.Resources.rewind
+        SizeMe()
+        If HideTimer.Enabled Then
+            HideTimer.Stop()
+        Else
+            HideTimer.Enabled = True
+        End If
+        HideTimer.Start()
+        Catch ex As Exception
+
+        End Try
+    End Sub
+    Sub Play()
+        Try
+
+       
+        _ff.Visible = True
+        _rew.Visible = False
+        _ff.BackgroundImage = My.Resources.play
+        SizeMe()
+        If HideTimer.Enabled Then
+            HideTimer.Stop()
+        Else
+            HideTimer.Enabled = True
+        End If
+        HideTimer.Start()
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub OnDemandProgressBarTime_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        Try
+            If Me.Visible Then
+                Timer1.Enabled = True
+                Timer1.Start()
+            Else
+                ' Both timers stop on hide, so neither ticks while the form is hidden.
+                Timer1.Stop()
+                Timer1.Enabled = False
+                HideTimer.Stop()
+                HideTimer.Enabled = False
+            End If
+        Catch ex As Exception
+            Dim ez As New ErrorLogger
+            ez.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName + " V" + Application.ProductVersion)
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,21 @@
+Public Class PPVUNAX
+    Public Sub New()
+        InitializeComponent()
+        AddHandler Me.MouseDown, AddressOf PPVUNAX_MouseDown
+        AddHandler Timer1.Tick, AddressOf Timer1_Tick
+    End Sub
+
+    Private Sub PPVUNAX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+
+    End Sub
+
+    ''' <summary>
+    ''' Each time the form is shown, Timer1 is enabled; hiding the form leaves it running.
+    ''' </summary>
+    Private Sub PPVUNAX_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Me.Visible Then
+            Me.Timer1.Enabled = True
+            Me.Timer1.Start()
+        End If
+    End Sub
+End Class

@@ -1,0 +1,13 @@
+''' <summary>
+''' Borderless topmost tip window, kept out of the taskbar, with its image stretched to fill it.
+''' </summary>
+Public Class ScreenTip
+
+    Public Sub New()
+        InitializeComponent()
+        ' Attached after InitializeComponent, so designer setup raises neither handler.
+        AddHandler Me.VisibleChanged, AddressOf ScreenTip_VisibleChanged
+        AddHandler Me.MouseDown, AddressOf ScreenTip_MouseDown
+    End Sub
+
+End Class

@@ -1,0 +1,144 @@
+Imports System.Data.SqlClient
+Public Class XMLDVRService
+    Protected ActiveConnection As System.Data.SqlServerCe.SqlCeConnection
+    Protected ActiveUser As String
+    Protected ActiveHost As String
+    Protected SelectedDVR As Integer
+    Public Property Identity() As Integer
+        Get
+            Return SelectedDVR
+        End Get
+        Set(ByVal value As Integer)
+            SelectedDVR = value
+        End Set
+    End Property
+    Function SavePlaybackPosition(ByVal _dvrid As Integer, ByVal _duration As Integer, Optional ByVal _current As Integer = 0) As String
+
+
+        Try
+
+            GoTo startprocess
+startprocess:
+
+            Dim ds As New System.Data.DataSet
+
+            ' Each request swaps the "servicehost" placeholder in DVRInterface for
+            ' ServiceHost.ServiceHost, then appends the path and query. _current is sent as 0 when
+            ' omitted.
+            ds.ReadXml(ServiceHost.DVRInterface.Replace("servicehost", ServiceHost.ServiceHost) & _
+          "Account/savedvrpos?id=" & _dvrid & "&_current=" & _current & "&_duration=" & _duration)
+
+            ' The reply's first cell of the first table is returned as text.
+            Return ds.Tables(0).Rows(0)(0)
+        Catch ex As SqlClient.SqlException
+            Return ex.ToString
+        End Try
+        GoTo skip
+skip:
+    End Function
+    Sub SendPauseCommand()
+
+    End Sub
+    Function Delete(ByVal _id As String) As String
+        Try
+            GoTo startprocess
+startprocess:
+
+            Dim ds As New System.Data.DataSet
+
+            ds.ReadXml(ServiceHost.DVRInterface.Replace("servicehost", ServiceHost.ServiceHost) & _
+          "Account/deletedvr?id=" & _id)
+            ' Makes the first column a unique primary key, so a reply with duplicate values there
+            ' throws. The value is read from a column named Exists.
+            ds.Tables(0).Constraints.Add("Exists", ds.Tables(0).Columns(0), True)
+            Return ds.Tables(0).Rows(0)("Exists")
+        Catch ex As SqlClient.SqlException
+            Return ex.ToString
+        End Try
+        GoTo skip
+skip:
+    End Function
+    Function DeleteByBroadcast(ByVal _id As String) As String
+        Try
+            GoTo startprocess
+startprocess:
+
+            Dim ds As New System.Data.DataSet
+
+            ds.ReadXml(ServiceHost.DVRInterface.Replace("servicehost", ServiceHost.ServiceHost) & _
+            "Account/deletedvrbybroadcast?_id=" & _id & "&name=" & ServiceHost.Account & "&serial=" & ServiceHost.DeviceID)
+
+            ds.Tables(0).Constraints.Add("Exists", ds.Tables(0).Columns(0), True)
+            Return ds.Tables(0).Rows(0)("Exists")
+        Catch ex As SqlClient.SqlException
+            Return ex.ToString
+
+        End Try
+    End Function
+    Public DVRShows As New System.Data.DataSet
+    Public Property MyRecordings() As System.Data.DataSet
+        Get
+            Return DVRShows
+        End Get
+        Set(ByVal value As System.Data.DataSet)
+            DVRShows = value
+        End Set
+    End Property
+    Function GetRecordindgs(ByVal _sort As String) As System.Data.DataSet
+        Try
+            GoTo startprocess
+startprocess:
+
+
+            Dim ds As New System.Data.DataSet
+
+            ds.ReadXml(ServiceHost.DVRInterface.Replace("servicehost", ServiceHost.ServiceHost) & _
+                  "Account/getavailabledvrs?name=" & ServiceHost.Account & "&serial=" & ServiceHost.DeviceID & "&sort=" & _sort)
+            ds.Tables(0).Constraints.Add("Exists", ds.Tables(0).Columns(0), True)
+
+            ' DVRShows, which MyRecordings also exposes, is replaced only after a successful read.
+            ' On SqlException it keeps the previous set.
+            DVRShows = ds
+            Return ds
+
+        Catch ex As SqlClient.SqlException
+            Return Nothing
+        End Try
+
+    End Function
+    Function GBUsed() As Decimal
+        Try
+            GoTo startprocess
+startprocess:
+
+            Dim ds As New System.Data.DataSet
+
+            ds.ReadXml(ServiceHost.DVRInterface.Replace("servicehost", ServiceHost.ServiceHost) & _
+            "Account/getdvrgb?name=" & ServiceHost.Account & "&serial=" & ServiceHost.DeviceID)
+
+            ' Any failure gives 0, the same value as no storage used.
+            Return ds.Tables(0).Rows(0)("GB")
+        Catch ex As Exception
+            Return 0.00
+        End Try
+        GoTo skip
+skip:
+    End Function
+    Public _currentstring As String
+    Public _durationstring As String
+    Function CheckForRecording(ByVal _broadcastid As Integer) As Boolean
+        Try
+            Dim ds As New System.Data.DataSet
+
+            ds.ReadXml(ServiceHost.DVRInterface.Replace("servicehost", ServiceHost.ServiceHost) & _
+                  "Account/checkdvr?name=" & ServiceHost.Account & "&serial=" & ServiceHost.DeviceID & "&_broadcastid=" & _broadcastid)
+
+            ' Any failure, including a missing row or column, reads as "not recorded".
+            Return ds.Tables(0).Rows(0)("Exists")
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+
+End Class

@@ -1,0 +1,45 @@
+#!/bin/bash
+# Starts one program under Mono: ./start.sh controlactivation | quavorix
+# Builds it if needed, starts the stand-ins it needs from stubs/ in the background
+# (stopped when the program exits), and uses $DISPLAY or an Xvfb of its own.
+cd "$(dirname "$0")"
+ROOT=$PWD
+export MONO_IOMAP=all
+export DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
+
+case "${1:-}" in
+  controlactivation) PROJ=001_ControlActivation/src/ControlActivation.vbproj ;;
+  quavorix) PROJ=003_QuavoRix/src/QuavoRix.vbproj ;;
+  *) echo "usage: $0 controlactivation|quavorix" >&2; exit 2 ;;
+esac
+NAME=$1; shift
+DIR=$(dirname "$PROJ")
+EXE=$DIR/bin/Debug/net48/$(basename "$PROJ" .vbproj).exe
+
+if grep -q "NOT YET COMPILING" "$PROJ"; then
+  echo "$NAME does not build yet: files are still left out of its build (see $PROJ)" >&2
+  exit 1
+fi
+for mk in stubs/*/Makefile; do
+  [ -f "$mk" ] && { make -s -C "$(dirname "$mk")" || exit 1; }
+done
+dotnet build "$PROJ" -nologo -v q >/dev/null || { echo "$NAME does not build" >&2; exit 1; }
+
+PIDS=()
+cleanup() { for p in "${PIDS[@]}"; do kill "$p" 2>/dev/null; done; }
+trap cleanup EXIT
+
+if [ -z "${DISPLAY:-}" ]; then
+  export DISPLAY=:96
+  Xvfb $DISPLAY -screen 0 1280x1024x24 -nolisten tcp >/dev/null 2>&1 &
+  PIDS+=($!)
+  sleep 1
+fi
+
+# Stand-ins each program needs (filled in as they come).
+case "$NAME" in
+  controlactivation) ;;
+  quavorix) ;;
+esac
+
+mono "$EXE" "$@"

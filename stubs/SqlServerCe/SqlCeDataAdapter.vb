@@ -1,0 +1,48 @@
+' Stand-in for System.Data.SqlServerCe.SqlCeDataAdapter (SQL Server Compact): a DbDataAdapter whose
+' Fill and Update run SqlCeCommands on the SQLite database behind them (Mono.Data.Sqlite).
+Public Class SqlCeDataAdapter
+    Inherits DbDataAdapter
+
+    Public Sub New()
+    End Sub
+
+    Public Sub New(ByVal selectCommandText As String, ByVal selectConnection As SqlCeConnection)
+        SelectCommand = New SqlCeCommand(selectCommandText, selectConnection)
+    End Sub
+
+    Public Shadows Property SelectCommand() As SqlCeCommand
+        Get
+            Return CType(MyBase.SelectCommand, SqlCeCommand)
+        End Get
+        Set(ByVal value As SqlCeCommand)
+            MyBase.SelectCommand = value
+        End Set
+    End Property
+
+    Public Shadows Property InsertCommand() As SqlCeCommand
+        Get
+            Return CType(MyBase.InsertCommand, SqlCeCommand)
+        End Get
+        Set(ByVal value As SqlCeCommand)
+            MyBase.InsertCommand = value
+        End Set
+    End Property
+
+    Public Shadows Property UpdateCommand() As SqlCeCommand
+        Get
+            Return CType(MyBase.UpdateCommand, SqlCeCommand)
+        End Get
+        Set(ByVal value As SqlCeCommand)
+            MyBase.UpdateCommand = value
+        End Set
+    End Property
+
+    Public Shadows Property DeleteCommand() As SqlCeCommand
+        Get
+            Return CType(MyBase.DeleteCommand, SqlCeCommand)
+        End Get
+        Set(ByVal value As SqlCeCommand)
+            MyBase.DeleteCommand = value
+        End Set
+    End Property
+End Class

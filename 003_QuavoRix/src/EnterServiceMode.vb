@@ -8,13 +8,13 @@ Public Class EnterServiceMode
                 ' Any other text, even an empty box, locks the settings.
                 If AccessCode.Text = "<service-code>" Then
                     'UnLock Settings
-                    DS001.ConfigServer.LockLocals = False
+                    My.Settings.LockLocals = False
                     MsgBox("Settings Unlocked", MsgBoxStyle.OkOnly, Nothing)
-                    DS001.ConfigServer.Save()
+                    My.Settings.Save()
                 Else
                     'Lock Settings
-                    DS001.ConfigServer.LockLocals = True
-                    DS001.ConfigServer.Save()
+                    My.Settings.LockLocals = True
+                    My.Settings.Save()
                     MsgBox("Settings Locked", MsgBoxStyle.OkOnly, Nothing)
 
                 End If

@@ -48,7 +48,7 @@ Public Class HDTV_DVR
 
         ' Each flag has its own Try, so if one read fails the others are still counted.
         Try
-            If MyGlobal.UserInfo.DVR80 = True Then
+            If My.Settings.DVR80 = True Then
                 likelyspace += 60
             End If
 
@@ -57,14 +57,14 @@ Public Class HDTV_DVR
         End Try
 
         Try
-            If MyGlobal.UserInfo.DVR500 = True Then
+            If My.Settings.DVR500 = True Then
                 likelyspace += 420
             End If
         Catch ex As Exception
         End Try
 
         Try
-            If MyGlobal.UserInfo.DVR1000 = True Then
+            If My.Settings.DVR1000 = True Then
                 likelyspace += 500
             End If
         Catch ex As Exception
@@ -210,7 +210,7 @@ Public Class HDTV_DVR
 
             ' ".sip" and "sipport" in TargetHost are placeholders, filled in with the broadcast IP
             ' and port before the path is added.
-            Dim _host As String = MyGlobal.UserInfo.TargetHost.Replace(".sip", MyGlobal.UserInfo.BroadcastIP).Replace("sipport", MyGlobal.UserInfo.BroadcastPort)
+            Dim _host As String = My.Settings.TargetHost.Replace(".sip", My.Settings.BroadcastIP).Replace("sipport", My.Settings.BroadcastPort)
 
             tsurl.Append(_host)
             tsurl.Append("/tsbroadcast")
@@ -532,19 +532,19 @@ Public Class HDTV_DVR
         _sb.Append("  Used MB")
 
         Try
-            If MyGlobal.UserInfo.DVR80 = True Then
+            If My.Settings.DVR80 = True Then
                 _sb.Append("  1 x 500 Blu-ray DVR")
             Else
                 _sb.Append("  None")
             End If
 
-            If MyGlobal.UserInfo.DVR500 = True Then
+            If My.Settings.DVR500 = True Then
                 _sb.Append(" 6 x 80 GB Hard Drives")
             Else
                 _sb.Append("  None")
             End If
 
-            If MyGlobal.UserInfo.DVR1000 = True Then
+            If My.Settings.DVR1000 = True Then
                 _sb.Append("Upgrade to Blu-ray Recorder")
             Else
                 _sb.Append("  None")

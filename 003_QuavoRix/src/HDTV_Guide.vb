@@ -19,7 +19,7 @@ Public Class HDTV_Guide
             Dim ds As New DataSet
 
             Try
-                Dim sDataLocation As String = IPTV_Core.GuideAds.Replace("<%host%>", IPTV_Core.ServiceHost)
+                Dim sDataLocation As String = My.Settings.GuideAds.Replace("<%host%>", My.Settings.ServiceHost)
                 ds.ReadXml(sDataLocation)
                 ' A duplicate value in the first column makes this throw. The inner Catch ignores
                 ' it, and the rows already read stay usable.

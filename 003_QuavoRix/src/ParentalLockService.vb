@@ -16,8 +16,8 @@ Public Class ParentalLockService
     Function SetLock(ByVal _channelid As Integer) As String
         Try
             Dim tmp As New DataSet
-            tmp.ReadXml(PLockInterface.Replace(SETLOCK_CHANNEL, ServiceHost) & PLock_Container.Channel_ID & ACCOUNT_FIELD_NAME &
-                        Account & USERID_FIELD_NAME & CStr(DeviceID) & PLock_Container.Channel_ID & "=" & _channelid)
+            tmp.ReadXml(My.Settings.PLockInterface.Replace(SETLOCK_CHANNEL, My.Settings.ServiceHost) & PLock_Container.Channel_ID & ACCOUNT_FIELD_NAME &
+                        My.Settings.Account & USERID_FIELD_NAME & CStr(My.Settings.DeviceID) & PLock_Container.Channel_ID & "=" & _channelid)
             ' Making the first column a primary key throws if the reply has no table or
             ' repeats a value there, so a malformed reply ends in the Catch.
             tmp.Tables(0).Constraints.Add(PLock_Container.Channel_ID, tmp.Tables(0).Columns(0), True)
@@ -31,7 +31,7 @@ Public Class ParentalLockService
     Function Unlock(ByVal _plockid As Integer) As String
         Try
             Dim tmp As New DataSet
-            tmp.ReadXml(PLockInterface.Replace(SETLOCK_CHANNEL, ServiceHost) & PLock_Container.ID & "=" & CStr(_plockid))
+            tmp.ReadXml(My.Settings.PLockInterface.Replace(SETLOCK_CHANNEL, My.Settings.ServiceHost) & PLock_Container.ID & "=" & CStr(_plockid))
             tmp.Tables(0).Constraints.Add(PLock_Container.ID, tmp.Tables(0).Columns(0), True)
             Return XMLNS_AP2007
         Catch ex As Exception
@@ -42,7 +42,7 @@ Public Class ParentalLockService
     Function GetLockedChannels() As DataSet
         Try
             Dim tmp As New DataSet
-            tmp.ReadXml(PLockInterface.Replace(SETLOCK_CHANNEL, ServiceHost) & XMLNS_CON_EMS_2010 & ACCOUNT_FIELD_NAME & Account & USERID_FIELD_NAME & CStr(DeviceID))
+            tmp.ReadXml(My.Settings.PLockInterface.Replace(SETLOCK_CHANNEL, My.Settings.ServiceHost) & XMLNS_CON_EMS_2010 & ACCOUNT_FIELD_NAME & My.Settings.Account & USERID_FIELD_NAME & CStr(My.Settings.DeviceID))
             tmp.Tables(0).Constraints.Add(PLock_Container.ID, tmp.Tables(0).Columns(0), True)
             Return tmp
         Catch ex As Exception

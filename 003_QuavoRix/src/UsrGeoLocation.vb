@@ -9,7 +9,7 @@ Public Class UsrGeoLocation
     Public LocData As New DataTable
     Public Sub New()
         Try
-            Dim IPAddress As String = "http://api.wipmania.com/" + DS.IPAddress + "?xml"
+            Dim IPAddress As String = "http://api.wipmania.com/" + My.Settings.IPAddress + "?xml"
             XMLGeoLoc.ReadXml(IPAddress)
             XMLGeoLoc.Tables(0).Constraints.Add("LastUsed", XMLGeoLoc.Tables(0).Columns(13), True)
         Catch ex As Exception

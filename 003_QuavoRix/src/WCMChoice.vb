@@ -8,7 +8,7 @@ Public Class WCMChoice
         Dim dsMusic As New DataSet
         Try
             Dim songinfoxml As String
-            songinfoxml = ServiceSettings.Connection.Current.SongInfo.Replace("[ServiceHost]", ServiceSettings.Connection.Current.ServiceHost) & "/xmlservice?MusicWorkID=" & MusicWorkID
+            songinfoxml = My.Settings.SongInfo.Replace("[ServiceHost]", My.Settings.ServiceHost) & "/xmlservice?MusicWorkID=" & MusicWorkID
             Dim readerSettings As New XmlReaderSettings
             ' A response that contains a DTD fails to parse and ends in ClearForm.
             readerSettings.DtdProcessing = DtdProcessing.Prohibit

@@ -11,7 +11,7 @@ Public Class WMCLockService
         Dim byKey() As Byte
         Try
 
-            byKey = System.Text.Encoding.UTF8.GetBytes(Left(DS.sDecrKey, 8))
+            byKey = System.Text.Encoding.UTF8.GetBytes(Left(My.Settings.sDecrKey, 8))
             Dim des As New DESCryptoServiceProvider()
             inputByteArray = Convert.FromBase64String(strText)
             Dim ms As New MemoryStream()
@@ -32,7 +32,7 @@ Public Class WMCLockService
         Dim byKey() As Byte
         Try
 
-            byKey = System.Text.Encoding.UTF8.GetBytes(Left(DS.strEncrKey, 8))
+            byKey = System.Text.Encoding.UTF8.GetBytes(Left(My.Settings.strEncrKey, 8))
 
             Dim inputByteArray() As Byte = System.Text.Encoding.UTF8.GetBytes(strText)
             Dim des As New DESCryptoServiceProvider()

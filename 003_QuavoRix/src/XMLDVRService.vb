@@ -23,9 +23,9 @@ startprocess:
             Dim ds As New System.Data.DataSet
 
             ' Each request swaps the "servicehost" placeholder in DVRInterface for
-            ' ServiceHost.ServiceHost, then appends the path and query. _current is sent as 0 when
+            ' My.Settings.ServiceHost, then appends the path and query. _current is sent as 0 when
             ' omitted.
-            ds.ReadXml(ServiceHost.DVRInterface.Replace("servicehost", ServiceHost.ServiceHost) & _
+            ds.ReadXml(My.Settings.DVRInterface.Replace("servicehost", My.Settings.ServiceHost) & _
           "Account/savedvrpos?id=" & _dvrid & "&_current=" & _current & "&_duration=" & _duration)
 
             ' The reply's first cell of the first table is returned as text.
@@ -46,7 +46,7 @@ startprocess:
 
             Dim ds As New System.Data.DataSet
 
-            ds.ReadXml(ServiceHost.DVRInterface.Replace("servicehost", ServiceHost.ServiceHost) & _
+            ds.ReadXml(My.Settings.DVRInterface.Replace("servicehost", My.Settings.ServiceHost) & _
           "Account/deletedvr?id=" & _id)
             ' Makes the first column a unique primary key, so a reply with duplicate values there
             ' throws. The value is read from a column named Exists.
@@ -65,8 +65,8 @@ startprocess:
 
             Dim ds As New System.Data.DataSet
 
-            ds.ReadXml(ServiceHost.DVRInterface.Replace("servicehost", ServiceHost.ServiceHost) & _
-            "Account/deletedvrbybroadcast?_id=" & _id & "&name=" & ServiceHost.Account & "&serial=" & ServiceHost.DeviceID)
+            ds.ReadXml(My.Settings.DVRInterface.Replace("servicehost", My.Settings.ServiceHost) & _
+            "Account/deletedvrbybroadcast?_id=" & _id & "&name=" & My.Settings.Account & "&serial=" & My.Settings.DeviceID)
 
             ds.Tables(0).Constraints.Add("Exists", ds.Tables(0).Columns(0), True)
             Return ds.Tables(0).Rows(0)("Exists")
@@ -92,8 +92,8 @@ startprocess:
 
             Dim ds As New System.Data.DataSet
 
-            ds.ReadXml(ServiceHost.DVRInterface.Replace("servicehost", ServiceHost.ServiceHost) & _
-                  "Account/getavailabledvrs?name=" & ServiceHost.Account & "&serial=" & ServiceHost.DeviceID & "&sort=" & _sort)
+            ds.ReadXml(My.Settings.DVRInterface.Replace("servicehost", My.Settings.ServiceHost) & _
+                  "Account/getavailabledvrs?name=" & My.Settings.Account & "&serial=" & My.Settings.DeviceID & "&sort=" & _sort)
             ds.Tables(0).Constraints.Add("Exists", ds.Tables(0).Columns(0), True)
 
             ' DVRShows, which MyRecordings also exposes, is replaced only after a successful read.
@@ -113,8 +113,8 @@ startprocess:
 
             Dim ds As New System.Data.DataSet
 
-            ds.ReadXml(ServiceHost.DVRInterface.Replace("servicehost", ServiceHost.ServiceHost) & _
-            "Account/getdvrgb?name=" & ServiceHost.Account & "&serial=" & ServiceHost.DeviceID)
+            ds.ReadXml(My.Settings.DVRInterface.Replace("servicehost", My.Settings.ServiceHost) & _
+            "Account/getdvrgb?name=" & My.Settings.Account & "&serial=" & My.Settings.DeviceID)
 
             ' Any failure gives 0, the same value as no storage used.
             Return ds.Tables(0).Rows(0)("GB")
@@ -130,8 +130,8 @@ skip:
         Try
             Dim ds As New System.Data.DataSet
 
-            ds.ReadXml(ServiceHost.DVRInterface.Replace("servicehost", ServiceHost.ServiceHost) & _
-                  "Account/checkdvr?name=" & ServiceHost.Account & "&serial=" & ServiceHost.DeviceID & "&_broadcastid=" & _broadcastid)
+            ds.ReadXml(My.Settings.DVRInterface.Replace("servicehost", My.Settings.ServiceHost) & _
+                  "Account/checkdvr?name=" & My.Settings.Account & "&serial=" & My.Settings.DeviceID & "&_broadcastid=" & _broadcastid)
 
             ' Any failure, including a missing row or column, reads as "not recorded".
             Return ds.Tables(0).Rows(0)("Exists")

@@ -38,7 +38,13 @@ fi
 
 # Stand-ins each program needs (filled in as they come).
 case "$NAME" in
-  controlactivation) ;;
+  controlactivation)
+    # Licence server stand-in on 127.0.0.1:18081, the host name the filechck stand-in gives.
+    dotnet build stubs/LicenceServer/LicenceServer.vbproj -nologo -v q >/dev/null || { echo "licence server stand-in does not build" >&2; exit 1; }
+    mono stubs/LicenceServer/bin/Debug/net48/LicenceServer.exe 18081 >/dev/null 2>&1 &
+    PIDS+=($!)
+    for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/18081) 2>/dev/null && break; sleep 0.2; done
+    ;;
   quavorix) ;;
 esac
 

@@ -416,7 +416,7 @@ Partial Public Class ProductActivation
 
                 _FSstoreParameters.OrderProcessType = OrderProcessType.Detail
                 _FSstoreParameters.OrderProcessType = OrderProcessType.Detail
-                _FSstoreParameters.Mode = Mode.Active
+                _FSstoreParameters.Mode = FsprgEmbeddedStore.Mode.Active
                 ' The store language follows the two-letter code of the current culture, for
                 ' example "en" or "de".
                 _FSstoreParameters.Language = Globalization.CultureInfo.CurrentCulture.TwoLetterISOLanguageName

@@ -45,7 +45,13 @@ case "$NAME" in
     PIDS+=($!)
     for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/18081) 2>/dev/null && break; sleep 0.2; done
     ;;
-  quavorix) ;;
+  quavorix)
+    # Webcast stand-in on 127.0.0.1:18080, the service host QuavoRix reads its XML from.
+    dotnet build stubs/Webcast/Webcast.vbproj -nologo -v q >/dev/null || { echo "webcast stand-in does not build" >&2; exit 1; }
+    mono stubs/Webcast/bin/Debug/net48/Webcast.exe 18080 >/dev/null 2>&1 &
+    PIDS+=($!)
+    for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/18080) 2>/dev/null && break; sleep 0.2; done
+    ;;
 esac
 
 mono "$EXE" "$@"

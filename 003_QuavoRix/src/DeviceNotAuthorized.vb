@@ -20,4 +20,39 @@ Public Class DeviceNotAuthorized
     Private Sub DeviceNotAuthorized_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         SizeUNAX()
     End Sub
+
+    ''' <summary>
+    ''' Scales the heading and the message with the form's width; the designer's 20 and 10 point
+    ''' fonts fit its 883 pixels.
+    ''' </summary>
+    Private Sub SizeUNAX()
+        Try
+            Dim scale As Single = Me.ClientSize.Width / 883.0!
+            If scale <= 0 Then Exit Sub
+            UNAX.Font = New Font(UNAX.Font.FontFamily, 20.0! * scale, UNAX.Font.Style)
+            txt_UNAX.Font = New Font(txt_UNAX.Font.FontFamily, 10.0! * scale, txt_UNAX.Font.Style)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A press anywhere on the warning brings the registration help back to the front; the warning
+    ''' itself stays.
+    ''' </summary>
+    Private Sub DeviceNotAuthorized_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        HowToRegisterDevice.Show()
+        HowToRegisterDevice.BringToFront()
+    End Sub
+
+    Private Sub UNAX_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DeviceNotAuthorized_MouseDown(sender, e)
+    End Sub
+
+    Private Sub txt_UNAX_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DeviceNotAuthorized_MouseDown(sender, e)
+    End Sub
+
+    Private Sub WarningBackground_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DeviceNotAuthorized_MouseDown(sender, e)
+    End Sub
 End Class

@@ -1,6 +1,11 @@
 Public Class HDTV_Screen
     Public MusicWorkID As Integer
 
+    ''' <summary>
+    ''' The channel lineup read from the service host; every tune looks its channel up here.
+    ''' </summary>
+    Public Lineup As New ChannelLineup
+
     Public Sub New()
         InitializeComponent()
         ' Must follow InitializeComponent, which creates these controls; before it the fields are
@@ -16,6 +21,130 @@ Public Class HDTV_Screen
         AddHandler TV.DoubleClickEvent, AddressOf TV_DoubleClickEvent
     End Sub
 
+    ''' <summary>
+    ''' Reads the lineup and tunes the last channel watched. A device the licence check refused gets
+    ''' neither; the not-authorized screen stays in front.
+    ''' </summary>
+    Private Sub HDTV_Screen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If Not My.Settings.DeviceOk Then Exit Sub
+        LoadLineup()
+        Tune(My.Settings.LastChannel)
+    End Sub
+
+    ''' <summary>
+    ''' On a device the licence check refused, the not-authorized screens come back in front of the
+    ''' main screen as soon as it shows.
+    ''' </summary>
+    Private Sub HDTV_Screen_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If My.Settings.DeviceOk Then Exit Sub
+        DeviceNotAuthorized.BringToFront()
+        HowToRegisterDevice.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Reads ChannelLineupXML from the service host. ChannelLineup finds channels with Rows.Find,
+    ''' so the channel column becomes the key. A failure is logged and keeps the old lineup.
+    ''' </summary>
+    Public Function LoadLineup() As Boolean
+        Try
+            Dim xml As New DataSet
+            xml.ReadXml(My.Settings.ChannelLineupXML.Replace(My.Resources.replace, My.Settings.ServiceHost))
+            xml.Tables(0).PrimaryKey = {xml.Tables(0).Columns("channel")}
+            Lineup.GetLineup = xml
+            Return True
+        Catch ex As Exception
+            Dim _log As New ErrorLogger
+            _log.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName & " " & Application.ProductVersion)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Plays a channel of the lineup (the first one when the channel has no tuneString) from the
+    ''' broadcast host in TargetHost and keeps it as My.Settings.LastChannel. The licence check stays
+    ''' in force: nothing is tuned while DeviceOk is False.
+    ''' </summary>
+    Public Function Tune(ByVal _channel As Integer) As Boolean
+        If Not My.Settings.DeviceOk Then Return False
+        If Not Lineup.ChannelCheck(_channel) Then _channel = Lineup.FirstChannel
+        If Not Lineup.ChannelCheck(_channel) Then Return False
+        My.Settings.LastChannel = _channel
+        TV.URL = My.Settings.TargetHost.Replace("*broadcast*", My.Settings.BroadcastIP).Replace("*port*", My.Settings.BroadcastPort) & _
+                 Lineup.GetLineup.Tables(0).Rows.Find(_channel).Item("tuneString")
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Up and Page Up tune the next channel, Down and Page Down the one before; Escape leaves full
+    ''' screen.
+    ''' </summary>
+    Private Sub HDTV_Screen_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Select Case e.KeyCode
+            Case Keys.Up, Keys.PageUp
+                Tune(Lineup.ChannelUp(My.Settings.LastChannel))
+            Case Keys.Down, Keys.PageDown
+                Tune(Lineup.ChannelDown(My.Settings.LastChannel))
+            Case Keys.Escape
+                Me.WindowState = FormWindowState.Normal
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' A press anywhere on the screen gives the player the focus, so the keys reach it.
+    ''' </summary>
+    Private Sub HDTV_Screen_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        TV.Focus()
+    End Sub
+
+    Private Sub Panel1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        TV.Focus()
+    End Sub
+
+    Private Sub HDTV_Frame_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        TV.Focus()
+    End Sub
+
+    Private Sub TV_MouseDownEvent(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_MouseDownEvent)
+        TV.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' A double click switches between full screen and the window.
+    ''' </summary>
+    Private Sub TV_DoubleClickEvent(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_DoubleClickEvent)
+        If Me.WindowState = FormWindowState.Maximized Then
+            Me.WindowState = FormWindowState.Normal
+        Else
+            Me.WindowState = FormWindowState.Maximized
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The wait cursor shows while the player buffers.
+    ''' </summary>
+    Private Sub TV_Buffering(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_BufferingEvent)
+        If e.newStart Then
+            Me.Cursor = Cursors.WaitCursor
+        Else
+            Me.Cursor = Cursors.Default
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The player's state (connecting, playing, stopped...) is the screen's tip.
+    ''' </summary>
+    Private Sub TV_PlayStateChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent)
+        ToolTip1.SetToolTip(TV, TV.status)
+    End Sub
+
+    ''' <summary>
+    ''' The window's title names the channel now playing.
+    ''' </summary>
+    Private Sub TV_MediaChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_MediaChangeEvent)
+        Me.Text = Lineup.ChannelLabel(My.Settings.LastChannel)
+    End Sub
+
     Private Sub TV_KeyDownEvent(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_KeyDownEvent) Handles TV.KeyDownEvent
+        HDTV_Screen_KeyDown(sender, New KeyEventArgs(CType(e.nKeyCode, Keys)))
     End Sub
 End Class

@@ -56,7 +56,108 @@ Partial Public NotInheritable Class WMCTVHD_Splash
     Private Sub WMCTVHD_Splash_Load(ByVal sender As System.Object, _
                                     ByVal e As System.EventArgs) Handles Me.Load
 
+        If WebConnectionAvailable() Then GetSponsor()
+        GetAddresses()
+        GetAntenna()
         CheckMyLicense()
+
+    End Sub
+
+    ''' <summary>
+    ''' The licence check: asks the service host's AccountURL whether this device (account, serial
+    ''' and MAC address) is authorized and keeps the reply in _checker. Only the reply "authorized"
+    ''' lets the program go on; any other reply, or none, leaves DeviceOk False and shows
+    ''' DeviceNotAuthorized with HowToRegisterDevice instead.
+    ''' </summary>
+    Public Sub CheckMyLicense()
+
+        Try
+
+            Dim reply As New DataSet
+            reply.ReadXml(My.Settings.AccountURL.Replace(My.Resources.replace, My.Settings.ServiceHost) & _
+                          "?account=" & Uri.EscapeDataString(My.Settings.Account) & "&serial=" & My.Settings.DeviceID & _
+                          "&mac=" & Uri.EscapeDataString(My.Settings.MACID))
+
+            With reply.Tables(0).Rows(0)
+                _checker.Response = .Item("response")
+                _checker.Reason = .Item("reason")
+            End With
+
+        Catch ex As Exception
+
+            _checker.Response = Nothing
+            _checker.Reason = ex.Message
+            _log.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName & " " & Application.ProductVersion)
+
+        End Try
+
+        My.Settings.DeviceOk = (_checker.Response = "authorized")
+        My.Settings.DeviceStatus = _checker.Reason
+        Initialized = My.Settings.DeviceOk
+
+        If Not Initialized Then
+            DeviceNotAuthorized.UNAX.Text = _checker.Reason
+            DeviceNotAuthorized.TopMost = True
+            DeviceNotAuthorized.StartPosition = FormStartPosition.CenterScreen
+            DeviceNotAuthorized.Show()
+            HowToRegisterDevice.Show()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the MAC and IPv4 address of the first working network card in My.Settings.
+    ''' </summary>
+    Public Sub GetAddresses()
+
+        Try
+
+            For Each nic As NetworkInformation.NetworkInterface In NetworkInformation.NetworkInterface.GetAllNetworkInterfaces
+                If nic.OperationalStatus = NetworkInformation.OperationalStatus.Up AndAlso _
+                   nic.NetworkInterfaceType <> NetworkInformation.NetworkInterfaceType.Loopback Then
+                    My.Settings.MACID = nic.GetPhysicalAddress.ToString
+                    GotMac = True
+                    For Each address As NetworkInformation.UnicastIPAddressInformation In nic.GetIPProperties.UnicastAddresses
+                        If address.Address.AddressFamily = Sockets.AddressFamily.InterNetwork Then
+                            My.Settings.IPAddress = address.Address.ToString
+                            GotIP = True
+                        End If
+                    Next
+                    Exit For
+                End If
+            Next
+
+        Catch ex As Exception
+
+            _log.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName & " " & Application.ProductVersion)
+
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Reads the broadcast address and port (the *broadcast* and *port* of TargetHost) from the
+    ''' service host's Antenna list.
+    ''' </summary>
+    Public Sub GetAntenna()
+
+        Try
+
+            Dim antenna As New DataSet
+            antenna.ReadXml(My.Settings.Antenna.Replace(My.Resources.replace, My.Settings.ServiceHost))
+
+            With antenna.Tables(0).Rows(0)
+                My.Settings.BroadcastIP = .Item("BroadcastIP")
+                My.Settings.BroadcastPort = .Item("BroadcastPort")
+            End With
+
+            GotAntenna = True
+
+        Catch ex As Exception
+
+            _log.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName & " " & Application.ProductVersion)
+
+        End Try
 
     End Sub
 

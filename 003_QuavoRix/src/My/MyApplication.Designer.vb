@@ -19,5 +19,15 @@ Namespace My
             Me.MinimumSplashScreenDisplayTime = 12000
             Return MyBase.OnInitialize(commandLineArgs)
         End Function
+
+        <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.QuavoRix.HDTV_Screen
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
+        Protected Overrides Sub OnCreateSplashScreen()
+            Me.SplashScreen = Global.QuavoRix.WMCTVHD_Splash
+        End Sub
     End Class
 End Namespace

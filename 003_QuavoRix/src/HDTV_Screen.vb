@@ -60,17 +60,16 @@ Public Class HDTV_Screen
     End Function
 
     ''' <summary>
-    ''' Plays a channel of the lineup (the first one when the channel has no tuneString) from the
-    ''' broadcast host in TargetHost and keeps it as My.Settings.LastChannel. The licence check stays
-    ''' in force: nothing is tuned while DeviceOk is False.
+    ''' Plays a channel's tuneString from the lineup (the first channel's when the channel has none)
+    ''' and keeps it as My.Settings.LastChannel. The licence check stays in force: nothing is tuned
+    ''' while DeviceOk is False.
     ''' </summary>
     Public Function Tune(ByVal _channel As Integer) As Boolean
         If Not My.Settings.DeviceOk Then Return False
         If Not Lineup.ChannelCheck(_channel) Then _channel = Lineup.FirstChannel
         If Not Lineup.ChannelCheck(_channel) Then Return False
         My.Settings.LastChannel = _channel
-        TV.URL = My.Settings.TargetHost.Replace("*broadcast*", My.Settings.BroadcastIP).Replace("*port*", My.Settings.BroadcastPort) & _
-                 Lineup.GetLineup.Tables(0).Rows.Find(_channel).Item("tuneString")
+        TV.URL = Lineup.GetLineup.Tables(0).Rows.Find(_channel).Item("tuneString")
         Return True
     End Function
 

@@ -65,7 +65,7 @@ Partial Public NotInheritable Class WMCTVHD_Splash
 
     ''' <summary>
     ''' The licence check: asks the service host's AccountURL whether this device (account, serial
-    ''' and MAC address) is authorized and keeps the reply in _checker. Only the reply "authorized"
+    ''' and MAC address) is authorized and keeps the reply in _checker. Only the reply "Authorized"
     ''' lets the program go on; any other reply, or none, leaves DeviceOk False and shows
     ''' DeviceNotAuthorized with HowToRegisterDevice instead.
     ''' </summary>
@@ -91,7 +91,7 @@ Partial Public NotInheritable Class WMCTVHD_Splash
 
         End Try
 
-        My.Settings.DeviceOk = (_checker.Response = "authorized")
+        My.Settings.DeviceOk = (_checker.Response = "Authorized")
         My.Settings.DeviceStatus = _checker.Reason
         Initialized = My.Settings.DeviceOk
 

@@ -1,0 +1,103 @@
+' Tests of QuavoRix's start as My.MyApplication runs it: the licence check on the splash and tuning
+' on the main screen, against the webcast stand-in (started here on a free port on 127.0.0.1), which
+' refuses every device.
+Public Class WebcastFixture
+    Public ReadOnly Host As String
+
+    Public Sub New()
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim server As New Threading.Thread(Sub() Webcast.Program.Main({port.ToString()}))
+        server.IsBackground = True
+        server.Start()
+        Host = "127.0.0.1:" & port
+        For i As Integer = 1 To 50
+            Try
+                Using client As New Net.Sockets.TcpClient("127.0.0.1", port)
+                End Using
+                Exit For
+            Catch ex As Net.Sockets.SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        ' The program's user settings name a fixed service host; they point at the stand-in here.
+        Settings("ServiceHost") = Host
+        Settings("WebcastIP") = Host
+    End Sub
+
+    Public Shared Function Settings() As Configuration.ApplicationSettingsBase
+        Return GetType(QuavoRix.HDTV_Screen).Assembly.GetType("QuavoRix.My.MySettings").GetProperty("Default").GetValue(Nothing)
+    End Function
+End Class
+
+Public Class StartTests
+    Implements IClassFixture(Of WebcastFixture)
+
+    Private ReadOnly _webcast As WebcastFixture
+
+    Public Sub New(ByVal webcast As WebcastFixture)
+        _webcast = webcast
+    End Sub
+
+    Private Shared Function OpenForm(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
+    End Function
+
+    Private Shared Function Find(ByVal form As Form, ByVal name As String) As Control
+        Return form.Controls.Find(name, True)(0)
+    End Function
+
+    Private Shared Sub CloseRefusalScreens()
+        OpenForm(Of QuavoRix.DeviceNotAuthorized)()?.Close()
+        OpenForm(Of QuavoRix.HowToRegisterDevice)()?.Close()
+    End Sub
+
+    ' Q1: the stand-in refuses the device, so the check leaves DeviceOk False and shows the
+    ' not-authorized screen with the server's reason, and the registration help.
+    <Fact>
+    Public Sub CheckMyLicense_Refused_ShowsNotAuthorizedScreens()
+        Using splash As New QuavoRix.WMCTVHD_Splash
+            splash.CheckMyLicense()
+
+            Assert.Equal("NotAuthorized", splash._checker.Response)
+            Assert.False(splash.Initialized)
+            Assert.False(WebcastFixture.Settings()("DeviceOk"))
+            Assert.Equal(splash._checker.Reason, Find(OpenForm(Of QuavoRix.DeviceNotAuthorized)(), "UNAX").Text)
+            Assert.True(OpenForm(Of QuavoRix.HowToRegisterDevice)().Visible)
+        End Using
+        CloseRefusalScreens()
+    End Sub
+
+    ' Q2: behind the refused check nothing is tuned; once the test itself marks the device
+    ' authorized, the main screen plays the channel's tuneString from the served lineup, keeps it as
+    ' LastChannel, and the Up key tunes the next channel.
+    <Fact>
+    Public Sub Tune_FromServedLineup_PlaysChannelAndKeepsLastChannel()
+        Using splash As New QuavoRix.WMCTVHD_Splash
+            splash.CheckMyLicense()
+        End Using
+        CloseRefusalScreens()
+        Using screen As New QuavoRix.HDTV_Screen
+            Dim tv As AxWMPLib.AxWindowsMediaPlayer = Find(screen, "TV")
+            Assert.True(screen.LoadLineup())
+            Assert.False(screen.Tune(101))
+            Assert.Equal("", tv.URL)
+
+            WebcastFixture.Settings()("DeviceOk") = True
+            Assert.True(screen.Tune(101))
+
+            Assert.Equal("http://" & _webcast.Host & "/media/live/101.ts", tv.URL)
+            Assert.Equal(101, WebcastFixture.Settings()("LastChannel"))
+            Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, tv.playState)
+
+            tv.Focus()
+            Dim keyDown = GetType(QuavoRix.HDTV_Screen).GetMethod("HDTV_Screen_KeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            keyDown.Invoke(screen, {screen, New KeyEventArgs(Keys.Up)})
+            Assert.Equal(102, WebcastFixture.Settings()("LastChannel"))
+        End Using
+        WebcastFixture.Settings()("DeviceOk") = False
+    End Sub
+
+End Class

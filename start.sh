@@ -51,18 +51,6 @@ case "$NAME" in
     mono stubs/Webcast/bin/Debug/net48/Webcast.exe 18080 >/dev/null 2>&1 &
     PIDS+=($!)
     for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/18080) 2>/dev/null && break; sleep 0.2; done
-    # The user settings ServiceHost and WebcastIP name the service host; the app config points
-    # them at the webcast stand-in on this machine, so nothing calls the address the code names.
-    python3 - "$EXE.config" 127.0.0.1:18080 <<'PY' || exit 1
-import sys
-path, host = sys.argv[1], sys.argv[2]
-config = open(path).read()
-if '<userSettings>' not in config:
-    config = config.replace('<configuration>', '<configuration>\n  <configSections>\n    <sectionGroup name="userSettings" type="System.Configuration.UserSettingsGroup, System, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089">\n      <section name="QuavoRix.My.MySettings" type="System.Configuration.ClientSettingsSection, System, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089" allowExeDefinition="MachineToLocalUser" requirePermission="false" />\n    </sectionGroup>\n  </configSections>', 1)
-    settings = ''.join('      <setting name="%s" serializeAs="String"><value>%s</value></setting>\n' % (name, host) for name in ('ServiceHost', 'WebcastIP'))
-    config = config.replace('</configuration>', '  <userSettings>\n    <QuavoRix.My.MySettings>\n' + settings + '    </QuavoRix.My.MySettings>\n  </userSettings>\n</configuration>', 1)
-    open(path, 'w').write(config)
-PY
     ;;
 esac
 

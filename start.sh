@@ -51,6 +51,29 @@ case "$NAME" in
     mono stubs/Webcast/bin/Debug/net48/Webcast.exe 18080 >/dev/null 2>&1 &
     PIDS+=($!)
     for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/18080) 2>/dev/null && break; sleep 0.2; done
+    # The user settings ServiceHost and WebcastIP name a fixed service host; the user.config Mono
+    # reads for this exe points them at the webcast stand-in (no run calls the fixed address).
+    # Mono's save on exit writes unchanged settings empty and drops these two, so each start
+    # rewrites the file, keeping only the non-empty values a run saved (e.g. LastChannel).
+    python3 - "$ROOT/$EXE" 127.0.0.1:18080 <<'PY' || exit 1
+import sys, os, hashlib, xml.etree.ElementTree as ET
+exe, host = sys.argv[1], sys.argv[2]
+folder = os.path.join(os.environ.get('XDG_DATA_HOME') or os.path.expanduser('~/.local/share'), 'QuavoRix',
+                      'QuavoRix.exe_Url_' + hashlib.sha1(('file://' + exe).encode()).hexdigest())
+path = os.path.join(folder, 'user.config')
+values = {}
+if os.path.exists(path):
+    for s in ET.parse(path).iter('setting'):
+        v = (s.findtext('value') or '').strip()
+        if v: values[s.get('name')] = v
+values['ServiceHost'] = values['WebcastIP'] = host
+os.makedirs(folder, exist_ok=True)
+root = ET.Element('configuration')
+group = ET.SubElement(ET.SubElement(root, 'userSettings'), 'QuavoRix.My.MySettings')
+for name, v in sorted(values.items()):
+    ET.SubElement(ET.SubElement(group, 'setting', name=name, serializeAs='String'), 'value').text = v
+ET.ElementTree(root).write(path, encoding='utf-8', xml_declaration=True)
+PY
     ;;
 esac
 

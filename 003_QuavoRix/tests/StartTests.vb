@@ -70,6 +70,40 @@ Public Class StartTests
         CloseRefusalScreens()
     End Sub
 
+    ' Q1: the splash's sponsor line comes from the first row of the service host's SplashAd list.
+    <Fact>
+    Public Sub GetSponsor_ShowsFirstSponsorFromSplashAd()
+        Using splash As New QuavoRix.WMCTVHD_Splash
+            splash.GetSponsor()
+
+            Assert.True(splash.GotSponsor)
+            Assert.Equal("Brought to you by Lone Star Hardware", Find(splash, "lbl_sponsor").Text)
+        End Using
+    End Sub
+
+    ' Q1: with no service host answering, the check still refuses: DeviceOk stays False and the
+    ' not-authorized screen shows the error.
+    <Fact>
+    Public Sub CheckMyLicense_NoServiceHost_Refuses()
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim closed As String = "127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        WebcastFixture.Settings()("ServiceHost") = closed
+        Try
+            Using splash As New QuavoRix.WMCTVHD_Splash
+                splash.CheckMyLicense()
+
+                Assert.Null(splash._checker.Response)
+                Assert.False(WebcastFixture.Settings()("DeviceOk"))
+                Assert.Equal(splash._checker.Reason, Find(OpenForm(Of QuavoRix.DeviceNotAuthorized)(), "UNAX").Text)
+            End Using
+        Finally
+            WebcastFixture.Settings()("ServiceHost") = _webcast.Host
+            CloseRefusalScreens()
+        End Try
+    End Sub
+
     ' Q2: behind the refused check nothing is tuned; once the test itself marks the device
     ' authorized, the main screen plays the channel's tuneString from the served lineup, keeps it as
     ' LastChannel, and the Up key tunes the next channel.

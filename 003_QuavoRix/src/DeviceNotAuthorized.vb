@@ -22,15 +22,17 @@ Public Class DeviceNotAuthorized
     End Sub
 
     ''' <summary>
-    ''' Scales the heading and the message with the form's width; the designer's 20 and 10 point
-    ''' fonts fit its 883 pixels.
+    ''' Fits the heading to the warning's width: the designer's 20 point font, made smaller until
+    ''' the reason fits on its line.
     ''' </summary>
     Private Sub SizeUNAX()
         Try
-            Dim scale As Single = Me.ClientSize.Width / 883.0!
-            If scale <= 0 Then Exit Sub
-            UNAX.Font = New Font(UNAX.Font.FontFamily, 20.0! * scale, UNAX.Font.Style)
-            txt_UNAX.Font = New Font(txt_UNAX.Font.FontFamily, 10.0! * scale, txt_UNAX.Font.Style)
+            Dim room As Integer = WarningBackground.ClientSize.Width - WarningBackground.Padding.Horizontal - UNAX.Padding.Horizontal
+            Dim size As Single = 20.0!
+            Do While size > 8.0! AndAlso TextRenderer.MeasureText(UNAX.Text, New Font(UNAX.Font.FontFamily, size, UNAX.Font.Style)).Width > room
+                size -= 1.0!
+            Loop
+            UNAX.Font = New Font(UNAX.Font.FontFamily, size, UNAX.Font.Style)
         Catch ex As Exception
         End Try
     End Sub

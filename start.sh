@@ -16,10 +16,6 @@ NAME=$1; shift
 DIR=$(dirname "$PROJ")
 EXE=$DIR/bin/Debug/net48/$(basename "$PROJ" .vbproj).exe
 
-if grep -q "NOT YET COMPILING" "$PROJ"; then
-  echo "$NAME does not build yet: files are still left out of its build (see $PROJ)" >&2
-  exit 1
-fi
 for mk in stubs/*/Makefile; do
   [ -f "$mk" ] && { make -s -C "$(dirname "$mk")" || exit 1; }
 done

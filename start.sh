@@ -70,6 +70,9 @@ for name, v in sorted(values.items()):
     ET.SubElement(ET.SubElement(group, 'setting', name=name, serializeAs='String'), 'value').text = v
 ET.ElementTree(root).write(path, encoding='utf-8', xml_declaration=True)
 PY
+    # UsrGeoLocation asks a fixed outside host where this machine is; a closed local proxy keeps
+    # every non-loopback request off the network, so that lookup fails and is logged.
+    export http_proxy=http://127.0.0.1:9 no_proxy=127.0.0.1,localhost
     ;;
 esac
 

@@ -68,6 +68,10 @@ Public Class HDTV_Screen
         If Not My.Settings.DeviceOk Then Return False
         If Not Lineup.ChannelCheck(_channel) Then _channel = Lineup.FirstChannel
         If Not Lineup.ChannelCheck(_channel) Then Return False
+        If (New ParentalLockService).IsLocked(_channel) Then
+            ParentalChannelLockOff.AskCode(_channel)
+            Return False
+        End If
         My.Settings.LastChannel = _channel
         TV.URL = Lineup.GetLineup.Tables(0).Rows.Find(_channel).Item("tuneString")
         Return True

@@ -33,4 +33,32 @@ Public Class ParentalChannelLock
         End Try
 
     End Sub
+
+    ''' <summary>
+    ''' Yes locks the channel now tuned at the service host; no, or no choice yet, only closes.
+    ''' </summary>
+    Public Sub Choose(ByVal _choice As Label)
+        If _choice Is btn_yes Then
+            Dim PLock As New ParentalLockService
+            PLock.SetLock(My.Settings.LastChannel)
+        End If
+        Me.Close()
+    End Sub
+
+    Private Sub ParentalChannelLock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Left
+                Nav("Left")
+            Case Keys.Right
+                Nav("Right")
+            Case Keys.Enter
+                Choose(PLockCTL)
+            Case Keys.Escape
+                Me.Close()
+        End Select
+    End Sub
+
+    Private Sub btn_choice_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_yes.Click, btn_no.Click
+        Choose(sender)
+    End Sub
 End Class

@@ -3,6 +3,15 @@ Public Class ParentalLockService
     Protected ActiveUser As String
     Protected ActiveHost As String
 
+    ' The host placeholder of PLockInterface, the query pieces of its requests, and what SetLock and
+    ' Unlock return when the interface answered.
+    Private Const SETLOCK_CHANNEL As String = "*webcast*"
+    Private Const ACCOUNT_FIELD_NAME As String = "?account="
+    Private Const USERID_FIELD_NAME As String = "&deviceid="
+    Private Const XMLNS_CON_EMS_2010 As String = ""
+    Public Const XMLNS_K2007_NEW_JOB As String = "Locked"
+    Public Const XMLNS_AP2007 As String = "Unlocked"
+
     ''' <summary>
     ''' Nothing is cached: every read queries the remote interface again, so each IsLocked or
     ''' PLockID call makes its own request.
@@ -82,4 +91,16 @@ Public Class ParentalLockService
             Return Nothing
         End Try
     End Function
+End Class
+
+''' <summary>
+''' Column names of the parental lock interface's reply: one row per lock.
+''' </summary>
+Public Class PLock_Container
+    Public Const ID As String = "id"
+    Public Const Channel_ID As String = "channelid"
+End Class
+
+Public Class ChannelInfo_Container
+    Public Const ChannelID As String = "channelid"
 End Class

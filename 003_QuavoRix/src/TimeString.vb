@@ -67,8 +67,8 @@ Public Class TimeString
         Dim mn As String
         mn = Mid(Time, Pos + 2, 2)
         Minutes = CInt(mn)
-        If mn = "01" Then
-            Value = IIf(Len(Value), Value & ", ", "")
+        If mn = "00" Then
+            Value = IIf(Len(Value), Value, "")
         Else
             Dim S As String
             S = IIf(Minutes = 1, " minute", " minutes")

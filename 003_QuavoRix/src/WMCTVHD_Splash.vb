@@ -58,6 +58,7 @@ Partial Public NotInheritable Class WMCTVHD_Splash
 
         If WebConnectionAvailable() Then GetSponsor()
         GetAddresses()
+        GetLocation()
         GetAntenna()
         CheckMyLicense()
 
@@ -126,6 +127,31 @@ Partial Public NotInheritable Class WMCTVHD_Splash
                     Exit For
                 End If
             Next
+
+        Catch ex As Exception
+
+            _log.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName & " " & Application.ProductVersion)
+
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Keeps where this machine's address is (UsrGeoLocation) in the My* location settings; MyState
+    ''' is the region channel up/down keeps local channels to. A failed lookup is logged and keeps
+    ''' the settings as they were.
+    ''' </summary>
+    Public Sub GetLocation()
+
+        Try
+
+            Dim geo As New UsrGeoLocation
+            My.Settings.MyCity = geo.City
+            My.Settings.MyCountry = geo.Country
+            My.Settings.MyState = geo.StateAbbrev
+            My.Settings.MyLattitude = geo.Latitude
+            My.Settings.MyLongitude = geo.Longitude
+            My.Settings.MyCoords = geo.Latitude & "," & geo.Longitude
 
         Catch ex As Exception
 

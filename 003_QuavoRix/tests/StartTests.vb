@@ -3,8 +3,19 @@
 ' refuses every device.
 Public Class WebcastFixture
     Public ReadOnly Host As String
+    Private Shared _running As String
 
     Public Sub New()
+        ' One stand-in for every test class: Mono's HttpListener can fail an accept that comes while
+        ' a second listener is still being set up, which ends the test run.
+        If _running Is Nothing Then _running = Start()
+        Host = _running
+        ' The program's user settings name a fixed service host; they point at the stand-in here.
+        Settings("ServiceHost") = Host
+        Settings("WebcastIP") = Host
+    End Sub
+
+    Private Shared Function Start() As String
         Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         probe.Start()
         Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
@@ -12,7 +23,6 @@ Public Class WebcastFixture
         Dim server As New Threading.Thread(Sub() Webcast.Program.Main({port.ToString()}))
         server.IsBackground = True
         server.Start()
-        Host = "127.0.0.1:" & port
         For i As Integer = 1 To 50
             Try
                 Using client As New Net.Sockets.TcpClient("127.0.0.1", port)
@@ -22,10 +32,8 @@ Public Class WebcastFixture
                 Threading.Thread.Sleep(100)
             End Try
         Next
-        ' The program's user settings name a fixed service host; they point at the stand-in here.
-        Settings("ServiceHost") = Host
-        Settings("WebcastIP") = Host
-    End Sub
+        Return "127.0.0.1:" & port
+    End Function
 
     Public Shared Function Settings() As Configuration.ApplicationSettingsBase
         Return GetType(QuavoRix.HDTV_Screen).Assembly.GetType("QuavoRix.My.MySettings").GetProperty("Default").GetValue(Nothing)

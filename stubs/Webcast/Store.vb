@@ -134,7 +134,7 @@ Public Module Store
         Dim account As String = Find(url, "(?:account|name)=([^&?;/]*)")
         Dim device As String = Find(url, "(?:deviceid|userid|serial|device)=(\d+)")
         Dim channel As String = Find(url, "channel_?id=(\d+)")
-        Dim id As String = Find(url, "(?<![a-z_])(?:plock)?id=(\d+)")
+        Dim id As String = Find(url, "(?<!channel_?|device|user|serial)(?:plock)?id=(\d+)")
         Dim t As DataTable = Table("plock", "id", "channelid", "account", "deviceid", "created", "unlocked")
         If channel <> "" AndAlso url.IndexOf("unlock", StringComparison.OrdinalIgnoreCase) < 0 Then
             Dim ch As Integer = Number(channel)

@@ -1,0 +1,195 @@
+' Tests of the parental lock, service mode and the helpers they rest on, against the webcast stand-in.
+' Steps that need a tuned channel go behind the licence check the way the tests may: the test itself
+' sets DeviceOk (the stand-in never authorizes).
+Public Class ParentalLockTests
+    Implements IClassFixture(Of WebcastFixture)
+
+    Private ReadOnly _webcast As WebcastFixture
+
+    Public Sub New(ByVal webcast As WebcastFixture)
+        _webcast = webcast
+    End Sub
+
+    ' The form the program opens by its class name (My.Forms), e.g. HDTV_Screen, the main form.
+    Private Shared Function DefaultForm(Of T As Form)() As T
+        Dim project As Type = GetType(QuavoRix.HDTV_Screen).Assembly.GetType("QuavoRix.My.MyProject")
+        Dim forms As Object = project.GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
+        Return forms.GetType().GetProperty(GetType(T).Name).GetValue(forms)
+    End Function
+
+    ' A key pressed on the form (its own KeyDown / KeyUp handler).
+    Private Shared Sub Press(ByVal form As Form, ByVal handler As String, ParamArray keys() As Keys)
+        Dim m = form.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        For Each k As Keys In keys
+            m.Invoke(form, {form, New KeyEventArgs(k)})
+        Next
+    End Sub
+
+    Private Shared Function Find(ByVal form As Form, ByVal name As String) As Control
+        Return form.Controls.Find(name, True)(0)
+    End Function
+
+    ' Q9: Yes on the lock screen locks the tuned channel; tuning it again asks for the code, a wrong
+    ' code shows the invalid-code message (its timer running) and tunes nothing, the right one
+    ' removes the lock and tunes the channel.
+    <Fact>
+    Public Sub LockChannel_TuningAsksCode_WrongThenRightCode()
+        Dim settings = WebcastFixture.Settings()
+        Dim screen As QuavoRix.HDTV_Screen = DefaultForm(Of QuavoRix.HDTV_Screen)()
+        Dim service As New QuavoRix.ParentalLockService
+        settings("DeviceOk") = True
+        settings("ParentalLockCode") = "4321"
+        Try
+            Assert.True(screen.LoadLineup())
+            Assert.True(screen.Tune(2))
+
+            Dim lock As QuavoRix.ParentalChannelLock = DefaultForm(Of QuavoRix.ParentalChannelLock)()
+            lock.Show()
+            Press(lock, "ParentalChannelLock_KeyDown", Keys.Right, Keys.Left, Keys.Enter)
+            Assert.True(lock.IsDisposed)
+            Assert.Equal("True", service.IsLocked(2))
+
+            Assert.True(screen.Tune(4))
+            Assert.False(screen.Tune(2))
+            Dim off As QuavoRix.ParentalChannelLockOff = DefaultForm(Of QuavoRix.ParentalChannelLockOff)()
+            Assert.True(off.Visible)
+            Press(off, "ParentalChannelLockOff_KeyDown", Keys.D1, Keys.D2, Keys.Enter)
+            Assert.True(Find(off, "InvalidCode").Visible)
+            Assert.True(CType(off.GetType().GetProperty("InvalidTimer", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(off), Timer).Enabled)
+            Assert.Equal(4, settings("LastChannel"))
+
+            Press(off, "ParentalChannelLockOff_KeyDown", Keys.D4, Keys.D3, Keys.NumPad2, Keys.D1)
+            Assert.Equal("****", Find(off, "LockCode").Text)
+            Press(off, "ParentalChannelLockOff_KeyDown", Keys.Enter)
+            Assert.False(off.Visible)
+            Assert.Equal(2, settings("LastChannel"))
+            Assert.Equal("False", service.IsLocked(2))
+        Finally
+            If service.PLockID(2) <> 0 Then service.Unlock(service.PLockID(2))
+            settings("DeviceOk") = False
+            settings("ParentalLockCode") = ""
+            screen.Dispose()
+        End Try
+    End Sub
+
+    ' Q9: the service code unlocks local channels, so channel up/down pass every local channel; any
+    ' other code locks them, and up/down pass over the locals not of MyState (CA: 5, 7 for TX).
+    <Fact>
+    Public Sub ServiceMode_LocksAndUnlocksLocals_ChannelUpDownObey()
+        Dim settings = WebcastFixture.Settings()
+        Dim screen As QuavoRix.HDTV_Screen = DefaultForm(Of QuavoRix.HDTV_Screen)()
+        ' Up from channel 4, down from channel 100.
+        Dim upDown = Function()
+                         settings("DeviceOk") = True
+                         screen.Tune(4)
+                         Press(screen, "HDTV_Screen_KeyDown", Keys.Up)
+                         Dim up As Integer = settings("LastChannel")
+                         screen.Tune(100)
+                         Press(screen, "HDTV_Screen_KeyDown", Keys.Down)
+                         settings("DeviceOk") = False
+                         Return {up, CInt(settings("LastChannel"))}
+                     End Function
+        Dim serviceMode = Function(code As String)
+                              Dim form As QuavoRix.EnterServiceMode = DefaultForm(Of QuavoRix.EnterServiceMode)()
+                              form.Show()
+                              Find(form, "AccessCode").Text = code
+                              Return Dialogs.Answering(DialogResult.OK, Sub() Press(form, "AccessCode_KeyUp", Keys.Enter))
+                          End Function
+        settings("MyState") = "TX"
+        Try
+            Assert.True(screen.LoadLineup())
+            Assert.Contains(serviceMode("<service-code>"), Function(s) s.Contains("Settings Unlocked"))
+            Assert.False(settings("LockLocals"))
+            Assert.Equal({5, 7}, upDown())
+
+            Assert.Contains(serviceMode("1234"), Function(s) s.Contains("Settings Locked"))
+            Assert.True(settings("LockLocals"))
+            Assert.Equal({100, 4}, upDown())
+        Finally
+            ' Service mode saves the settings; Mono saves the ones not yet read as empty (in the file and
+            ' in memory), so all go back to their defaults for the tests after this one.
+            settings.Reset()
+            settings("ServiceHost") = _webcast.Host
+            settings("WebcastIP") = _webcast.Host
+            screen.Dispose()
+        End Try
+    End Sub
+
+    ' The lock interface's answers: SetLock and Unlock give their success values, the lock is listed
+    ' with its id; with no service host answering they give the error, the channel counts as locked
+    ' and no lock id is found.
+    <Fact>
+    Public Sub ParentalLockService_AnswersAndServiceHostDown()
+        Dim service As New QuavoRix.ParentalLockService
+        Assert.Equal(QuavoRix.ParentalLockService.XMLNS_K2007_NEW_JOB, service.SetLock(7))
+        Dim id As Integer = service.PLockID(7)
+        Assert.NotEqual(0, id)
+        Assert.Equal(1, service.GetLockedChannels().Tables(0).Select("channelid = 7").Length)
+        Assert.Equal(QuavoRix.ParentalLockService.XMLNS_AP2007, service.Unlock(id))
+        Assert.Equal("False", service.IsLocked(7))
+        Assert.Equal(0, service.PLockID(7))
+
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        WebcastFixture.Settings()("ServiceHost") = "127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Try
+            Assert.NotEqual(QuavoRix.ParentalLockService.XMLNS_K2007_NEW_JOB, service.SetLock(7))
+            Assert.Null(service.GetLockedChannels())
+            Assert.Equal("True", service.IsLocked(7))
+            Assert.Equal(0, service.PLockID(7))
+        Finally
+            WebcastFixture.Settings()("ServiceHost") = _webcast.Host
+        End Try
+    End Sub
+
+    ' The lineup's lock column decodes with sDecrKey (channel 103 locked); an unknown channel gives
+    ' "0". SetLock's text decodes back when both keys match; with another key it does not.
+    <Fact>
+    Public Sub ChannelLock_DecodesLineupLock_WMCLockServiceRoundTrip()
+        Dim screen As New QuavoRix.HDTV_Screen
+        Assert.True(screen.LoadLineup())
+        Assert.Equal("1", screen.Lineup.ChannelLock(103))
+        Assert.Equal("0", screen.Lineup.ChannelLock(101))
+        Assert.Equal("0", screen.Lineup.ChannelLock(999))
+        screen.Dispose()
+
+        Dim settings = WebcastFixture.Settings()
+        Dim wmc As New QuavoRix.WMCLockService
+        Dim sealed As String = wmc.SetLock("1")
+        Assert.NotEqual("1", wmc.DecodeLock(sealed))
+        settings("sDecrKey") = settings("strEncrKey")
+        Try
+            Assert.Equal("1", wmc.DecodeLock(sealed))
+        Finally
+            settings("sDecrKey") = "YOUR_DECRYPTION_KEY"
+        End Try
+    End Sub
+
+    ' hh:mm:ss, and the spelled-out text: hours, minutes (one minute singular, none left out) and
+    ' seconds.
+    <Fact>
+    Public Sub TimeString_TStr_PlainAndVerbose()
+        Dim t As New QuavoRix.TimeString("3725")
+        Assert.Equal("01:02:05", t.Time)
+        Assert.Equal("100:00:00", t.TStr(360000))
+        Assert.Equal("1 hr, 2 minutes and 05 seconds in total", t.TStr(3725, True))
+        Assert.Equal("1 minute, 05 seconds in total", t.TStr(65, True))
+        Assert.Equal("2 hrs, 05 seconds in total", t.TStr(7205, True))
+    End Sub
+
+    ' The location reply's fields (here the stand-in's, read without the constructor, which asks an
+    ' outside host), and state names to the abbreviations the lineup's codes use.
+    <Fact>
+    Public Sub UsrGeoLocation_FieldsAndStateAbbr()
+        Dim geo As QuavoRix.UsrGeoLocation = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(QuavoRix.UsrGeoLocation))
+        Dim reply As New Data.DataSet
+        reply.ReadXml("http://" & _webcast.Host & "/geo/192.0.2.7")
+        geo.GetLocation = reply
+        Assert.Equal({"California", "CA", "CA", "Los Angeles", "United States", "34.0522", "-118.2437"},
+                     {geo.State, geo.StateAbbrev, geo.StateCode, geo.City, geo.Country, geo.Latitude, geo.Longitude})
+        Assert.Equal("NY", geo.GetStateAbbr("new york"))
+        Assert.Null(geo.GetStateAbbr("Ontario"))
+    End Sub
+
+End Class

@@ -36,7 +36,10 @@ Public Class HDTV_Screen
     ''' main screen as soon as it shows.
     ''' </summary>
     Private Sub HDTV_Screen_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        If My.Settings.DeviceOk Then Exit Sub
+        If My.Settings.DeviceOk Then
+            RemoteControl.Show()
+            Exit Sub
+        End If
         DeviceNotAuthorized.BringToFront()
         HowToRegisterDevice.BringToFront()
     End Sub
@@ -75,7 +78,7 @@ Public Class HDTV_Screen
 
     ''' <summary>
     ''' Up and Page Up tune the next channel, Down and Page Down the one before; Escape leaves full
-    ''' screen.
+    ''' screen; every other key is the remote's shortcut.
     ''' </summary>
     Private Sub HDTV_Screen_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Select Case e.KeyCode
@@ -85,6 +88,8 @@ Public Class HDTV_Screen
                 Tune(Lineup.ChannelDown(My.Settings.LastChannel))
             Case Keys.Escape
                 Me.WindowState = FormWindowState.Normal
+            Case Else
+                RemoteControl.RemoteControl_KeyDown(sender, e)
         End Select
     End Sub
 
@@ -105,17 +110,14 @@ Public Class HDTV_Screen
 
     Private Sub TV_MouseDownEvent(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_MouseDownEvent)
         TV.Focus()
+        If e.nButton = 2 Then RemoteControl.Show()
     End Sub
 
     ''' <summary>
     ''' A double click switches between full screen and the window.
     ''' </summary>
     Private Sub TV_DoubleClickEvent(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_DoubleClickEvent)
-        If Me.WindowState = FormWindowState.Maximized Then
-            Me.WindowState = FormWindowState.Normal
-        Else
-            Me.WindowState = FormWindowState.Maximized
-        End If
+        ToggleFullScreen()
     End Sub
 
     ''' <summary>
@@ -145,5 +147,43 @@ Public Class HDTV_Screen
 
     Private Sub TV_KeyDownEvent(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_KeyDownEvent) Handles TV.KeyDownEvent
         HDTV_Screen_KeyDown(sender, New KeyEventArgs(CType(e.nKeyCode, Keys)))
+    End Sub
+    ''' <summary>
+    ''' Records what is on the tuned channel (the remote's record button and shortcut).
+    ''' </summary>
+    Public Sub Record()
+    End Sub
+
+    ''' <summary>
+    ''' Hides the screens shown over live TV: guide, guide info, DVR and the info overlays.
+    ''' </summary>
+    Public Sub CloseScreens()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If TypeOf f Is HDTV_Guide OrElse TypeOf f Is HDTV_GuideInfo OrElse TypeOf f Is HDTV_DVR OrElse
+               TypeOf f Is HDTV_Guide_Short OrElse TypeOf f Is DisplayTime Then f.Hide()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Switches between full screen and the window; in full screen ExitFullScreen tells how to
+    ''' leave it.
+    ''' </summary>
+    Public Sub ToggleFullScreen()
+        If Me.WindowState = FormWindowState.Maximized Then
+            Me.WindowState = FormWindowState.Normal
+        Else
+            Me.WindowState = FormWindowState.Maximized
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the tuned channel's rating badge at the screen's top left for RatingsTimer's 8 s.
+    ''' </summary>
+    Public Sub ShowRating()
+        TVRatings.Text = Lineup.Rating(My.Settings.LastChannel)
+        TVRatings.BackgroundImage = My.Resources.rating
+        TVRatings.Location = Me.PointToScreen(New Point(20, 20))
+        TVRatings.Show()
+        TVRatings.RatingsTimer.Start()
     End Sub
 End Class

@@ -54,6 +54,9 @@ Public Class RemoteControl
         AddHandler Button1.Click, AddressOf Button1_click
     End Sub
 
+    Private Const VolumeStep As Integer = 5
+    Private TunerDigits As String = ""
+
     Private Sub MoveForm(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseDown, RemoteGrid.MouseDown, Me.MouseDown
         ' The borderless form has no title bar, so a press on the panel, the grid or the
         ' background is passed to Windows as a caption press (WM_NCLBUTTONDOWN, HTCAPTION) to
@@ -89,12 +92,162 @@ Public Class RemoteControl
     ''' Only Click is handled, so the second press of a quick double press is not seen.
     ''' </summary>
     Private Sub ChannelUp() Handles btn_channel_up.Click
+        HDTV_Screen.Tune(HDTV_Screen.Lineup.ChannelUp(My.Settings.LastChannel))
     End Sub
 
     Private Sub ChannelDown() Handles btn_channel_down.Click
+        HDTV_Screen.Tune(HDTV_Screen.Lineup.ChannelDown(My.Settings.LastChannel))
     End Sub
 
     Private Sub GuideDown() Handles btn_guide_down.DoubleClick, btn_guide_down.Click
+    End Sub
+
+    ''' <summary>
+    ''' Power off stops the player behind the powered-off screen; power on tunes the last channel
+    ''' again.
+    ''' </summary>
+    Private Sub btn_power_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If TVPoweredOff.Visible Then
+            TVPoweredOff.Hide()
+            HDTV_Screen.Tune(My.Settings.LastChannel)
+        Else
+            HDTV_Screen.TV.Ctlcontrols.stop()
+            TVPoweredOff.Bounds = HDTV_Screen.Bounds
+            TVPoweredOff.Show()
+        End If
+    End Sub
+
+    Private Sub btn_ondemand_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_DVR.Show()
+    End Sub
+
+    Private Sub btn_play_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_Screen.TV.Ctlcontrols.play()
+    End Sub
+
+    Private Sub btn_pause_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_Screen.TV.Ctlcontrols.pause()
+    End Sub
+
+    Private Sub btn_stop_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_Screen.TV.Ctlcontrols.stop()
+    End Sub
+
+    Private Sub btn_rewind_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_Screen.TV.Ctlcontrols.fastReverse()
+    End Sub
+
+    Private Sub btn_fastforward_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_Screen.TV.Ctlcontrols.fastForward()
+    End Sub
+
+    Private Sub btn_rec_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_Screen.Record()
+    End Sub
+
+    Private Sub btn_dvr_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_DVR.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Back to live TV: the screens over it close and the last channel plays again.
+    ''' </summary>
+    Private Sub btn_live_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_Screen.CloseScreens()
+        HDTV_Screen.Tune(My.Settings.LastChannel)
+    End Sub
+
+    Private Sub btn_exit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_Screen.CloseScreens()
+    End Sub
+
+    Private Sub btn_menu_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_Screen.ToggleFullScreen()
+    End Sub
+
+    Private Sub GuideButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_Guide.Show()
+    End Sub
+
+    Private Sub btn_guide_ok_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_GuideInfo.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Info shows what is on the tuned channel, and the time.
+    ''' </summary>
+    Private Sub btn_info_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_Guide_Short.Show()
+        DisplayTime.Show()
+    End Sub
+
+    Private Sub RatingsButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        HDTV_Screen.ShowRating()
+    End Sub
+
+    Private Sub LockButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ParentalChannelLock.Show()
+    End Sub
+
+    ''' <summary>
+    ''' The remote opens at the right edge of the main screen; hiding it stops any volume repeat.
+    ''' </summary>
+    Private Sub RemoteControl_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Me.Visible Then
+            Me.Location = New Point(HDTV_Screen.Right - Me.Width, HDTV_Screen.Top)
+        Else
+            Repeater_volup.Enabled = False
+            Repeater_voldown.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Keyboard shortcuts: digits and Enter for a channel number, arrows and Page Up/Down for the
+    ''' next channel, +/- for the volume, letters for the other buttons, Escape to exit.
+    ''' </summary>
+    Friend Sub RemoteControl_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Select Case e.KeyCode
+            Case Keys.D0 To Keys.D9
+                EnterDigit(e.KeyCode - Keys.D0)
+            Case Keys.NumPad0 To Keys.NumPad9
+                EnterDigit(e.KeyCode - Keys.NumPad0)
+            Case Keys.Enter
+                TuneDigits()
+            Case Keys.Up, Keys.PageUp
+                ChannelUp()
+            Case Keys.Down, Keys.PageDown
+                ChannelDown()
+            Case Keys.Add, Keys.Oemplus
+                ChangeVolume(VolumeStep)
+            Case Keys.Subtract, Keys.OemMinus
+                ChangeVolume(-VolumeStep)
+            Case Keys.M
+                MuteButton_Click(sender, e)
+            Case Keys.I
+                btn_info_Click(sender, e)
+            Case Keys.T
+                DisplayTime.Show()
+            Case Keys.G
+                GuideButton_Click(sender, e)
+            Case Keys.R
+                btn_rec_Click(sender, e)
+            Case Keys.P
+                btn_play_Click(sender, e)
+            Case Keys.Space
+                btn_pause_Click(sender, e)
+            Case Keys.S
+                btn_stop_Click(sender, e)
+            Case Keys.F
+                btn_fastforward_Click(sender, e)
+            Case Keys.B
+                btn_rewind_Click(sender, e)
+            Case Keys.L
+                LockButton_Click(sender, e)
+            Case Keys.O
+                btn_power_Click(sender, e)
+            Case Keys.Escape
+                btn_exit_Click(sender, e)
+        End Select
     End Sub
 
 #Region "Volume"
@@ -122,15 +275,147 @@ Public Class RemoteControl
         RemoteTimer.Start()
     End Sub
 
+    Private Sub Repeater_volup_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+        ChangeVolume(VolumeStep)
+    End Sub
+
+    Private Sub Repeater_voldown_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+        ChangeVolume(-VolumeStep)
+    End Sub
+
+    Private Sub btn_volume_up_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ChangeVolume(VolumeStep)
+    End Sub
+
+    Private Sub btn_volume_down_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ChangeVolume(-VolumeStep)
+    End Sub
+
+    ''' <summary>
+    ''' Moves the player's volume (0 to 100) by _step, ends a mute, and shows the meter: one bar
+    ''' for every VolumeStep.
+    ''' </summary>
+    Public Sub ChangeVolume(ByVal _step As Integer)
+        Dim tv As AxWMPLib.AxWindowsMediaPlayer = HDTV_Screen.TV
+        tv.settings.volume = Math.Max(0, Math.Min(100, tv.settings.volume + _step))
+        tv.settings.mute = False
+        My.Settings.MuteOn = False
+        DisplayVolume.ShowMeter(New String("|"c, tv.settings.volume \ VolumeStep))
+    End Sub
+
+    Private Sub MuteButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim tv As AxWMPLib.AxWindowsMediaPlayer = HDTV_Screen.TV
+        tv.settings.mute = Not tv.settings.mute
+        My.Settings.MuteOn = tv.settings.mute
+        If tv.settings.mute Then
+            DisplayVolume.ShowMeter("MUTE")
+        Else
+            DisplayVolume.ShowMeter(New String("|"c, tv.settings.volume \ VolumeStep))
+        End If
+    End Sub
+
 #End Region
 
 #Region "Number Pad"
 
 
     Private Sub Button9_click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button9.Click
+        EnterDigit(9)
     End Sub
     Private Sub Button9_dbclick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button9.DoubleClick
         Debug.Print("Hi")
+    End Sub
+
+    ''' <summary>
+    ''' Each digit joins the number shown on DisplayTuner. Three digits tune at once; fewer tune when
+    ''' RemoteTimer ticks or Enter is pressed.
+    ''' </summary>
+    Public Sub EnterDigit(ByVal _digit As Integer)
+        TunerDigits &= _digit.ToString
+        DisplayTuner.Channel.Text = TunerDigits
+        DisplayTuner.Show()
+        RemoteTimer.Stop()
+        If TunerDigits.Length >= 3 Then
+            TuneDigits()
+        Else
+            RemoteTimer.Start()
+        End If
+    End Sub
+
+    Public Sub TuneDigits()
+        RemoteTimer.Stop()
+        If TunerDigits = "" Then Exit Sub
+        Dim channel As Integer = CInt(TunerDigits)
+        TunerDigits = ""
+        DisplayTuner.Hide()
+        HDTV_Screen.Tune(channel)
+    End Sub
+
+    Private Sub RemoteTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoteTimer.Tick
+        TuneDigits()
+    End Sub
+
+    Private Sub Button0_click(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(0)
+    End Sub
+    Private Sub Button0_dbclick(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(0)
+    End Sub
+
+    Private Sub Button1_click(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(1)
+    End Sub
+    Private Sub Button1_dbclick(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(1)
+    End Sub
+
+    Private Sub Button2_click(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(2)
+    End Sub
+    Private Sub Button2_dbclick(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(2)
+    End Sub
+
+    Private Sub Button3_click(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(3)
+    End Sub
+    Private Sub Button3_dbclick(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(3)
+    End Sub
+
+    Private Sub Button4_click(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(4)
+    End Sub
+    Private Sub Button4_dbclick(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(4)
+    End Sub
+
+    Private Sub Button5_click(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(5)
+    End Sub
+    Private Sub Button5_dbclick(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(5)
+    End Sub
+
+    Private Sub Button6_click(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(6)
+    End Sub
+    Private Sub Button6_dbclick(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(6)
+    End Sub
+
+    Private Sub Button7_click(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(7)
+    End Sub
+    Private Sub Button7_dbclick(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(7)
+    End Sub
+
+    Private Sub Button8_click(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(8)
+    End Sub
+    Private Sub Button8_dbclick(ByVal sender As Object, ByVal e As System.EventArgs)
+        EnterDigit(8)
     End Sub
 
 #End Region

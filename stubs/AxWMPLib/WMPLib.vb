@@ -1,7 +1,8 @@
 ' Stand-in for the WMPLib interop types the Windows Media Player control hands out: its play states, its
 ' controls (play/pause/stop/scan, a clock for the position), the media it has open and its settings.
 ' Nothing is decoded or shown. A media's duration is known only when an http server states it in the
-' X-Content-Duration header (seconds); otherwise it is 0, as for a live stream.
+' X-Content-Duration header (seconds); otherwise it is 0, as for a live stream. Other X-Name headers of
+' the stream are its attributes (getItemInfo("Name")).
 Namespace WMPLib
 
     Public Enum WMPPlayState
@@ -101,6 +102,7 @@ Namespace WMPLib
         Public ReadOnly Property sourceURL As String
         Public ReadOnly Property name As String
         Public ReadOnly Property duration As Double
+        Private ReadOnly _attributes As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
         Friend Sub New(ByVal url As String)
             sourceURL = url
@@ -116,6 +118,9 @@ Namespace WMPLib
                     Using resp = req.GetResponse()
                         Dim d As Double
                         If Double.TryParse(resp.Headers("X-Content-Duration"), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, d) Then duration = d
+                        For Each key As String In resp.Headers.AllKeys
+                            If key.StartsWith("X-", StringComparison.OrdinalIgnoreCase) Then _attributes(key.Substring(2)) = resp.Headers(key)
+                        Next
                     End Using
                 Catch ex As Exception
                     ' Unreachable or unknown: the duration stays 0.
@@ -134,7 +139,7 @@ Namespace WMPLib
                 Case "title", "name" : Return name
                 Case "duration" : Return duration.ToString(Globalization.CultureInfo.InvariantCulture)
                 Case "sourceurl" : Return sourceURL
-                Case Else : Return ""
+                Case Else : Return If(_attributes.ContainsKey(bstrItemName), _attributes(bstrItemName), "")
             End Select
         End Function
 

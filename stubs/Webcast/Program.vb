@@ -98,6 +98,8 @@
             ElseIf p.StartsWith("/media/") OrElse p.StartsWith("/tsbroadcast/") OrElse p.StartsWith("/ads/") OrElse p.StartsWith("/downloads/") Then
                 Dim seconds As Integer = MediaDuration(p, host)
                 If seconds > 0 Then ctx.Response.AddHeader("X-Content-Duration", seconds.ToString())
+                Dim song As Integer = SongPlaying(p, host)
+                If song > 0 Then ctx.Response.AddHeader("X-MusicWorkID", song.ToString())
                 Send(ctx, 200, If(p.StartsWith("/ads/"), "text/html", "video/mp2t"), New Byte() {})
             Else
                 Send(ctx, 404, "text/plain", Encoding.UTF8.GetBytes("not found"))
@@ -241,6 +243,17 @@
             one.Rows(0)("ip") = ip
             one.Rows(0)("lastused") = DateTime.Now.ToString("s")
             Return one
+        End Function
+
+        ' The song a live music channel plays now: the song list in turn, four minutes each; 0 for others.
+        Private Function SongPlaying(ByVal p As String, ByVal host As String) As Integer
+            Dim id As Integer
+            If Not p.StartsWith("/media/live/") OrElse Not Integer.TryParse(Path.GetFileNameWithoutExtension(p), id) Then Return 0
+            Dim channel() As DataRow = Load("channels", host).Select("channel = " & id & " AND type = 'Music'")
+            If channel.Length = 0 Then Return 0
+            Dim songs As DataTable = Load("songinfo", host)
+            If songs.Rows.Count = 0 Then Return 0
+            Return CInt(songs.Rows(CInt(DateTime.Now.TimeOfDay.TotalMinutes) \ 4 Mod songs.Rows.Count)("MusicWorkID"))
         End Function
 
         ' Seconds of a media stand-in: a recording, an on-demand title or a guide show; 0 for live channels.

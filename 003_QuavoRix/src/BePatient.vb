@@ -9,4 +9,10 @@ Partial Public Class BePatient
     Private Sub BePatient_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
 
     End Sub
+    ''' <summary>
+    ''' Each showing sits in the middle of the picture.
+    ''' </summary>
+    Private Sub BePatient_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If Me.Visible Then HDTV_Screen.Place(Me, ContentAlignment.MiddleCenter)
+    End Sub
 End Class

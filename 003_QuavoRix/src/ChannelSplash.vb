@@ -20,4 +20,37 @@ Partial Public Class ChannelSplash
             MyChannel = value
         End Set
     End Property
+    ''' <summary>
+    ''' Shows the channel's logo and label (the lineup's "logo" and "label") over the picture.
+    ''' </summary>
+    Private Sub ChannelSplash_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If Not Me.Visible Then Exit Sub
+        NPR.Visible = True
+        Me.Text = HDTV_Screen.Lineup.ChannelLabel(MyChannel)
+        Label1.Text = Me.Text & vbCrLf & HDTV_Screen.Lineup.ChannelDescription(MyChannel)
+        Try
+            Using wc As New System.Net.WebClient
+                PictureBox1.BackgroundImage = Image.FromStream(New IO.MemoryStream(wc.DownloadData(HDTV_Screen.Lineup.ChannelLogo(MyChannel))))
+            End Using
+        Catch ex As Exception
+            Dim el As New ErrorLogger
+            el.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName & " " & Application.ProductVersion)
+        End Try
+    End Sub
+
+    Private Sub ChannelSplash_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
+
+    Private Sub NPR_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
+
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
+
+    Private Sub Label1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
 End Class

@@ -12,7 +12,7 @@ Public Class DisplayVolume
     ''' </summary>
     Public Sub ShowMeter(ByVal _meter As String)
         VolumeMeter.Text = _meter
-        Me.Show()
+        HDTV_Screen.Place(Me, ContentAlignment.BottomLeft)
         HideTimer.Stop()
         HideTimer.Start()
     End Sub

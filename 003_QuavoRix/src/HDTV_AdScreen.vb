@@ -11,6 +11,10 @@ Public Class HDTV_AdScreen
         AddHandler Panel1.MouseDown, AddressOf Panel1_MouseDown
         AddHandler HDTV_Frame.MouseDown, AddressOf HDTV_Frame_MouseDown
         AddHandler HDTV_WMP.MouseDownEvent, AddressOf HDTV_WMP_MouseDownEvent
+        AddHandler Me.KeyDown, AddressOf HDTV_AdScreen_KeyDown
+        AddHandler Me.MouseDown, AddressOf HDTV_AdScreen_MouseDown
+        ' The player keeps the focus; the form sees the keys first.
+        Me.KeyPreview = True
     End Sub
 
 #Region "EventHandlers"
@@ -53,6 +57,35 @@ Public Class HDTV_AdScreen
             HDTV_WMP.Size = HDTV_Frame.Size
         End If
     End Sub
+#Region "Mouse and keys"
+
+    ''' <summary>
+    ''' A press anywhere gives the player the focus, as on the main screen.
+    ''' </summary>
+    Private Sub HDTV_AdScreen_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        HDTV_WMP.Focus()
+    End Sub
+
+    Private Sub Panel1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        HDTV_WMP.Focus()
+    End Sub
+
+    Private Sub HDTV_Frame_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        HDTV_WMP.Focus()
+    End Sub
+
+    Private Sub HDTV_WMP_MouseDownEvent(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_MouseDownEvent)
+        HDTV_WMP.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Keys work as the remote's shortcuts; changing the channel or Escape leaves the ad screen.
+    ''' </summary>
+    Private Sub HDTV_AdScreen_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        RemoteControl.RemoteControl_KeyDown(sender, e)
+    End Sub
+
+#End Region
 #End Region
 
 End Class

@@ -50,4 +50,62 @@ Partial Public Class HDTV_Guide_Short
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Fills the banner for the tuned channel: the show on now from the guide (title, episode, times
+    ''' and description), or the lineup's label and description when the guide has none.
+    ''' </summary>
+    Public Sub GetMediaInfo()
+        Dim ch As Integer = My.Settings.LastChannel
+        _channel.Text = ch & "  " & HDTV_Screen.Lineup.ChannelLabel(ch)
+        Dim show As DataRow = HDTV_Screen.CurrentShow(ch)
+        If show Is Nothing Then
+            _title.Text = HDTV_Screen.Lineup.ChannelLabel(ch)
+            _Description.Text = HDTV_Screen.Lineup.ChannelDescription(ch)
+        Else
+            Dim start As Date = CDate(show("starttimestring"))
+            _title.Text = show("title").ToString
+            If show("episodetitle").ToString <> "" Then _title.Text &= " - " & show("episodetitle").ToString
+            _Description.Text = start.ToShortTimeString & " - " & start.AddMinutes(CInt(show("runtime"))).ToShortTimeString & "   " & show("rating").ToString & vbCrLf & show("field1").ToString
+        End If
+        SizeText()
+    End Sub
+
+    ''' <summary>
+    ''' Shrinks the description's font, down to 6 points, until its text fits the label.
+    ''' </summary>
+    Public Sub SizeText()
+        Try
+            Dim size As Single = 10
+            Using g As Graphics = _Description.CreateGraphics
+                Do While size > 6
+                    Using f As New Font(_Description.Font.FontFamily, size, _Description.Font.Style)
+                        If g.MeasureString(_Description.Text, f, _Description.ClientSize.Width - _Description.Padding.Horizontal).Height <= _Description.ClientSize.Height - _Description.Padding.Vertical Then Exit Do
+                    End Using
+                    size -= 1
+                Loop
+            End Using
+            _Description.Font = New Font(_Description.Font.FontFamily, size, _Description.Font.Style)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub HDTV_Guide_Short_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Hide()
+    End Sub
+
+    Private Sub TitlePanel_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Hide()
+    End Sub
+
+    Private Sub _title_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Hide()
+    End Sub
+
+    Private Sub _channel_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Hide()
+    End Sub
+
+    Private Sub _Description_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Hide()
+    End Sub
 End Class

@@ -65,16 +65,141 @@ Public Class HDTV_Screen
     ''' <summary>
     ''' Plays a channel's tuneString from the lineup (the first channel's when the channel has none)
     ''' and keeps it as My.Settings.LastChannel. The licence check stays in force: nothing is tuned
-    ''' while DeviceOk is False.
+    ''' while DeviceOk is False. The channel's screens come up first; a channel they keep from
+    ''' playing (locked, pay-per-view) stays silent.
     ''' </summary>
     Public Function Tune(ByVal _channel As Integer) As Boolean
         If Not My.Settings.DeviceOk Then Return False
         If Not Lineup.ChannelCheck(_channel) Then _channel = Lineup.FirstChannel
         If Not Lineup.ChannelCheck(_channel) Then Return False
         My.Settings.LastChannel = _channel
+        If Not ChannelScreens(_channel) Then
+            TV.Ctlcontrols.stop()
+            Return True
+        End If
         TV.URL = Lineup.GetLineup.Tables(0).Rows.Find(_channel).Item("tuneString")
         Return True
     End Function
+
+    ''' <summary>
+    ''' The screens a channel may bring, each hidden again when another channel is tuned; the
+    ''' powered-off screen too, so tuning a channel turns the TV on.
+    ''' </summary>
+    Private Function ChannelScreenForms() As Form()
+        Return {ChannelSplash, CourtesyChannel, WSBar_top, WSBar_Bottom, DisableCtls, PPVUNAX, WCMChoice, HDTV_AdScreen, ParentalChannelLockOff, TVPoweredOff}
+    End Function
+
+    ''' <summary>
+    ''' Shows the channel's number and banner and the screens its lineup entry asks for: the lock
+    ''' screen for a locked channel, the not-authorized notice for pay-per-view, the song screen for
+    ''' music, the preview reel and courtesy badge, the splash, widescreen bars (a fraction of the
+    ''' picture's height) and the cover over the player's controls. Returns False when the channel
+    ''' may not play.
+    ''' </summary>
+    Public Function ChannelScreens(ByVal _channel As Integer) As Boolean
+        For Each f As Form In ChannelScreenForms()
+            f.Hide()
+        Next
+        HDTV_AdScreen.HDTV_WMP.Ctlcontrols.stop()
+        DisplayChannel.Hide()
+        HDTV_Guide_Short.Hide()
+        DisplayChannel.Show()
+        Place(HDTV_Guide_Short, ContentAlignment.BottomCenter)
+        If Lineup.ChannelLock(_channel) = "1" Then
+            Place(ParentalChannelLockOff, ContentAlignment.MiddleCenter)
+            Return False
+        End If
+        Select Case Lineup.Type(_channel)
+            Case "PPV"
+                Place(PPVUNAX)
+                Return False
+            Case "Courtesy"
+                Dim show As DataRow = CurrentShow(_channel)
+                HDTV_AdScreen._end = If(show Is Nothing, Date.MaxValue, CDate(show("starttimestring")).AddMinutes(CInt(show("runtime"))))
+                Place(HDTV_AdScreen)
+                HDTV_AdScreen.HDTV_WMP.URL = Lineup.GetLineup.Tables(0).Rows.Find(_channel).Item("tuneString")
+                CourtesyChannel.Show()
+                Return False
+        End Select
+        If Lineup.SplashOn(_channel) Then
+            ChannelSplash._Channel = _channel
+            Place(ChannelSplash)
+        End If
+        Dim area As Rectangle = TV.RectangleToScreen(TV.ClientRectangle)
+        If Lineup.WidescreenBarTop(_channel) > 0 Then
+            WSBar_top.Height = CInt(area.Height * Lineup.WidescreenBarTop(_channel))
+            Place(WSBar_top, ContentAlignment.TopCenter)
+        End If
+        If Lineup.WidescreenBarBottom(_channel) > 0 Then
+            WSBar_Bottom.Height = CInt(area.Height * Lineup.WidescreenBarBottom(_channel))
+            Place(WSBar_Bottom, ContentAlignment.BottomCenter)
+        End If
+        If Lineup.DisableCtls(_channel) Then Place(DisableCtls, ContentAlignment.BottomCenter)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Shows a screen over the picture: covering it, along its top or bottom edge (full width), in a
+    ''' corner, or in the middle.
+    ''' </summary>
+    Public Sub Place(ByVal _form As Form, Optional ByVal _where As ContentAlignment = 0)
+        Dim area As Rectangle = TV.RectangleToScreen(TV.ClientRectangle)
+        _form.StartPosition = FormStartPosition.Manual
+        Select Case _where
+            Case 0
+                _form.Bounds = area
+            Case ContentAlignment.TopCenter
+                _form.Bounds = New Rectangle(area.Left, area.Top, area.Width, _form.Height)
+            Case ContentAlignment.BottomCenter
+                _form.Bounds = New Rectangle(area.Left, area.Bottom - _form.Height, area.Width, _form.Height)
+            Case ContentAlignment.TopLeft
+                _form.Location = New Point(area.Left + 20, area.Top + 20)
+            Case ContentAlignment.TopRight
+                _form.Location = New Point(area.Right - _form.Width - 20, area.Top + 20)
+            Case ContentAlignment.BottomLeft
+                _form.Location = New Point(area.Left + 20, area.Bottom - _form.Height - 20)
+            Case ContentAlignment.BottomRight
+                _form.Location = New Point(area.Right - _form.Width - 20, area.Bottom - _form.Height - 20)
+            Case Else
+                _form.Location = New Point(area.Left + (area.Width - _form.Width) \ 2, area.Top + (area.Height - _form.Height) \ 2)
+        End Select
+        If Not _form.Visible Then _form.Show()
+    End Sub
+
+    ''' <summary>
+    ''' The guide's show on a channel now (start at or before now, ending after it), or Nothing.
+    ''' </summary>
+    Public Function CurrentShow(ByVal _channel As Integer) As DataRow
+        Try
+            Dim shows As DataTable = New ProgrammingGuide().ByChannel(_channel.ToString)
+            If shows Is Nothing Then Return Nothing
+            For Each show As DataRow In shows.Rows
+                Dim start As Date = CDate(show("starttimestring"))
+                If start <= Now AndAlso start.AddMinutes(CInt(show("runtime"))) > Now Then Return show
+            Next
+        Catch ex As Exception
+        End Try
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Power off closes every screen and overlay and stops the player behind the powered-off screen;
+    ''' power on tunes the last channel again.
+    ''' </summary>
+    Public Sub Power()
+        If TVPoweredOff.Visible Then
+            TVPoweredOff.Hide()
+            Tune(My.Settings.LastChannel)
+        Else
+            For Each f As Form In ChannelScreenForms()
+                f.Hide()
+            Next
+            CloseScreens()
+            TV.Ctlcontrols.stop()
+            HDTV_AdScreen.HDTV_WMP.Ctlcontrols.stop()
+            Place(TVPoweredOff)
+        End If
+    End Sub
 
     ''' <summary>
     ''' Up and Page Up tune the next channel, Down and Page Down the one before; Escape leaves full
@@ -121,13 +246,21 @@ Public Class HDTV_Screen
     End Sub
 
     ''' <summary>
-    ''' The wait cursor shows while the player buffers.
+    ''' The wait cursor and the loading screen show while the player buffers; a channel the lineup
+    ''' marks slow shows the be-patient notice instead.
     ''' </summary>
     Private Sub TV_Buffering(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_BufferingEvent)
         If e.newStart Then
             Me.Cursor = Cursors.WaitCursor
+            If Lineup.Slow(My.Settings.LastChannel) Then
+                BePatient.Show()
+            Else
+                Place(LoadingScreen)
+            End If
         Else
             Me.Cursor = Cursors.Default
+            LoadingScreen.Hide()
+            BePatient.Hide()
         End If
     End Sub
 
@@ -139,10 +272,15 @@ Public Class HDTV_Screen
     End Sub
 
     ''' <summary>
-    ''' The window's title names the channel now playing.
+    ''' The window's title names the channel now playing. On a music channel the stream names the
+    ''' song (MusicWorkID), and the song screen shows it.
     ''' </summary>
     Private Sub TV_MediaChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_MediaChangeEvent)
         Me.Text = Lineup.ChannelLabel(My.Settings.LastChannel)
+        If Lineup.Type(My.Settings.LastChannel) = "Music" Then
+            MusicWorkID = Val(TV.currentMedia.getItemInfo("MusicWorkID"))
+            If WCMChoice.Visible Then WCMChoice.GetMusicInfo(MusicWorkID) Else Place(WCMChoice)
+        End If
     End Sub
 
     Private Sub TV_KeyDownEvent(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_KeyDownEvent) Handles TV.KeyDownEvent
@@ -155,12 +293,14 @@ Public Class HDTV_Screen
     End Sub
 
     ''' <summary>
-    ''' Hides the screens shown over live TV: guide, guide info, DVR and the info overlays.
+    ''' Hides the screens shown over live TV: guide, guide info, DVR, ad screen and the overlays.
     ''' </summary>
     Public Sub CloseScreens()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-            If TypeOf f Is HDTV_Guide OrElse TypeOf f Is HDTV_GuideInfo OrElse TypeOf f Is HDTV_DVR OrElse
-               TypeOf f Is HDTV_Guide_Short OrElse TypeOf f Is DisplayTime Then f.Hide()
+            If TypeOf f Is HDTV_Guide OrElse TypeOf f Is HDTV_GuideInfo OrElse TypeOf f Is HDTV_DVR OrElse TypeOf f Is HDTV_AdScreen OrElse
+               TypeOf f Is HDTV_Guide_Short OrElse TypeOf f Is DisplayTime OrElse TypeOf f Is DisplayChannel OrElse TypeOf f Is DisplayTuner OrElse
+               TypeOf f Is DisplayVolume OrElse TypeOf f Is TVRatings OrElse TypeOf f Is OnDemandProgressBar OrElse
+               TypeOf f Is OnDemandProgressBarTime OrElse TypeOf f Is OnDemandProgressBarTitle Then f.Hide()
         Next
     End Sub
 
@@ -173,17 +313,24 @@ Public Class HDTV_Screen
             Me.WindowState = FormWindowState.Normal
         Else
             Me.WindowState = FormWindowState.Maximized
+            Place(ExitFullScreen, ContentAlignment.MiddleCenter)
+            ExitFullScreen.FullScreenTimer.Start()
         End If
     End Sub
 
     ''' <summary>
-    ''' Shows the tuned channel's rating badge at the screen's top left for RatingsTimer's 8 s.
+    ''' Shows the tuned channel's rating badge at the picture's top left for RatingsTimer's 8 s; a
+    ''' channel rated "auto" takes the rating of the show on now.
     ''' </summary>
     Public Sub ShowRating()
         TVRatings.Text = Lineup.Rating(My.Settings.LastChannel)
+        If TVRatings.Text = "auto" Then
+            Dim show As DataRow = CurrentShow(My.Settings.LastChannel)
+            TVRatings.Text = If(show Is Nothing, "", show("rating").ToString)
+        End If
         TVRatings.BackgroundImage = My.Resources.rating
-        TVRatings.Location = Me.PointToScreen(New Point(20, 20))
-        TVRatings.Show()
+        Place(TVRatings, ContentAlignment.TopLeft)
+        TVRatings.Invalidate()
         TVRatings.RatingsTimer.Start()
     End Sub
 End Class

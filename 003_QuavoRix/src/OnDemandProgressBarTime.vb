@@ -113,4 +113,34 @@ Public Class OnDemandProgressBarTime
             ez.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName + " V" + Application.ProductVersion)
         End Try
     End Sub
+    ''' <summary>
+    ''' Shows the player's position and length, and moves the progress bar with it.
+    ''' </summary>
+    Public Sub SetPosition()
+        Dim tv As AxWMPLib.AxWindowsMediaPlayer = HDTV_Screen.TV
+        _mytime.Text = tv.Ctlcontrols.currentPositionString
+        If tv.currentMedia IsNot Nothing AndAlso tv.currentMedia.duration > 0 Then _mytime.Text &= " / " & tv.currentMedia.durationString
+        If OnDemandProgressBar.Visible Then OnDemandProgressBar.SetProgress()
+    End Sub
+
+    ''' <summary>
+    ''' Fits the form to the time and the one state button showing, and keeps it at the picture's
+    ''' bottom right.
+    ''' </summary>
+    Public Sub SizeMe()
+        Dim button As Button = If(_rew.Visible, _rew, _ff)
+        Me.ClientSize = New Size(Me.Padding.Horizontal + button.Width + TextRenderer.MeasureText(_mytime.Text, _mytime.Font).Width + 20, Me.ClientSize.Height)
+        HDTV_Screen.Place(Me, ContentAlignment.BottomRight)
+    End Sub
+
+    ''' <summary>
+    ''' Four seconds after the last play, rewind or fast-forward the time, bar and title hide.
+    ''' </summary>
+    Private Sub HideTimer_Tick(ByVal sender As Object, ByVal e As EventArgs)
+        HideTimer.Stop()
+        HideTimer.Enabled = False
+        Me.Hide()
+        OnDemandProgressBar.Hide()
+        OnDemandProgressBarTitle.Hide()
+    End Sub
 End Class

@@ -18,4 +18,15 @@ Public Class PPVUNAX
             Me.Timer1.Start()
         End If
     End Sub
+    ''' <summary>
+    ''' The notice stays 10 s (Timer1), or until clicked.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs)
+        Timer1.Stop()
+        Me.Hide()
+    End Sub
+
+    Private Sub PPVUNAX_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
 End Class

@@ -102,19 +102,8 @@ Public Class RemoteControl
     Private Sub GuideDown() Handles btn_guide_down.DoubleClick, btn_guide_down.Click
     End Sub
 
-    ''' <summary>
-    ''' Power off stops the player behind the powered-off screen; power on tunes the last channel
-    ''' again.
-    ''' </summary>
     Private Sub btn_power_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If TVPoweredOff.Visible Then
-            TVPoweredOff.Hide()
-            HDTV_Screen.Tune(My.Settings.LastChannel)
-        Else
-            HDTV_Screen.TV.Ctlcontrols.stop()
-            TVPoweredOff.Bounds = HDTV_Screen.Bounds
-            TVPoweredOff.Show()
-        End If
+        HDTV_Screen.Power()
     End Sub
 
     Private Sub btn_ondemand_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -123,23 +112,40 @@ Public Class RemoteControl
 
     Private Sub btn_play_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         HDTV_Screen.TV.Ctlcontrols.play()
+        ShowTransport().Play()
     End Sub
 
     Private Sub btn_pause_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         HDTV_Screen.TV.Ctlcontrols.pause()
+        ShowTransport().Pause()
     End Sub
 
     Private Sub btn_stop_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         HDTV_Screen.TV.Ctlcontrols.stop()
+        OnDemandProgressBarTime.Hide()
+        OnDemandProgressBar.Hide()
+        OnDemandProgressBarTitle.Hide()
     End Sub
 
     Private Sub btn_rewind_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         HDTV_Screen.TV.Ctlcontrols.fastReverse()
+        ShowTransport().Rewind()
     End Sub
 
     Private Sub btn_fastforward_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         HDTV_Screen.TV.Ctlcontrols.fastForward()
+        ShowTransport().FastForward()
     End Sub
+
+    ''' <summary>
+    ''' The title, progress bar and time show over the picture while play is driven.
+    ''' </summary>
+    Private Function ShowTransport() As OnDemandProgressBarTime
+        OnDemandProgressBarTitle.Show()
+        OnDemandProgressBar.Show()
+        OnDemandProgressBarTime.Show()
+        Return OnDemandProgressBarTime
+    End Function
 
     Private Sub btn_rec_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         HDTV_Screen.Record()
@@ -177,8 +183,8 @@ Public Class RemoteControl
     ''' Info shows what is on the tuned channel, and the time.
     ''' </summary>
     Private Sub btn_info_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        HDTV_Guide_Short.Show()
-        DisplayTime.Show()
+        HDTV_Screen.Place(HDTV_Guide_Short, ContentAlignment.BottomCenter)
+        HDTV_Screen.Place(DisplayTime, ContentAlignment.MiddleCenter)
     End Sub
 
     Private Sub RatingsButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -226,7 +232,7 @@ Public Class RemoteControl
             Case Keys.I
                 btn_info_Click(sender, e)
             Case Keys.T
-                DisplayTime.Show()
+                HDTV_Screen.Place(DisplayTime, ContentAlignment.MiddleCenter)
             Case Keys.G
                 GuideButton_Click(sender, e)
             Case Keys.R
@@ -333,7 +339,7 @@ Public Class RemoteControl
     Public Sub EnterDigit(ByVal _digit As Integer)
         TunerDigits &= _digit.ToString
         DisplayTuner.Channel.Text = TunerDigits
-        DisplayTuner.Show()
+        HDTV_Screen.Place(DisplayTuner, ContentAlignment.TopRight)
         RemoteTimer.Stop()
         If TunerDigits.Length >= 3 Then
             TuneDigits()

@@ -10,4 +10,11 @@ Public Class ScreenTip
         AddHandler Me.MouseDown, AddressOf ScreenTip_MouseDown
     End Sub
 
+    Private Sub ScreenTip_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If Me.Visible Then HDTV_Screen.Place(Me, ContentAlignment.MiddleCenter)
+    End Sub
+
+    Private Sub ScreenTip_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
 End Class

@@ -20,4 +20,14 @@ Public Class TVRatings
             el.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " " & Application.ProductVersion)
         End Try
     End Sub
+    Private Sub TVRatings_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' The rating (the form's Text) is written across the badge.
+    ''' </summary>
+    Private Sub TVRatings_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Me.Paint
+        TextRenderer.DrawText(e.Graphics, Me.Text, New Font(FontFamily.GenericSansSerif, 16, FontStyle.Bold), Me.ClientRectangle, Color.Black, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+    End Sub
 End Class

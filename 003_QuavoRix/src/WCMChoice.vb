@@ -8,7 +8,7 @@ Public Class WCMChoice
         Dim dsMusic As New DataSet
         Try
             Dim songinfoxml As String
-            songinfoxml = My.Settings.SongInfo.Replace("[ServiceHost]", My.Settings.ServiceHost) & "/xmlservice?MusicWorkID=" & MusicWorkID
+            songinfoxml = My.Settings.SongInfo.Replace(My.Resources.replace, My.Settings.ServiceHost) & "/xmlservice?MusicWorkID=" & MusicWorkID
             Dim readerSettings As New XmlReaderSettings
             ' A response that contains a DTD fails to parse and ends in ClearForm.
             readerSettings.DtdProcessing = DtdProcessing.Prohibit
@@ -149,4 +149,52 @@ Public Class WCMChoice
     End Sub
 
 
+    ''' <summary>
+    ''' Empties the song, album and facts, and stops the facts rotating.
+    ''' </summary>
+    Public Sub ClearForm()
+        FactTimer.Stop()
+        _facts.Clear()
+        _factitem = 0
+        AlbumArt.BackgroundImage = Nothing
+        AlbumInfo.Text = ""
+        SongInfo.Text = ""
+        artist_facts.Text = ""
+        ParentalAdvisory.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Each showing loads the song now playing (HDTV_Screen.MusicWorkID); hiding stops the facts.
+    ''' </summary>
+    Private Sub WCMChoice_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If Me.Visible Then
+            GetMusicInfo(HDTV_Screen.MusicWorkID)
+        Else
+            FactTimer.Stop()
+        End If
+    End Sub
+
+    Private Sub WCMChoice_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
+
+    Private Sub TableLayoutPanel1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
+
+    Private Sub AlbumArt_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
+
+    Private Sub SongInfo_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
+
+    Private Sub AlbumInfo_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
+
+    Private Sub artist_facts_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Me.Hide()
+    End Sub
 End Class

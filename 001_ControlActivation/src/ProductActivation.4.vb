@@ -590,7 +590,7 @@ Partial Public Class ProductActivation
         CloseDown()
     End Sub
 
-    Private Sub picVendorLogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picVendorLogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picVendorLogo.Click
         ' Launch the vendor website URL
         Try
             Process.Start(My.Settings.Application_Website_URL)

@@ -1757,8 +1757,6 @@ Partial Class ProductActivation
         '
         'picVendorLogo
         '
-        Me.picVendorLogo.DataBindings.Add(New System.Windows.Forms.Binding("ImageLocation", Global.ControlActivation.My.MySettings.Default, "Application_Icon", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.picVendorLogo.ImageLocation = Global.ControlActivation.My.MySettings.Default.Application_Icon
         Me.picVendorLogo.Location = New System.Drawing.Point(7, 20)
         Me.picVendorLogo.Name = "picVendorLogo"
         Me.picVendorLogo.Size = New System.Drawing.Size(125, 125)

@@ -132,7 +132,14 @@ Partial Public Class ProductActivation
          Dim Certificate As String = ""
          ' The certificate is shown only when nExportLicense returns 0. Declining the
          ' confirmation does nothing.
-         If oProductActivation.nExportLicense(StrippedLicenseNumber, Certificate) = 0 Then
+         Dim nResult As Integer
+         Try
+            nResult = oProductActivation.nExportLicense(StrippedLicenseNumber, Certificate)
+         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Settings.CA_Information)
+            Exit Sub
+         End Try
+         If nResult = 0 Then
             MessageBox.Show(My.Settings.Text_PanelMain_DeActivateApplication_Successful, My.Settings.CA_Information)
             Me.txtExportCertificate.Text = Certificate
             ' After a successful export, the button is disabled and Back is hidden, so the
@@ -206,7 +213,11 @@ Partial Public Class ProductActivation
    Private Sub buyOpenInBrowser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buyOpenInBrowser.Click
       ' The store opens in the default browser, and the dialog then leaves the embedded store
       ' view.
-      System.Diagnostics.Process.Start(_FSstoreParameters.ToURL.ToString())
+      Try
+         System.Diagnostics.Process.Start(_FSstoreParameters.ToURL.ToString())
+      Catch
+         MessageBox.Show(My.Settings.Text_Internet_Connection_Not_Present, My.Settings.CA_Information)
+      End Try
 
       ' Size this form back to original, center it and restore the previous screen.
       Me.Size = New Size(Me.grpLeft.Size.Width + Me.grpBottom.Size.Width + 22, Me.grpLeft.Size.Height + (2 * 18))

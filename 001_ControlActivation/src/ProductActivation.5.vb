@@ -229,7 +229,9 @@ Partial Public Class ProductActivation
         Me.Timer1.Enabled = True
 
         'Clear previous errors before processing can start
-        For Each oControl In Me.tblPanel1.Controls
+        ' Over a copy of the list: Mono's ErrorProvider adds its icon to the field's parent, which
+        ' would otherwise give this loop a new control to mark for every one it marks.
+        For Each oControl In Me.tblPanel1.Controls.Cast(Of Control).ToArray()
             ' Clear every old error marker first, so that only problems from this attempt are
             ' shown.
             Me.ErrorProvider1.SetError(oControl, "")

@@ -44,6 +44,8 @@ case "$NAME" in
     mono stubs/LicenceServer/bin/Debug/net48/LicenceServer.exe 18081 >/dev/null 2>&1 &
     PIDS+=($!)
     for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/18081) 2>/dev/null && break; sleep 0.2; done
+    # Runs in its own folder, as installed: the help file CA_Help_Filename names is opened from there.
+    EXE=$ROOT/$EXE; cd "$(dirname "$EXE")"
     ;;
   quavorix)
     # Webcast stand-in on 127.0.0.1:18080, the service host QuavoRix reads its XML from.

@@ -262,7 +262,7 @@ Namespace My
             End Get
         End Property
 
-        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("ControlActivation.chm")> _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("ControlActivation.html")> _
         Public ReadOnly Property CA_Help_Filename() As String
             Get
                 Return CType(Me("CA_Help_Filename"), String)

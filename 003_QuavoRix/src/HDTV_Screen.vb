@@ -72,10 +72,6 @@ Public Class HDTV_Screen
         If Not My.Settings.DeviceOk Then Return False
         If Not Lineup.ChannelCheck(_channel) Then _channel = Lineup.FirstChannel
         If Not Lineup.ChannelCheck(_channel) Then Return False
-        If (New ParentalLockService).IsLocked(_channel) Then
-            ParentalChannelLockOff.AskCode(_channel)
-            Return False
-        End If
         My.Settings.LastChannel = _channel
         If Not ChannelScreens(_channel) Then
             TV.Ctlcontrols.stop()
@@ -109,7 +105,7 @@ Public Class HDTV_Screen
         HDTV_Guide_Short.Hide()
         DisplayChannel.Show()
         Place(HDTV_Guide_Short, ContentAlignment.BottomCenter)
-        If Lineup.ChannelLock(_channel) = "1" Then
+        If ParentalChannelLockOff.Locked(_channel) Then
             Place(ParentalChannelLockOff, ContentAlignment.MiddleCenter)
             Return False
         End If
@@ -207,7 +203,7 @@ Public Class HDTV_Screen
 
     ''' <summary>
     ''' Up and Page Up tune the next channel, Down and Page Down the one before; Escape leaves full
-    ''' screen; every other key is the remote's shortcut.
+    ''' screen; F12 opens service mode; every other key is the remote's shortcut.
     ''' </summary>
     Private Sub HDTV_Screen_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Select Case e.KeyCode
@@ -217,6 +213,8 @@ Public Class HDTV_Screen
                 Tune(Lineup.ChannelDown(My.Settings.LastChannel))
             Case Keys.Escape
                 Me.WindowState = FormWindowState.Normal
+            Case Keys.F12
+                EnterServiceMode.Show()
             Case Else
                 RemoteControl.RemoteControl_KeyDown(sender, e)
         End Select

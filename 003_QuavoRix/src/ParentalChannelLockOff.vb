@@ -1,36 +1,45 @@
 Public Class ParentalChannelLockOff
     ''' <summary>
-    ''' The locked channel waiting for the code, and the digits entered so far (LockCode shows a *
-    ''' for each).
+    ''' The locked channel waiting for the code, the channel its right code let through (until another
+    ''' channel is tuned), and the digits entered so far (LockCode shows a * for each).
     ''' </summary>
     Public Channel As Integer
+    Public Unlocked As Integer
     Private Code As String = ""
 
     ''' <summary>
-    ''' Asks for the code before a locked channel is tuned.
+    ''' True when the channel is locked, in the lineup (ChannelLock) or by the parental lock, and its
+    ''' code has not been entered since it was tuned; this screen then asks for the code.
     ''' </summary>
-    Public Sub AskCode(ByVal _channel As Integer)
+    Public Function Locked(ByVal _channel As Integer) As Boolean
+        If _channel = Unlocked Then Return False
+        Unlocked = 0
         Channel = _channel
         Code = ""
         LockCode.Text = ""
-        Me.Show()
-        Me.Activate()
-    End Sub
+        Return HDTV_Screen.Lineup.ChannelLock(_channel) = "1" OrElse (New ParentalLockService).IsLocked(_channel)
+    End Function
 
+    ''' <summary>
+    ''' The code is checked as soon as it has as many digits as ParentalLockCode (or on Enter).
+    ''' </summary>
     Public Sub EnterDigit(ByVal _digit As Integer)
         Code &= _digit.ToString
         LockCode.Text = New String("*"c, Code.Length)
+        If Code.Length >= Len(My.Settings.ParentalLockCode) Then CheckCode()
     End Sub
 
     ''' <summary>
-    ''' The right code (My.Settings.ParentalLockCode) removes the channel's lock at the service host
-    ''' and tunes it; a wrong one shows the invalid-code message until InvalidTimer ticks.
+    ''' The right code (My.Settings.ParentalLockCode) removes the channel's parental lock at the
+    ''' service host and tunes it; a wrong one shows the invalid-code message until InvalidTimer ticks.
     ''' </summary>
     Public Sub CheckCode()
         If Code = My.Settings.ParentalLockCode Then
             Dim PLock As New ParentalLockService
-            PLock.Unlock(PLock.PLockID(Channel))
-            Me.Close()
+            Dim id As Integer = PLock.PLockID(Channel)
+            If id <> 0 Then PLock.Unlock(id)
+            Unlocked = Channel
+            Me.Hide()
             HDTV_Screen.Tune(Channel)
         Else
             Code = ""
@@ -49,7 +58,7 @@ Public Class ParentalChannelLockOff
             Case Keys.Enter
                 CheckCode()
             Case Keys.Escape
-                Me.Close()
+                Me.Hide()
         End Select
     End Sub
 

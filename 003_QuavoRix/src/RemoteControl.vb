@@ -333,10 +333,14 @@ Public Class RemoteControl
     End Sub
 
     ''' <summary>
-    ''' Each digit joins the number shown on DisplayTuner. Three digits tune at once; fewer tune when
-    ''' RemoteTimer ticks or Enter is pressed.
+    ''' Each digit joins the number shown on DisplayTuner (or the code, while the lock screen asks for
+    ''' it). Three digits tune at once; fewer tune when RemoteTimer ticks or Enter is pressed.
     ''' </summary>
     Public Sub EnterDigit(ByVal _digit As Integer)
+        If ParentalChannelLockOff.Visible Then
+            ParentalChannelLockOff.EnterDigit(_digit)
+            Exit Sub
+        End If
         TunerDigits &= _digit.ToString
         DisplayTuner.Channel.Text = TunerDigits
         HDTV_Screen.Place(DisplayTuner, ContentAlignment.TopRight)

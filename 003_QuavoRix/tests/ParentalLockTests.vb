@@ -29,40 +29,43 @@ Public Class ParentalLockTests
         Return form.Controls.Find(name, True)(0)
     End Function
 
-    ' Q9: Yes on the lock screen locks the tuned channel; tuning it again asks for the code, a wrong
-    ' code shows the invalid-code message (its timer running) and tunes nothing, the right one
-    ' removes the lock and tunes the channel.
+    ' Q9: Yes on the lock screen the remote's Lock opens locks the tuned channel; tuning it again
+    ' asks for the code and keeps it silent: a wrong code shows the invalid-code message (its timer
+    ' running), the right one entered on the remote removes the lock and plays the channel.
     <Fact>
     Public Sub LockChannel_TuningAsksCode_WrongThenRightCode()
         Dim settings = WebcastFixture.Settings()
         Dim screen As QuavoRix.HDTV_Screen = DefaultForm(Of QuavoRix.HDTV_Screen)()
+        Dim remote As QuavoRix.RemoteControl = DefaultForm(Of QuavoRix.RemoteControl)()
+        Dim tv As AxWMPLib.AxWindowsMediaPlayer = Find(screen, "TV")
         Dim service As New QuavoRix.ParentalLockService
         settings("DeviceOk") = True
         settings("ParentalLockCode") = "4321"
         Try
             Assert.True(screen.LoadLineup())
-            Assert.True(screen.Tune(2))
-
+            screen.Tune(2)
+            remote.GetType().GetMethod("LockButton_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(remote, {remote, EventArgs.Empty})
             Dim lock As QuavoRix.ParentalChannelLock = DefaultForm(Of QuavoRix.ParentalChannelLock)()
-            lock.Show()
             Press(lock, "ParentalChannelLock_KeyDown", Keys.Right, Keys.Left, Keys.Enter)
             Assert.True(lock.IsDisposed)
             Assert.Equal("True", service.IsLocked(2))
 
-            Assert.True(screen.Tune(4))
-            Assert.False(screen.Tune(2))
+            screen.Tune(4)
+            screen.Tune(2)
             Dim off As QuavoRix.ParentalChannelLockOff = DefaultForm(Of QuavoRix.ParentalChannelLockOff)()
             Assert.True(off.Visible)
+            Assert.EndsWith("/4.ts", tv.URL)
             Press(off, "ParentalChannelLockOff_KeyDown", Keys.D1, Keys.D2, Keys.Enter)
             Assert.True(Find(off, "InvalidCode").Visible)
             Assert.True(CType(off.GetType().GetProperty("InvalidTimer", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(off), Timer).Enabled)
-            Assert.Equal(4, settings("LastChannel"))
 
-            Press(off, "ParentalChannelLockOff_KeyDown", Keys.D4, Keys.D3, Keys.NumPad2, Keys.D1)
-            Assert.Equal("****", Find(off, "LockCode").Text)
-            Press(off, "ParentalChannelLockOff_KeyDown", Keys.Enter)
+            For Each digit As Integer In {4, 3, 2}
+                remote.EnterDigit(digit)
+            Next
+            Assert.Equal("***", Find(off, "LockCode").Text)
+            remote.EnterDigit(1)
             Assert.False(off.Visible)
-            Assert.Equal(2, settings("LastChannel"))
+            Assert.EndsWith("/2.ts", tv.URL)
             Assert.Equal("False", service.IsLocked(2))
         Finally
             If service.PLockID(2) <> 0 Then service.Unlock(service.PLockID(2))
@@ -143,18 +146,34 @@ Public Class ParentalLockTests
         End Try
     End Sub
 
-    ' The lineup's lock column decodes with sDecrKey (channel 103 locked); an unknown channel gives
-    ' "0". SetLock's text decodes back when both keys match; with another key it does not.
+    ' The lineup's lock column decodes with sDecrKey (channel 103 locked; an unknown channel gives
+    ' "0"); a channel locked there asks for the code, the right code plays it until another channel
+    ' is tuned. SetLock's text decodes back only when both keys match.
     <Fact>
-    Public Sub ChannelLock_DecodesLineupLock_WMCLockServiceRoundTrip()
-        Dim screen As New QuavoRix.HDTV_Screen
-        Assert.True(screen.LoadLineup())
-        Assert.Equal("1", screen.Lineup.ChannelLock(103))
-        Assert.Equal("0", screen.Lineup.ChannelLock(101))
-        Assert.Equal("0", screen.Lineup.ChannelLock(999))
-        screen.Dispose()
-
+    Public Sub ChannelLock_LineupLockAsksCodeOnEachTune_WMCLockServiceKeys()
         Dim settings = WebcastFixture.Settings()
+        Dim screen As QuavoRix.HDTV_Screen = DefaultForm(Of QuavoRix.HDTV_Screen)()
+        Dim tv As AxWMPLib.AxWindowsMediaPlayer = Find(screen, "TV")
+        settings("DeviceOk") = True
+        settings("ParentalLockCode") = "77"
+        Try
+            Assert.True(screen.LoadLineup())
+            Assert.Equal({"1", "0", "0"}, {screen.Lineup.ChannelLock(103), screen.Lineup.ChannelLock(101), screen.Lineup.ChannelLock(999)})
+            Dim off As QuavoRix.ParentalChannelLockOff = DefaultForm(Of QuavoRix.ParentalChannelLockOff)()
+            screen.Tune(103)
+            Assert.True(off.Visible)
+            Press(off, "ParentalChannelLockOff_KeyDown", Keys.D7, Keys.D7)
+            Assert.EndsWith("/103.ts", tv.URL)
+            screen.Tune(101)
+            screen.Tune(103)
+            Assert.True(off.Visible)
+            Assert.EndsWith("/101.ts", tv.URL)
+        Finally
+            settings("DeviceOk") = False
+            settings("ParentalLockCode") = ""
+            screen.Dispose()
+        End Try
+
         Dim wmc As New QuavoRix.WMCLockService
         Dim sealed As String = wmc.SetLock("1")
         Assert.NotEqual("1", wmc.DecodeLock(sealed))

@@ -192,7 +192,7 @@ Public Class RemoteControl
     End Sub
 
     Private Sub LockButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        ParentalChannelLock.Show()
+        HDTV_Screen.Place(ParentalChannelLock, ContentAlignment.MiddleCenter)
     End Sub
 
     ''' <summary>

@@ -75,8 +75,9 @@ Public Class ParentalLockTests
         End Try
     End Sub
 
-    ' Q9: the service code unlocks local channels, so channel up/down pass every local channel; any
-    ' other code locks them, and up/down pass over the locals not of MyState (CA: 5, 7 for TX).
+    ' Q9: in service mode (F12 on the main screen) the service code unlocks local channels, so
+    ' channel up/down pass every local channel; any other code locks them, and up/down pass over
+    ' the locals not of MyState (CA: 5, 7 for TX).
     <Fact>
     Public Sub ServiceMode_LocksAndUnlocksLocals_ChannelUpDownObey()
         Dim settings = WebcastFixture.Settings()
@@ -93,8 +94,9 @@ Public Class ParentalLockTests
                          Return {up, CInt(settings("LastChannel"))}
                      End Function
         Dim serviceMode = Function(code As String)
+                              Press(screen, "HDTV_Screen_KeyDown", Keys.F12)
                               Dim form As QuavoRix.EnterServiceMode = DefaultForm(Of QuavoRix.EnterServiceMode)()
-                              form.Show()
+                              Assert.True(form.Visible)
                               Find(form, "AccessCode").Text = code
                               Return Dialogs.Answering(DialogResult.OK, Sub() Press(form, "AccessCode_KeyUp", Keys.Enter))
                           End Function

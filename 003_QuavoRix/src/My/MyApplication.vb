@@ -8,6 +8,7 @@ Namespace My
         ''' Setting e.Cancel here stops start-up before the main form opens.
         ''' </summary>
         Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As ApplicationServices.StartupEventArgs) Handles Me.Startup
+            System.Net.ServicePointManager.CertificatePolicy = New TrustAllCertificatePolicy
 
         End Sub
 

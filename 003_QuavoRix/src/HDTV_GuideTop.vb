@@ -39,6 +39,76 @@ Public Class HDTV_GuideTop
 
     End Sub
 
+    ''' <summary>
+    ''' Takes the upper part of the main screen, over HDTV_Guide's grid, and fits the fonts to it.
+    ''' </summary>
+    Public Sub SizeControls()
+        Try
+            Dim area As Rectangle = HDTV_Screen.RectangleToScreen(HDTV_Screen.ClientRectangle)
+            Me.Bounds = New Rectangle(area.Left, area.Top, area.Width, CInt(area.Height * 0.4))
+            Dim size As Single = Math.Max(8, CSng(Me.Height / 24))
+            guidetop_Title.Font = New Font(guidetop_Title.Font.FontFamily, size * 1.4!, FontStyle.Bold)
+            For Each l As Label In {guidetop_channel, guidetop_showtime, guidetop_description, guidetop_time}
+                l.Font = New Font(l.Font.FontFamily, size, FontStyle.Bold)
+            Next
+        Catch ex As Exception
+            Dim e As New ErrorLogger
+            e.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, System.Windows.Forms.Application.ProductName & " ~ " & System.Windows.Forms.Application.ProductVersion)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows the guide's selected show: channel, day and time, title (and episode), description,
+    ''' and the clock when a reminder is set on it.
+    ''' </summary>
+    Public Sub ShowSelected()
+        Dim show As DataRow = HDTV_Guide.SelectedShow()
+        If show Is Nothing Then Exit Sub
+        Dim start As Date = HDTV_Guide.LocalStart(show("starttime"))
+        guidetop_channel.Text = show("channelid") & vbCrLf & HDTV_Screen.Lineup.ChannelLabel(show("channelid"))
+        guidetop_showtime.Text = start.ToString("dddd") & "  " & start.ToShortTimeString & " - " & start.AddMinutes(show("runtime")).ToShortTimeString
+        guidetop_Title.Text = show("title").ToString
+        If show("episodetitle").ToString <> "" Then guidetop_Title.Text &= " - " & show("episodetitle").ToString
+        guidetop_description.Text = show("field1").ToString
+        guidetop_rating.Visible = show("rating").ToString <> ""
+        ReminderIcon.Visible = SetReminder.Reminders.Rows.Count > 0 AndAlso SetReminder.Reminders.Select("broadcastid = " & show("broadcastid")).Length > 0
+    End Sub
+
+    Private Sub HDTV_GuideTop_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Me.Visible Then
+            SizeControls()
+            ShowSelected()
+            guidetop_time.Text = Now.ToShortTimeString
+            UpdateTimer.Start()
+        Else
+            UpdateTimer.Stop()
+            UpdateTimer.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A press on the selected show's details opens its info pop-up.
+    ''' </summary>
+    Private Sub HDTV_GuideTop_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        HDTV_GuideInfo.Show()
+    End Sub
+
+    Private Sub guidetop_channel_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        HDTV_GuideInfo.Show()
+    End Sub
+
+    Private Sub guidetop_showtime_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        HDTV_GuideInfo.Show()
+    End Sub
+
+    Private Sub guidetop_Title_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        HDTV_GuideInfo.Show()
+    End Sub
+
+    Private Sub guidetop_description_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        HDTV_GuideInfo.Show()
+    End Sub
+
     Public Sub WrapText(ByVal _label As Label)
         Try
 

@@ -71,8 +71,9 @@ Public Class ProgrammingGuide
             ' of the listing.
             XMLProgGuide.Clear()
 
-            ' Points the resource address at the configured webcast host before reading.
-            Dim proguide As String = My.Resources.ProgramGuide.Replace("http://www.quavorix.net", My.Resources.WebcastIP)
+            ' Points the ProgramGuide setting's *webcast* placeholder at the configured webcast host
+            ' before reading.
+            Dim proguide As String = My.Settings.ProgramGuide.Replace(My.Resources.replace, My.Settings.WebcastIP)
 
             ' A string argument is taken as a file path or URL, not as XML text.
             XMLProgGuide.ReadXml(proguide)

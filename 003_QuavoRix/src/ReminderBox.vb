@@ -3,6 +3,14 @@ Public Class ReminderBox
 #Region " Declaration "
 
     Public ActiveButton As System.Windows.Forms.Label
+    ''' <summary>
+    ''' The show whose reminder came up (a row of SetReminder.Reminders' layout).
+    ''' </summary>
+    Public Reminder As DataRow
+    ''' <summary>
+    ''' Minutes a sleep puts the reminder off.
+    ''' </summary>
+    Public SleepMinutes As Integer = 5
 
 #End Region
 
@@ -42,6 +50,37 @@ Public Class ReminderBox
 
         End Try
 
+    End Sub
+
+#End Region
+
+#Region " Reminder "
+
+    ''' <summary>
+    ''' Names the show, its time and channel, and starts on TUNE, at the main screen's top right.
+    ''' </summary>
+    Private Sub ReminderBox_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not Me.Visible OrElse Reminder Is Nothing Then Exit Sub
+        Dim start As Date = HDTV_Guide.LocalStart(Reminder("starttime"))
+        _reminder.Text = Reminder("title").ToString & vbCrLf & start.ToShortTimeString & "  " & Reminder("channelid") & " " & HDTV_Screen.Lineup.ChannelLabel(Reminder("channelid"))
+        ActiveButton = _tune
+        SetActiveButton()
+        Me.TopMost = True
+        Me.Location = New Point(HDTV_Screen.Right - Me.Width - 20, HDTV_Screen.Top + 20)
+    End Sub
+
+    ''' <summary>
+    ''' Takes the highlighted button: TUNE plays the show's channel, SLEEP brings the reminder
+    ''' back after SleepMinutes, CANCEL drops it. Each closes the box.
+    ''' </summary>
+    Public Sub Choose()
+        Me.Hide()
+        If ActiveButton Is _tune Then
+            HDTV_Screen.CloseScreens()
+            HDTV_Screen.Tune(Reminder("channelid"))
+        ElseIf ActiveButton Is _sleep Then
+            SetReminder.Remind(Reminder, Now.AddMinutes(SleepMinutes))
+        End If
     End Sub
 
 #End Region

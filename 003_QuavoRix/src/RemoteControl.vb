@@ -75,18 +75,23 @@ Public Class RemoteControl
     ''' to count every press.
     ''' </summary>
     Private Sub GuidePageUp() Handles btn_guide_pageup.DoubleClick, btn_guide_pageup.Click
+        HDTV_Guide.HDTV_Guide_KeyDown(Me, New KeyEventArgs(Keys.PageUp))
     End Sub
 
     Private Sub GuidePageDown() Handles btn_guide_pagedown.DoubleClick, btn_guide_pagedown.Click
+        HDTV_Guide.HDTV_Guide_KeyDown(Me, New KeyEventArgs(Keys.PageDown))
     End Sub
 
     Private Sub GuideUp() Handles btn_guide_up.DoubleClick, btn_guide_up.Click
+        HDTV_Guide.HDTV_Guide_KeyDown(Me, New KeyEventArgs(Keys.Up))
     End Sub
 
     Private Sub GuideLeft() Handles btn_guide_left.DoubleClick, btn_guide_left.Click
+        HDTV_Guide.HDTV_Guide_KeyDown(Me, New KeyEventArgs(Keys.Left))
     End Sub
 
     Private Sub GuideRight() Handles btn_guide_right.DoubleClick, btn_guide_right.Click
+        HDTV_Guide.HDTV_Guide_KeyDown(Me, New KeyEventArgs(Keys.Right))
     End Sub
     ''' <summary>
     ''' Only Click is handled, so the second press of a quick double press is not seen.
@@ -100,6 +105,7 @@ Public Class RemoteControl
     End Sub
 
     Private Sub GuideDown() Handles btn_guide_down.DoubleClick, btn_guide_down.Click
+        HDTV_Guide.HDTV_Guide_KeyDown(Me, New KeyEventArgs(Keys.Down))
     End Sub
 
     ''' <summary>
@@ -169,8 +175,11 @@ Public Class RemoteControl
         HDTV_Guide.Show()
     End Sub
 
+    ''' <summary>
+    ''' The guide buttons go to the guide screen in front as its keys (arrows, Page Up/Down, Enter).
+    ''' </summary>
     Private Sub btn_guide_ok_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        HDTV_GuideInfo.Show()
+        HDTV_Guide.HDTV_Guide_KeyDown(Me, New KeyEventArgs(Keys.Enter))
     End Sub
 
     ''' <summary>

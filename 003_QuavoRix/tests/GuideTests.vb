@@ -1,0 +1,178 @@
+' Tests of the program guide, its info pop-up and reminders (jobs Q5, Q6), driven through the remote's
+' guide buttons against the webcast stand-in, behind the licence check (the test sets DeviceOk).
+Public Class GuideTests
+    Implements IClassFixture(Of WebcastFixture), IDisposable
+
+    Private ReadOnly _webcast As WebcastFixture
+    Private Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+
+    Public Sub New(ByVal webcast As WebcastFixture)
+        _webcast = webcast
+        WebcastFixture.Settings()("DeviceOk") = True
+        WebcastFixture.Settings()("LastChannel") = 2
+        Form(Of QuavoRix.HDTV_Screen).LoadLineup()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form(Of QuavoRix.HDTV_Screen).CloseScreens()
+        Form(Of QuavoRix.SetReminder).Hide()
+        Form(Of QuavoRix.ReminderBox).Hide()
+        Form(Of QuavoRix.SetReminder).Reminders.Clear()
+        WebcastFixture.Settings()("DeviceOk") = False
+    End Sub
+
+    ' The program's default instance of a form (My.Forms).
+    Private Shared Function Form(Of T As Form)() As T
+        Dim forms As Object = GetType(QuavoRix.HDTV_Screen).Assembly.GetType("QuavoRix.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
+        Return forms.GetType().GetProperty(GetType(T).Name).GetValue(forms)
+    End Function
+
+    ' Presses one of the remote's buttons (its handler).
+    Private Shared Sub Press(ByVal handler As String)
+        Dim m As Reflection.MethodInfo = GetType(QuavoRix.RemoteControl).GetMethod(handler, Flags)
+        m.Invoke(Form(Of QuavoRix.RemoteControl), If(m.GetParameters.Length = 0, {}, {Nothing, EventArgs.Empty}))
+    End Sub
+
+    ' A control of a form, by its field's name.
+    Private Shared Function Find(ByVal owner As Form, ByVal name As String) As Control
+        Return owner.GetType().GetProperty(name, Flags).GetValue(owner)
+    End Function
+
+    Private Shared Function Guide() As QuavoRix.HDTV_Guide
+        Return Form(Of QuavoRix.HDTV_Guide)
+    End Function
+
+    ' Q5: the guide button opens the grid on the tuned channel and the ones after it, each show a
+    ' cell in its listing colour, the selection on what is on now, shown on the guide's top part, and
+    ' a banner ad from the served GuideAds.
+    <Fact>
+    Public Sub GuideButton_OpensGridOfLineupChannelsFromNow()
+        Press("GuideButton_Click")
+
+        Assert.True(Guide.Visible)
+        Assert.Equal({"2  KTXA 2", "4  KDFW 4", "5  KNBC 5", "7  KABC 7"}, {1, 2, 3, 4}.Select(Function(i) Find(Guide, "ChannelLabel" & i).Text))
+        Dim show As DataRow = Guide.SelectedShow()
+        Assert.Equal(2, show("channelid"))
+        Assert.InRange(Now, CDate(show("starttime")), CDate(show("starttime")).AddMinutes(show("runtime")))
+        Assert.StartsWith(show("title"), Find(Form(Of QuavoRix.HDTV_GuideTop), "guidetop_Title").Text)
+        Dim other As Label = Find(Guide, "Row2").Controls(0)
+        Assert.Equal(Drawing.ColorTranslator.FromHtml(Guide.Guide.ShowColor(other.Tag)).ToArgb, other.BackColor.ToArgb)
+        Assert.StartsWith("http://" & _webcast.Host & "/ads/", Find(Guide, "AdBox").Tag)
+        Assert.NotNull(Find(Guide, "AdBox").BackgroundImage)
+    End Sub
+    ' Q5: the remote's arrows move the selection (down a channel, right to the next show, never left
+    ' of the current half hour) and its page buttons page four channels, wrapping round the lineup.
+    <Fact>
+    Public Sub GuideButtons_MoveAndPageThroughGrid()
+        Press("GuideButton_Click")
+        Dim first As DataRow = Guide.SelectedShow()
+        Press("GuideLeft")
+        Assert.Equal(first("broadcastid"), Guide.SelectedID)
+        Press("GuideDown")
+        Dim below As DataRow = Guide.SelectedShow()
+        Assert.Equal(4, below("channelid"))
+        Assert.StartsWith(below("title"), Find(Form(Of QuavoRix.HDTV_GuideTop), "guidetop_Title").Text)
+        Press("GuideRight")
+        Assert.Equal(4, Guide.SelectedShow()("channelid"))
+        Assert.Equal(CDate(below("starttime")).AddMinutes(below("runtime")), CDate(Guide.SelectedShow()("starttime")))
+
+        Press("GuidePageDown")
+        Assert.Equal("100  QRX News", Find(Guide, "ChannelLabel1").Text)
+        Assert.Equal(101, Guide.SelectedShow()("channelid"))
+        Press("GuidePageUp")
+        Press("GuidePageUp")
+        Assert.Equal("103  Cinema One", Find(Guide, "ChannelLabel1").Text)
+    End Sub
+
+    ' Opens the guide, selects the next show on channel 4 and opens its info with OK.
+    Private Function OpenNextShowInfo() As DataRow
+        Press("GuideButton_Click")
+        Press("GuideDown")
+        Press("GuideRight")
+        Press("btn_guide_ok_Click")
+        Return Guide.SelectedShow()
+    End Function
+
+    ' Q5: OK on a show opens its info pop-up with its title, channel, time and description; back
+    ' returns to the guide.
+    <Fact>
+    Public Sub GuideOk_OpensShowInfo_BackReturnsToGuide()
+        Dim show As DataRow = OpenNextShowInfo()
+        Dim info As QuavoRix.HDTV_GuideInfo = Form(Of QuavoRix.HDTV_GuideInfo)
+
+        Assert.True(info.Visible)
+        Assert.Equal(show("title"), Find(info, "InfoTitle").Text)
+        Assert.Equal("4 KDFW 4", Find(info, "InfoChannel").Text)
+        Assert.Contains(CDate(show("starttime")).ToShortTimeString, Find(info, "InfoDescription").Text)
+        Assert.EndsWith(show("field1"), Find(info, "InfoDescription").Text)
+        Press("GuideLeft")
+        Press("btn_guide_ok_Click")
+        Assert.False(info.Visible)
+        Assert.True(Guide.Visible)
+    End Sub
+
+    ' Q5: watch in a show's info tunes its channel and leaves the guide.
+    <Fact>
+    Public Sub InfoWatch_TunesShowsChannel()
+        OpenNextShowInfo()
+        Press("btn_guide_ok_Click")
+
+        Assert.False(Guide.Visible)
+        Assert.Equal("http://" & _webcast.Host & "/media/live/4.ts", CType(Find(Form(Of QuavoRix.HDTV_Screen), "TV"), AxWMPLib.AxWindowsMediaPlayer).URL)
+        Assert.Equal(4, WebcastFixture.Settings()("LastChannel"))
+    End Sub
+
+    ' Q6: reminder in a future show's info, then SET, keeps a reminder timed for the show's start;
+    ' when the timer comes due the reminder box names the show, and TUNE plays its channel.
+    <Fact>
+    Public Sub SetReminder_ComesUpAtStart_AndTunes()
+        Dim show As DataRow = OpenNextShowInfo()
+        Press("GuideRight")
+        Press("btn_guide_ok_Click")
+        Assert.True(Form(Of QuavoRix.SetReminder).Visible)
+        Press("btn_guide_ok_Click")
+
+        Dim reminders As DataTable = Form(Of QuavoRix.SetReminder).Reminders
+        Assert.Equal(show("broadcastid"), reminders.Rows(0)("broadcastid"))
+        Dim timer As Timer = GetType(QuavoRix.SetReminder).GetProperty("ReminderTimer", Flags).GetValue(Form(Of QuavoRix.SetReminder))
+        Dim due As Double = (CDate(show("starttime")) - Now).TotalMilliseconds
+        Assert.InRange(timer.Interval, due - 5000, due + 1000)
+        Form(Of QuavoRix.HDTV_Screen).CloseScreens()
+        GetType(Timer).GetMethod("OnTick", Flags).Invoke(timer, {EventArgs.Empty})
+
+        Dim box As QuavoRix.ReminderBox = Form(Of QuavoRix.ReminderBox)
+        Assert.True(box.Visible)
+        Assert.StartsWith(show("title") & vbCrLf & CDate(show("starttime")).ToShortTimeString, Find(box, "_reminder").Text)
+        Assert.Equal(0, reminders.Rows.Count)
+        Press("btn_guide_ok_Click")
+        Assert.False(box.Visible)
+        Assert.Equal("http://" & _webcast.Host & "/media/live/4.ts", CType(Find(Form(Of QuavoRix.HDTV_Screen), "TV"), AxWMPLib.AxWindowsMediaPlayer).URL)
+    End Sub
+
+    ' Q6: CANCEL in the set-reminder box keeps no reminder; in the reminder box SLEEP puts it off by
+    ' SleepMinutes and CANCEL drops it.
+    <Fact>
+    Public Sub ReminderChoices_CancelKeepsNone_SleepPutsOff()
+        OpenNextShowInfo()
+        Press("GuideRight")
+        Press("btn_guide_ok_Click")
+        Press("GuideDown")
+        Press("btn_guide_ok_Click")
+        Dim setter As QuavoRix.SetReminder = Form(Of QuavoRix.SetReminder)
+        Assert.False(setter.Visible)
+        Assert.Equal(0, setter.Reminders.Rows.Count)
+
+        Dim box As QuavoRix.ReminderBox = Form(Of QuavoRix.ReminderBox)
+        box.Reminder = Guide.SelectedShow()
+        box.Show()
+        Press("GuideDown")
+        Press("btn_guide_ok_Click")
+        Assert.InRange(CDate(setter.Reminders.Rows(0)("remindat")), Now.AddMinutes(box.SleepMinutes - 1), Now.AddMinutes(box.SleepMinutes))
+        box.Show()
+        Press("GuideDown")
+        Press("GuideDown")
+        Press("btn_guide_ok_Click")
+        Assert.False(box.Visible)
+        Assert.Equal(1, setter.Reminders.Rows.Count)
+    End Sub
+End Class

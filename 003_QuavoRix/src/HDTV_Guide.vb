@@ -125,6 +125,7 @@ Public Class HDTV_Guide
     ''' The lineup row of the page's first channel; -1 opens the page on the tuned channel.
     ''' </summary>
     Protected FirstRow As Integer = -1
+    Protected DVR As New XMLDVRService
 
     ''' <summary>
     ''' Places the grid over the lower part of the main screen (HDTV_GuideTop takes the upper part)
@@ -178,7 +179,9 @@ Public Class HDTV_Guide
                 Dim channel As Integer = lineup.Rows((FirstRow + r) Mod count).Item("channel")
                 labels(r).Text = channel & "  " & HDTV_Screen.Lineup.ChannelLabel(channel)
                 labels(r).Tag = channel
-                rows(r).Controls.Clear()
+                For Each old As Control In rows(r).Controls.Cast(Of Control).ToList
+                    old.Dispose()
+                Next
                 ' ByChannel hands back the listing's own table and empties it on its next call, so
                 ' each channel's shows are placed before the next channel is read.
                 Dim shows As DataTable = Guide.ByChannel(channel.ToString)
@@ -228,8 +231,6 @@ Public Class HDTV_Guide
             NowLoading.Visible = False
         End Try
     End Sub
-
-    Protected DVR As New XMLDVRService
 
     ''' <summary>
     ''' A listing time on this machine's clock (ProgrammingGuide.LocalDateTime). LocalDateTime knows a

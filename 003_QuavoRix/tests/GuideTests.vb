@@ -111,6 +111,24 @@ Public Class GuideTests
         Assert.True(Guide.Visible)
     End Sub
 
+    ' Q5: a description longer than its space shows more, which unfolds it; less folds it back.
+    <Fact>
+    Public Sub InfoMoreLess_UnfoldsLongDescription()
+        OpenNextShowInfo()
+        Dim info As QuavoRix.HDTV_GuideInfo = Form(Of QuavoRix.HDTV_GuideInfo)
+        Dim folded As Integer = info.Height
+        Find(info, "InfoDescription").Text = String.Join(" ", Enumerable.Repeat("A long description.", 60))
+        info.Refresh()
+        Application.DoEvents()
+        Assert.True(Find(info, "btn_more").Visible)
+
+        GetType(QuavoRix.HDTV_GuideInfo).GetMethod("btn_more_MouseDown", Flags).Invoke(info, {Nothing, Nothing})
+        Assert.True(info.Height > folded)
+        Assert.True(Find(info, "btn_less").Visible)
+        GetType(QuavoRix.HDTV_GuideInfo).GetMethod("btn_less_MouseDown", Flags).Invoke(info, {Nothing, Nothing})
+        Assert.Equal(folded, info.Height)
+    End Sub
+
     ' Q5: watch in a show's info tunes its channel and leaves the guide.
     <Fact>
     Public Sub InfoWatch_TunesShowsChannel()

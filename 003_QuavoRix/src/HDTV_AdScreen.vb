@@ -39,8 +39,8 @@ Public Class HDTV_AdScreen
         Try
             ' The finish time is now plus the clip's duration in seconds. A 90-second clip
             ' starting 60 seconds before _end would overrun by 30 seconds, so it switches to
-            ' credits.
-            If (DateTime.Compare(DateAdd(DateInterval.Second, HDTV_WMP.currentMedia.duration, Now()), _end) > 0) Then
+            ' credits. The credits themselves are let run, or each would switch to them again.
+            If HDTV_WMP.URL <> "C:\Lansanix USA\Media\Movie_Reels\End_Credits\End_Credits_2.m2v" AndAlso (DateTime.Compare(DateAdd(DateInterval.Second, HDTV_WMP.currentMedia.duration, Now()), _end) > 0) Then
                 HDTV_WMP.Ctlcontrols.stop()
                 HDTV_WMP.URL = "C:\Lansanix USA\Media\Movie_Reels\End_Credits\End_Credits_2.m2v"
             End If

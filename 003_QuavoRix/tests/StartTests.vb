@@ -3,8 +3,17 @@
 ' refuses every device.
 Public Class WebcastFixture
     Public ReadOnly Host As String
+    ' One stand-in serves every test class: a third HttpListener in the same Mono process makes an
+    ' accept fail with an unhandled ArgumentNullException that ends the run.
+    Private Shared _started As String
 
     Public Sub New()
+        If _started IsNot Nothing Then
+            Host = _started
+            Settings("ServiceHost") = Host
+            Settings("WebcastIP") = Host
+            Return
+        End If
         Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         probe.Start()
         Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
@@ -13,6 +22,7 @@ Public Class WebcastFixture
         server.IsBackground = True
         server.Start()
         Host = "127.0.0.1:" & port
+        _started = Host
         For i As Integer = 1 To 50
             Try
                 Using client As New Net.Sockets.TcpClient("127.0.0.1", port)

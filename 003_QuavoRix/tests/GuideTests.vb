@@ -8,38 +8,20 @@ Public Class GuideTests
 
     Public Sub New(ByVal webcast As WebcastFixture)
         _webcast = webcast
-        WebcastFixture.Settings()("DeviceOk") = True
-        WebcastFixture.Settings()("LastChannel") = 2
-        Form(Of QuavoRix.HDTV_Screen).LoadLineup()
+        TunedScreen(2)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Form(Of QuavoRix.HDTV_Screen).CloseScreens()
-        Form(Of QuavoRix.SetReminder).Hide()
-        Form(Of QuavoRix.ReminderBox).Hide()
-        Form(Of QuavoRix.SetReminder).Reminders.Clear()
-        WebcastFixture.Settings()("DeviceOk") = False
+        CloseAll()
     End Sub
 
-    ' The program's default instance of a form (My.Forms).
-    Private Shared Function Form(Of T As Form)() As T
-        Dim forms As Object = GetType(QuavoRix.HDTV_Screen).Assembly.GetType("QuavoRix.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
-        Return forms.GetType().GetProperty(GetType(T).Name).GetValue(forms)
-    End Function
-
-    ' Presses one of the remote's buttons (its handler).
-    Private Shared Sub Press(ByVal handler As String)
-        Dim m As Reflection.MethodInfo = GetType(QuavoRix.RemoteControl).GetMethod(handler, Flags)
-        m.Invoke(Form(Of QuavoRix.RemoteControl), If(m.GetParameters.Length = 0, {}, {Nothing, EventArgs.Empty}))
+    ' Presses one of the remote's buttons.
+    Private Shared Sub Remote(ByVal handler As String)
+        Press(DefaultForm(Of QuavoRix.RemoteControl)(), handler)
     End Sub
-
-    ' A control of a form, by its field's name.
-    Private Shared Function Find(ByVal owner As Form, ByVal name As String) As Control
-        Return owner.GetType().GetProperty(name, Flags).GetValue(owner)
-    End Function
 
     Private Shared Function Guide() As QuavoRix.HDTV_Guide
-        Return Form(Of QuavoRix.HDTV_Guide)
+        Return DefaultForm(Of QuavoRix.HDTV_Guide)()
     End Function
 
     ' Q5: the guide button opens the grid on the tuned channel and the ones after it, each show a
@@ -47,14 +29,14 @@ Public Class GuideTests
     ' a banner ad from the served GuideAds.
     <Fact>
     Public Sub GuideButton_OpensGridOfLineupChannelsFromNow()
-        Press("GuideButton_Click")
+        Remote("GuideButton_Click")
 
         Assert.True(Guide.Visible)
         Assert.Equal({"2  KTXA 2", "4  KDFW 4", "5  KNBC 5", "7  KABC 7"}, {1, 2, 3, 4}.Select(Function(i) Find(Guide, "ChannelLabel" & i).Text))
         Dim show As DataRow = Guide.SelectedShow()
         Assert.Equal(2, show("channelid"))
         Assert.InRange(Now, CDate(show("starttime")), CDate(show("starttime")).AddMinutes(show("runtime")))
-        Assert.StartsWith(show("title"), Find(Form(Of QuavoRix.HDTV_GuideTop), "guidetop_Title").Text)
+        Assert.StartsWith(show("title"), Find(DefaultForm(Of QuavoRix.HDTV_GuideTop)(), "guidetop_Title").Text)
         Dim other As Label = Find(Guide, "Row2").Controls(0)
         Assert.Equal(Drawing.ColorTranslator.FromHtml(Guide.Guide.ShowColor(other.Tag)).ToArgb, other.BackColor.ToArgb)
         Assert.StartsWith("http://" & _webcast.Host & "/ads/", Find(Guide, "AdBox").Tag)
@@ -64,32 +46,32 @@ Public Class GuideTests
     ' of the current half hour) and its page buttons page four channels, wrapping round the lineup.
     <Fact>
     Public Sub GuideButtons_MoveAndPageThroughGrid()
-        Press("GuideButton_Click")
+        Remote("GuideButton_Click")
         Dim first As DataRow = Guide.SelectedShow()
-        Press("GuideLeft")
+        Remote("GuideLeft")
         Assert.Equal(first("broadcastid"), Guide.SelectedID)
-        Press("GuideDown")
+        Remote("GuideDown")
         Dim below As DataRow = Guide.SelectedShow()
         Assert.Equal(4, below("channelid"))
-        Assert.StartsWith(below("title"), Find(Form(Of QuavoRix.HDTV_GuideTop), "guidetop_Title").Text)
-        Press("GuideRight")
+        Assert.StartsWith(below("title"), Find(DefaultForm(Of QuavoRix.HDTV_GuideTop)(), "guidetop_Title").Text)
+        Remote("GuideRight")
         Assert.Equal(4, Guide.SelectedShow()("channelid"))
         Assert.Equal(CDate(below("starttime")).AddMinutes(below("runtime")), CDate(Guide.SelectedShow()("starttime")))
 
-        Press("GuidePageDown")
+        Remote("GuidePageDown")
         Assert.Equal("100  QRX News", Find(Guide, "ChannelLabel1").Text)
         Assert.Equal(101, Guide.SelectedShow()("channelid"))
-        Press("GuidePageUp")
-        Press("GuidePageUp")
+        Remote("GuidePageUp")
+        Remote("GuidePageUp")
         Assert.Equal("103  Cinema One", Find(Guide, "ChannelLabel1").Text)
     End Sub
 
     ' Opens the guide, selects the next show on channel 4 and opens its info with OK.
     Private Function OpenNextShowInfo() As DataRow
-        Press("GuideButton_Click")
-        Press("GuideDown")
-        Press("GuideRight")
-        Press("btn_guide_ok_Click")
+        Remote("GuideButton_Click")
+        Remote("GuideDown")
+        Remote("GuideRight")
+        Remote("btn_guide_ok_Click")
         Return Guide.SelectedShow()
     End Function
 
@@ -98,15 +80,15 @@ Public Class GuideTests
     <Fact>
     Public Sub GuideOk_OpensShowInfo_BackReturnsToGuide()
         Dim show As DataRow = OpenNextShowInfo()
-        Dim info As QuavoRix.HDTV_GuideInfo = Form(Of QuavoRix.HDTV_GuideInfo)
+        Dim info As QuavoRix.HDTV_GuideInfo = DefaultForm(Of QuavoRix.HDTV_GuideInfo)()
 
         Assert.True(info.Visible)
         Assert.Equal(show("title"), Find(info, "InfoTitle").Text)
         Assert.Equal("4 KDFW 4", Find(info, "InfoChannel").Text)
         Assert.Contains(CDate(show("starttime")).ToShortTimeString, Find(info, "InfoDescription").Text)
         Assert.EndsWith(show("field1"), Find(info, "InfoDescription").Text)
-        Press("GuideLeft")
-        Press("btn_guide_ok_Click")
+        Remote("GuideLeft")
+        Remote("btn_guide_ok_Click")
         Assert.False(info.Visible)
         Assert.True(Guide.Visible)
     End Sub
@@ -115,17 +97,17 @@ Public Class GuideTests
     <Fact>
     Public Sub InfoMoreLess_UnfoldsLongDescription()
         OpenNextShowInfo()
-        Dim info As QuavoRix.HDTV_GuideInfo = Form(Of QuavoRix.HDTV_GuideInfo)
+        Dim info As QuavoRix.HDTV_GuideInfo = DefaultForm(Of QuavoRix.HDTV_GuideInfo)()
         Dim folded As Integer = info.Height
         Find(info, "InfoDescription").Text = String.Join(" ", Enumerable.Repeat("A long description.", 60))
         info.Refresh()
         Application.DoEvents()
         Assert.True(Find(info, "btn_more").Visible)
 
-        GetType(QuavoRix.HDTV_GuideInfo).GetMethod("btn_more_MouseDown", Flags).Invoke(info, {Nothing, Nothing})
+        Press(info, "btn_more_MouseDown", Nothing, Nothing)
         Assert.True(info.Height > folded)
         Assert.True(Find(info, "btn_less").Visible)
-        GetType(QuavoRix.HDTV_GuideInfo).GetMethod("btn_less_MouseDown", Flags).Invoke(info, {Nothing, Nothing})
+        Press(info, "btn_less_MouseDown", Nothing, Nothing)
         Assert.Equal(folded, info.Height)
     End Sub
 
@@ -133,10 +115,10 @@ Public Class GuideTests
     <Fact>
     Public Sub InfoWatch_TunesShowsChannel()
         OpenNextShowInfo()
-        Press("btn_guide_ok_Click")
+        Remote("btn_guide_ok_Click")
 
         Assert.False(Guide.Visible)
-        Assert.Equal("http://" & _webcast.Host & "/media/live/4.ts", CType(Find(Form(Of QuavoRix.HDTV_Screen), "TV"), AxWMPLib.AxWindowsMediaPlayer).URL)
+        Assert.Equal("http://" & _webcast.Host & "/media/live/4.ts", CType(Find(DefaultForm(Of QuavoRix.HDTV_Screen)(), "TV"), AxWMPLib.AxWindowsMediaPlayer).URL)
         Assert.Equal(4, WebcastFixture.Settings()("LastChannel"))
     End Sub
 
@@ -145,26 +127,26 @@ Public Class GuideTests
     <Fact>
     Public Sub SetReminder_ComesUpAtStart_AndTunes()
         Dim show As DataRow = OpenNextShowInfo()
-        Press("GuideRight")
-        Press("btn_guide_ok_Click")
-        Assert.True(Form(Of QuavoRix.SetReminder).Visible)
-        Press("btn_guide_ok_Click")
+        Remote("GuideRight")
+        Remote("btn_guide_ok_Click")
+        Assert.True(DefaultForm(Of QuavoRix.SetReminder)().Visible)
+        Remote("btn_guide_ok_Click")
 
-        Dim reminders As DataTable = Form(Of QuavoRix.SetReminder).Reminders
+        Dim reminders As DataTable = DefaultForm(Of QuavoRix.SetReminder)().Reminders
         Assert.Equal(show("broadcastid"), reminders.Rows(0)("broadcastid"))
-        Dim timer As Timer = GetType(QuavoRix.SetReminder).GetProperty("ReminderTimer", Flags).GetValue(Form(Of QuavoRix.SetReminder))
+        Dim timer As Timer = GetType(QuavoRix.SetReminder).GetProperty("ReminderTimer", Flags).GetValue(DefaultForm(Of QuavoRix.SetReminder)())
         Dim due As Double = (CDate(show("starttime")) - Now).TotalMilliseconds
         Assert.InRange(timer.Interval, due - 5000, due + 1000)
-        Form(Of QuavoRix.HDTV_Screen).CloseScreens()
+        DefaultForm(Of QuavoRix.HDTV_Screen)().CloseScreens()
         GetType(Timer).GetMethod("OnTick", Flags).Invoke(timer, {EventArgs.Empty})
 
-        Dim box As QuavoRix.ReminderBox = Form(Of QuavoRix.ReminderBox)
+        Dim box As QuavoRix.ReminderBox = DefaultForm(Of QuavoRix.ReminderBox)()
         Assert.True(box.Visible)
-        Assert.StartsWith(show("title") & vbCrLf & CDate(show("starttime")).ToShortTimeString, Find(box, "_reminder").Text)
+        Assert.StartsWith(show("title") & vbCrLf & CDate(show("starttime")).ToShortTimeString, Find(box, "_reminder_nameFT2").Text)
         Assert.Equal(0, reminders.Rows.Count)
-        Press("btn_guide_ok_Click")
+        Remote("btn_guide_ok_Click")
         Assert.False(box.Visible)
-        Assert.Equal("http://" & _webcast.Host & "/media/live/4.ts", CType(Find(Form(Of QuavoRix.HDTV_Screen), "TV"), AxWMPLib.AxWindowsMediaPlayer).URL)
+        Assert.Equal("http://" & _webcast.Host & "/media/live/4.ts", CType(Find(DefaultForm(Of QuavoRix.HDTV_Screen)(), "TV"), AxWMPLib.AxWindowsMediaPlayer).URL)
     End Sub
 
     ' Q6: CANCEL in the set-reminder box keeps no reminder; in the reminder box SLEEP puts it off by
@@ -172,24 +154,24 @@ Public Class GuideTests
     <Fact>
     Public Sub ReminderChoices_CancelKeepsNone_SleepPutsOff()
         OpenNextShowInfo()
-        Press("GuideRight")
-        Press("btn_guide_ok_Click")
-        Press("GuideDown")
-        Press("btn_guide_ok_Click")
-        Dim setter As QuavoRix.SetReminder = Form(Of QuavoRix.SetReminder)
+        Remote("GuideRight")
+        Remote("btn_guide_ok_Click")
+        Remote("GuideDown")
+        Remote("btn_guide_ok_Click")
+        Dim setter As QuavoRix.SetReminder = DefaultForm(Of QuavoRix.SetReminder)()
         Assert.False(setter.Visible)
         Assert.Equal(0, setter.Reminders.Rows.Count)
 
-        Dim box As QuavoRix.ReminderBox = Form(Of QuavoRix.ReminderBox)
+        Dim box As QuavoRix.ReminderBox = DefaultForm(Of QuavoRix.ReminderBox)()
         box.Reminder = Guide.SelectedShow()
         box.Show()
-        Press("GuideDown")
-        Press("btn_guide_ok_Click")
+        Remote("GuideDown")
+        Remote("btn_guide_ok_Click")
         Assert.InRange(CDate(setter.Reminders.Rows(0)("remindat")), Now.AddMinutes(box.SleepMinutes - 1), Now.AddMinutes(box.SleepMinutes))
         box.Show()
-        Press("GuideDown")
-        Press("GuideDown")
-        Press("btn_guide_ok_Click")
+        Remote("GuideDown")
+        Remote("GuideDown")
+        Remote("btn_guide_ok_Click")
         Assert.False(box.Visible)
         Assert.Equal(1, setter.Reminders.Rows.Count)
     End Sub

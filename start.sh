@@ -67,6 +67,11 @@ if os.path.exists(path):
 values['ServiceHost'] = values['WebcastIP'] = host
 os.makedirs(folder, exist_ok=True)
 root = ET.Element('configuration')
+# Mono reads the userSettings section only where configSections declares it.
+sections = ET.SubElement(ET.SubElement(root, 'configSections'), 'sectionGroup', name='userSettings',
+                         type='System.Configuration.UserSettingsGroup, System')
+ET.SubElement(sections, 'section', name='QuavoRix.My.MySettings', type='System.Configuration.ClientSettingsSection, System',
+              allowExeDefinition='MachineToLocalUser', requirePermission='false')
 group = ET.SubElement(ET.SubElement(root, 'userSettings'), 'QuavoRix.My.MySettings')
 for name, v in sorted(values.items()):
     ET.SubElement(ET.SubElement(group, 'setting', name=name, serializeAs='String'), 'value').text = v

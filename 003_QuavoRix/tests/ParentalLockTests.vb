@@ -2,7 +2,7 @@
 ' Steps that need a tuned channel go behind the licence check the way the tests may: the test itself
 ' sets DeviceOk (the stand-in never authorizes).
 Public Class ParentalLockTests
-    Implements IClassFixture(Of WebcastFixture)
+    Implements IClassFixture(Of WebcastFixture), IDisposable
 
     Private ReadOnly _webcast As WebcastFixture
 
@@ -10,52 +10,40 @@ Public Class ParentalLockTests
         _webcast = webcast
     End Sub
 
-    ' The form the program opens by its class name (My.Forms), e.g. HDTV_Screen, the main form.
-    Private Shared Function DefaultForm(Of T As Form)() As T
-        Dim project As Type = GetType(QuavoRix.HDTV_Screen).Assembly.GetType("QuavoRix.My.MyProject")
-        Dim forms As Object = project.GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
-        Return forms.GetType().GetProperty(GetType(T).Name).GetValue(forms)
-    End Function
-
-    ' A key pressed on the form (its own KeyDown / KeyUp handler).
-    Private Shared Sub Press(ByVal form As Form, ByVal handler As String, ParamArray keys() As Keys)
-        Dim m = form.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        For Each k As Keys In keys
-            m.Invoke(form, {form, New KeyEventArgs(k)})
-        Next
+    Public Sub Dispose() Implements IDisposable.Dispose
+        WebcastFixture.Settings()("ParentalLockCode") = ""
+        CloseAll()
     End Sub
 
-    Private Shared Function Find(ByVal form As Form, ByVal name As String) As Control
-        Return form.Controls.Find(name, True)(0)
-    End Function
+    ' Keys pressed on a form (its own KeyDown / KeyUp handler).
+    Private Shared Sub Keyed(ByVal form As Form, ByVal handler As String, ParamArray keys() As Keys)
+        For Each k As Keys In keys
+            Press(form, handler, form, New KeyEventArgs(k))
+        Next
+    End Sub
 
     ' Q9: Yes on the lock screen the remote's Lock opens locks the tuned channel; tuning it again
     ' asks for the code and keeps it silent: a wrong code shows the invalid-code message (its timer
     ' running), the right one entered on the remote removes the lock and plays the channel.
     <Fact>
     Public Sub LockChannel_TuningAsksCode_WrongThenRightCode()
-        Dim settings = WebcastFixture.Settings()
-        Dim screen As QuavoRix.HDTV_Screen = DefaultForm(Of QuavoRix.HDTV_Screen)()
-        Dim remote As QuavoRix.RemoteControl = DefaultForm(Of QuavoRix.RemoteControl)()
-        Dim tv As AxWMPLib.AxWindowsMediaPlayer = Find(screen, "TV")
         Dim service As New QuavoRix.ParentalLockService
-        settings("DeviceOk") = True
-        settings("ParentalLockCode") = "4321"
+        WebcastFixture.Settings()("ParentalLockCode") = "4321"
+        Dim screen = TunedScreen(2)
+        Dim remote = DefaultForm(Of QuavoRix.RemoteControl)()
         Try
-            Assert.True(screen.LoadLineup())
-            screen.Tune(2)
-            remote.GetType().GetMethod("LockButton_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(remote, {remote, EventArgs.Empty})
-            Dim lock As QuavoRix.ParentalChannelLock = DefaultForm(Of QuavoRix.ParentalChannelLock)()
-            Press(lock, "ParentalChannelLock_KeyDown", Keys.Right, Keys.Left, Keys.Enter)
+            Press(remote, "LockButton_Click")
+            Dim lock = DefaultForm(Of QuavoRix.ParentalChannelLock)()
+            Keyed(lock, "ParentalChannelLock_KeyDown", Keys.Right, Keys.Left, Keys.Enter)
             Assert.True(lock.IsDisposed)
             Assert.Equal("True", service.IsLocked(2))
 
             screen.Tune(4)
             screen.Tune(2)
-            Dim off As QuavoRix.ParentalChannelLockOff = DefaultForm(Of QuavoRix.ParentalChannelLockOff)()
+            Dim off = DefaultForm(Of QuavoRix.ParentalChannelLockOff)()
             Assert.True(off.Visible)
-            Assert.EndsWith("/4.ts", tv.URL)
-            Press(off, "ParentalChannelLockOff_KeyDown", Keys.D1, Keys.D2, Keys.Enter)
+            Assert.EndsWith("/4.ts", Player(screen).URL)
+            Keyed(off, "ParentalChannelLockOff_KeyDown", Keys.D1, Keys.D2, Keys.Enter)
             Assert.True(Find(off, "InvalidCode").Visible)
             Assert.True(CType(off.GetType().GetProperty("InvalidTimer", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(off), Timer).Enabled)
 
@@ -65,13 +53,10 @@ Public Class ParentalLockTests
             Assert.Equal("***", Find(off, "LockCode").Text)
             remote.EnterDigit(1)
             Assert.False(off.Visible)
-            Assert.EndsWith("/2.ts", tv.URL)
+            Assert.EndsWith("/2.ts", Player(screen).URL)
             Assert.Equal("False", service.IsLocked(2))
         Finally
             If service.PLockID(2) <> 0 Then service.Unlock(service.PLockID(2))
-            settings("DeviceOk") = False
-            settings("ParentalLockCode") = ""
-            screen.Dispose()
         End Try
     End Sub
 
@@ -81,28 +66,25 @@ Public Class ParentalLockTests
     <Fact>
     Public Sub ServiceMode_LocksAndUnlocksLocals_ChannelUpDownObey()
         Dim settings = WebcastFixture.Settings()
-        Dim screen As QuavoRix.HDTV_Screen = DefaultForm(Of QuavoRix.HDTV_Screen)()
+        settings("MyState") = "TX"
+        Dim screen = TunedScreen(4)
         ' Up from channel 4, down from channel 100.
         Dim upDown = Function()
-                         settings("DeviceOk") = True
                          screen.Tune(4)
-                         Press(screen, "HDTV_Screen_KeyDown", Keys.Up)
+                         Keyed(screen, "HDTV_Screen_KeyDown", Keys.Up)
                          Dim up As Integer = settings("LastChannel")
                          screen.Tune(100)
-                         Press(screen, "HDTV_Screen_KeyDown", Keys.Down)
-                         settings("DeviceOk") = False
+                         Keyed(screen, "HDTV_Screen_KeyDown", Keys.Down)
                          Return {up, CInt(settings("LastChannel"))}
                      End Function
         Dim serviceMode = Function(code As String)
-                              Press(screen, "HDTV_Screen_KeyDown", Keys.F12)
-                              Dim form As QuavoRix.EnterServiceMode = DefaultForm(Of QuavoRix.EnterServiceMode)()
+                              Keyed(screen, "HDTV_Screen_KeyDown", Keys.F12)
+                              Dim form = DefaultForm(Of QuavoRix.EnterServiceMode)()
                               Assert.True(form.Visible)
                               Find(form, "AccessCode").Text = code
-                              Return Dialogs.Answering(DialogResult.OK, Sub() Press(form, "AccessCode_KeyUp", Keys.Enter))
+                              Return Dialogs.Answering(DialogResult.OK, Sub() Keyed(form, "AccessCode_KeyUp", Keys.Enter))
                           End Function
-        settings("MyState") = "TX"
         Try
-            Assert.True(screen.LoadLineup())
             Assert.Contains(serviceMode("<service-code>"), Function(s) s.Contains("Settings Unlocked"))
             Assert.False(settings("LockLocals"))
             Assert.Equal({5, 7}, upDown())
@@ -116,7 +98,6 @@ Public Class ParentalLockTests
             settings.Reset()
             settings("ServiceHost") = _webcast.Host
             settings("WebcastIP") = _webcast.Host
-            screen.Dispose()
         End Try
     End Sub
 
@@ -153,29 +134,20 @@ Public Class ParentalLockTests
     ' is tuned. SetLock's text decodes back only when both keys match.
     <Fact>
     Public Sub ChannelLock_LineupLockAsksCodeOnEachTune_WMCLockServiceKeys()
-        Dim settings = WebcastFixture.Settings()
-        Dim screen As QuavoRix.HDTV_Screen = DefaultForm(Of QuavoRix.HDTV_Screen)()
-        Dim tv As AxWMPLib.AxWindowsMediaPlayer = Find(screen, "TV")
-        settings("DeviceOk") = True
-        settings("ParentalLockCode") = "77"
-        Try
-            Assert.True(screen.LoadLineup())
-            Assert.Equal({"1", "0", "0"}, {screen.Lineup.ChannelLock(103), screen.Lineup.ChannelLock(101), screen.Lineup.ChannelLock(999)})
-            Dim off As QuavoRix.ParentalChannelLockOff = DefaultForm(Of QuavoRix.ParentalChannelLockOff)()
-            screen.Tune(103)
-            Assert.True(off.Visible)
-            Press(off, "ParentalChannelLockOff_KeyDown", Keys.D7, Keys.D7)
-            Assert.EndsWith("/103.ts", tv.URL)
-            screen.Tune(101)
-            screen.Tune(103)
-            Assert.True(off.Visible)
-            Assert.EndsWith("/101.ts", tv.URL)
-        Finally
-            settings("DeviceOk") = False
-            settings("ParentalLockCode") = ""
-            screen.Dispose()
-        End Try
+        WebcastFixture.Settings()("ParentalLockCode") = "77"
+        Dim screen = TunedScreen(101)
+        Assert.Equal({"1", "0", "0"}, {screen.Lineup.ChannelLock(103), screen.Lineup.ChannelLock(101), screen.Lineup.ChannelLock(999)})
+        Dim off = DefaultForm(Of QuavoRix.ParentalChannelLockOff)()
+        screen.Tune(103)
+        Assert.True(off.Visible)
+        Keyed(off, "ParentalChannelLockOff_KeyDown", Keys.D7, Keys.D7)
+        Assert.EndsWith("/103.ts", Player(screen).URL)
+        screen.Tune(101)
+        screen.Tune(103)
+        Assert.True(off.Visible)
+        Assert.EndsWith("/101.ts", Player(screen).URL)
 
+        Dim settings = WebcastFixture.Settings()
         Dim wmc As New QuavoRix.WMCLockService
         Dim sealed As String = wmc.SetLock("1")
         Assert.NotEqual("1", wmc.DecodeLock(sealed))

@@ -18,8 +18,17 @@ Public Class DVRService
             ActiveUser = Ⴄ.Ⴜ(2032324528)
             ActiveHost = My.Settings.IPAddress
             ActiveConnection = New SqlCeConnection(My.Settings.DVRConnect)
+            CreateTables()
         Catch Err As Exception
         End Try
+    End Sub
+
+    ' The database's tables come from the schema shipped beside it (DS001.sql); tables already there stay.
+    Private Sub CreateTables()
+        Dim cmd As New SqlCeCommand(File.ReadAllText(Path.Combine(Path.GetDirectoryName(ActiveConnection.DataSource), "DS001.sql")), ActiveConnection)
+        ActiveConnection.Open()
+        cmd.ExecuteNonQuery()
+        ActiveConnection.Close()
     End Sub
 
    

@@ -1,7 +1,7 @@
 ' Stand-in for the WMPLib interop types the Windows Media Player control hands out: its play states, its
 ' controls (play/pause/stop/scan, a clock for the position), the media it has open and its settings.
 ' Nothing is decoded or shown. A media's duration is known only when an http server states it in the
-' X-Content-Duration header (seconds); otherwise it is 0, as for a live stream.
+' X-Content-Duration header (seconds; mms:// rolls over to http); otherwise it is 0, as for a live stream.
 Namespace WMPLib
 
     Public Enum WMPPlayState
@@ -108,6 +108,8 @@ Namespace WMPLib
             Dim path As String = url
             If Uri.TryCreate(url, UriKind.Absolute, u) AndAlso Not u.IsFile Then path = u.AbsolutePath
             name = IO.Path.GetFileNameWithoutExtension(path.Replace("\"c, "/"c).TrimEnd("/"c).Split("/"c).Last())
+            ' An mms:// address rolls over to http on the same host and port, as the player does.
+            If u IsNot Nothing AndAlso u.Scheme = "mms" Then u = New UriBuilder(u) With {.Scheme = Uri.UriSchemeHttp}.Uri
             If u IsNot Nothing AndAlso (u.Scheme = Uri.UriSchemeHttp OrElse u.Scheme = Uri.UriSchemeHttps) Then
                 Try
                     Dim req = CType(Net.WebRequest.Create(u), Net.HttpWebRequest)

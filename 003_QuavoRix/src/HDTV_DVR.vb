@@ -32,6 +32,8 @@ Public Class HDTV_DVR
 
     Public Sub New()
         InitializeComponent()
+        ' Sort reads the sort order's index from the label's Tag; the list starts in title order.
+        DVR_Sort.Tag = 0
 
         AddHandler DVRMenu.MouseDown, AddressOf DVRMenu_MouseDown
         AddHandler DVR_Header.MouseDown, AddressOf DVR_Header_MouseDown
@@ -208,9 +210,9 @@ Public Class HDTV_DVR
         Try
             Dim tsurl As New StringBuilder
 
-            ' ".sip" and "sipport" in TargetHost are placeholders, filled in with the broadcast IP
+            ' "*broadcast*" and "*port*" in TargetHost are placeholders, filled in with the broadcast IP
             ' and port before the path is added.
-            Dim _host As String = My.Settings.TargetHost.Replace(".sip", My.Settings.BroadcastIP).Replace("sipport", My.Settings.BroadcastPort)
+            Dim _host As String = My.Settings.TargetHost.Replace("*broadcast*", My.Settings.BroadcastIP).Replace("*port*", My.Settings.BroadcastPort)
 
             tsurl.Append(_host)
             tsurl.Append("/tsbroadcast")
@@ -522,7 +524,7 @@ Public Class HDTV_DVR
 
     Private Sub DVR_Space_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles DVR_Space.Paint
         'also set paint loop to refresh every 2 seconds for download completed to update
-        Me.DVR_Space.Text = "Space Used: " & PercentUsed() & "% "
+        Me.DVR_Space.Text = "Space Used: " & Math.Round(PercentUsed() * 100, 1) & "% "
 
     End Sub
 
@@ -556,6 +558,189 @@ Public Class HDTV_DVR
 
         Me.DiskArray.Text = _sb.ToString()
 
+    End Sub
+
+    ''' <summary>
+    ''' Fills Row1-Row6 with one page of the recordings, six a page, in the group order (1 title,
+    ''' 2 channel, 3 date): the title as text, Tag \broadcastid\mediaid\url, TabIndex the dvr id,
+    ''' and the channel and date on the clock image. _fromlast highlights the page's last show
+    ''' instead of its first; _cached pages through the recordings read before instead of asking the
+    ''' DVR interface again.
+    ''' </summary>
+    Public Sub BuildShows(ByVal _pagenum As Integer, ByVal _fromlast As Boolean, ByVal _grouporder As String, ByVal _cached As Boolean)
+        Try
+            If Not _cached Then
+                _recordings = DVRS.GetRecordindgs(Choose(CInt(_grouporder), "title", "channel", "date"))
+            End If
+            Dim _shows As DataTable = _recordings.Tables(0)
+
+            _showitemsperpage = DVRMenu.RowCount
+            _itemnum = _shows.Rows.Count
+            _showcount = _itemnum
+            _showpagecount = Math.Max(1, CInt(Math.Ceiling(_itemnum / _showitemsperpage)))
+            _pagecount = _showpagecount - 1
+            _showpage = Math.Min(Math.Max(_pagenum, 1), _showpagecount)
+            _page = _showpage - 1
+            ' Row1 holds the very first show only on the first page.
+            _firstshow = If(_page = 0, 1, 0)
+            _showitemnum = 0
+
+            For i As Integer = 1 To _showitemsperpage
+                Dim _row As Label = CType(DVRMenu.Controls("Row" & i), Label)
+                ClearItem(_row)
+                _row.BackgroundImage = Nothing
+                _row.ForeColor = Color.White
+                _row.AccessibleName = Nothing
+                _row.AccessibleDescription = Nothing
+                _row.AccessibleDefaultActionDescription = Nothing
+
+                Dim _item As Integer = _page * _showitemsperpage + i - 1
+                If _item < _itemnum Then
+                    Dim _show As DataRow = _shows.Rows(_item)
+                    _row.Text = _show("title") & If(_show("episodetitle") & "" <> "", " - " & _show("episodetitle"), "")
+                    _row.Tag = "\" & _show("broadcastid") & "\" & _show("mediaid") & "\" & _show("url")
+                    _row.TabIndex = _show("id")
+                    _row.AccessibleName = CStr(_show("starttime"))
+                    _row.AccessibleDescription = _show("description") & ""
+                    _row.AccessibleDefaultActionDescription = CStr(_show("channelid"))
+                    _row.ImageAlign = ContentAlignment.MiddleRight
+                    _row.Image = ShowTimeImage(_show("starttime"), DVRMenu.Width \ 4, _row.Height - 6, Brushes.White, _row.AccessibleDefaultActionDescription)
+                    _lastshow = _row.TabIndex
+                    _showitemnum += 1
+                End If
+            Next
+
+            btn_less.Visible = _page > 0
+            btn_more.Visible = _page < _pagecount
+            btn_more.Enabled = btn_more.Visible
+
+            DVRSctl = CType(DVRMenu.Controls("Row" & If(_fromlast And _showitemnum > 0, _showitemnum, 1)), Label)
+            guidetop_description.Text = Nothing
+            SetODS()
+
+        Catch ex As Exception
+            Dim LogError As ErrorLogger = New ErrorLogger()
+            LogError.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " v" & Application.ProductVersion)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Pages the list: "dwn" (and the down button's "lessmenu") to the next page with its first show
+    ''' highlighted, "moremenu" (the up button) to the previous page with its last show highlighted.
+    ''' There is no page past either end.
+    ''' </summary>
+    Public Sub Nav(ByVal _direction As String)
+        Select Case _direction
+            Case "dwn", "lessmenu"
+                If _page < _pagecount Then BuildShows(_showpage + 1, False, CInt(DVR_Sort.Tag) + 1, True)
+            Case "moremenu"
+                If _page > 0 Then BuildShows(_showpage - 1, True, CInt(DVR_Sort.Tag) + 1, True)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Each showing reads the recordings again and lists the first page in the sort order chosen;
+    ''' a recording being watched is left (its position kept) when the list comes back.
+    ''' </summary>
+    Private Sub HDTV_DVR_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Not Me.Visible Then Exit Sub
+        LeavePlayback()
+        Sort(Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' The recording highlighted on the list, or Nothing on an empty row.
+    ''' </summary>
+    Public Function SelectedShow() As DataRow
+        Try
+            Return _recordings.Tables(0).Rows.Find(DVRSctl_DVRID)
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Opens the highlighted recording's menu (play, DVR main menu, delete) in the list's place.
+    ''' </summary>
+    Public Sub SelectShow()
+        If SelectedShow() Is Nothing Then Exit Sub
+        HDTV_DVR_GO.Location = Me.Location
+        Me.Hide()
+        HDTV_DVR_GO.Show()
+    End Sub
+
+    Private _playingurl As String
+
+    ''' <summary>
+    ''' Plays the highlighted recording on the main screen's player from where it was left. A device
+    ''' the licence check refused plays nothing.
+    ''' </summary>
+    Public Function PlayShow() As Boolean
+        If Not My.Settings.DeviceOk Then Return False
+        Dim _show As DataRow = SelectedShow()
+        If _show Is Nothing Then Return False
+        LeavePlayback()
+        DVRS.Identity = _show("id")
+        _playingurl = BuildURL(_show("filename"))
+        HDTV_Screen.TV.URL = _playingurl
+        HDTV_Screen.TV.Ctlcontrols.currentPosition = _show("position")
+        _NowPlaying = True
+        HDTV_DVR_GO.Hide()
+        Me.Hide()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Leaving a recording keeps its position and length with the DVR interface; nothing is kept
+    ''' once the player has moved on to something else.
+    ''' </summary>
+    Public Sub LeavePlayback()
+        If _NowPlaying AndAlso HDTV_Screen.TV.URL = _playingurl Then
+            DVRS.SavePlaybackPosition(DVRS.Identity, CInt(HDTV_Screen.TV.currentMedia.duration), CInt(HDTV_Screen.TV.Ctlcontrols.currentPosition))
+        End If
+        _NowPlaying = False
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the highlighted recording through the DVR interface and lists the rest again, on the
+    ''' same page where it still exists.
+    ''' </summary>
+    Public Function DeleteShow() As Boolean
+        If SelectedShow() Is Nothing Then Return False
+        Dim _deleted As Boolean = DVRS.Delete(DVRSctl_DVRID)
+        BuildShows(_showpage, False, CInt(DVR_Sort.Tag) + 1, False)
+        Return _deleted
+    End Function
+
+    ''' <summary>
+    ''' The list is driven from the remote; a press on the screen brings the remote to the front.
+    ''' </summary>
+    Private Sub DVRMenu_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        RemoteControl.BringToFront()
+    End Sub
+
+    Private Sub DVR_Header_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRMenu_MouseDown(sender, e)
+    End Sub
+
+    Private Sub DiskArray_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRMenu_MouseDown(sender, e)
+    End Sub
+
+    Private Sub TitlePanel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRMenu_MouseDown(sender, e)
+    End Sub
+
+    Private Sub guidetop_description_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRMenu_MouseDown(sender, e)
+    End Sub
+
+    Private Sub HeaderPanel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRMenu_MouseDown(sender, e)
+    End Sub
+
+    Private Sub DVR_Space_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRMenu_MouseDown(sender, e)
     End Sub
 
 End Class

@@ -85,4 +85,109 @@ Partial Public Class HDTV_DVR_GO
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Each showing fills the menu from the recording highlighted on the DVR list: title and
+    ''' description, the channel's logo (the poster when none loads), how far it was watched, the
+    ''' storage line, and Play highlighted.
+    ''' </summary>
+    Private Sub HDTV_DVR_GO_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not Me.Visible Then Exit Sub
+        Dim _show As DataRow = HDTV_DVR.SelectedShow()
+        If _show Is Nothing Then Exit Sub
+        Dim _time As New TimeString(0)
+
+        _description.Text = _show("title") & vbCrLf & _show("episodetitle") & vbCrLf & vbCrLf & _show("description")
+        If Not LoadMediaArt(_mediaart, HDTV_Screen.Lineup.ChannelLogo(_show("channelid"))) Then
+            _mediaart.Image = HDTV_DVR.RecordingImage(_mediaart.Height)
+        End If
+        _Progress.Maximum = Math.Max(1, _show("duration"))
+        _Progress.Value = Math.Min(_show("position"), _Progress.Maximum)
+        _start.Text = _time.TStr(_show("position"))
+        _end.Text = _time.TStr(_show("duration"))
+        DiskArray.Text = HDTV_DVR.DiskArray.Text
+
+        ResetControls()
+        Highlight(btn0)
+    End Sub
+
+    ''' <summary>
+    ''' Marks the menu label chosen, as the DVR list marks its row.
+    ''' </summary>
+    Public Sub Highlight(ByVal _item As Label)
+        ResetControls()
+        _item.BackgroundImage = My.Resources.vivid_gradient
+        _item.ForeColor = Color.Black
+        HDTV_DVR.DVRGOctl = _item
+    End Sub
+
+    ''' <summary>
+    ''' Play: the recording plays from where it was left.
+    ''' </summary>
+    Private Sub btn0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Highlight(btn0)
+        HDTV_DVR.PlayShow()
+    End Sub
+
+    ''' <summary>
+    ''' DVR Main Menu: back to the list.
+    ''' </summary>
+    Private Sub btn1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Highlight(btn1)
+        Me.Hide()
+        HDTV_DVR.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Delete: the recording is deleted and the list shows what is left.
+    ''' </summary>
+    Private Sub btn2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Highlight(btn2)
+        HDTV_DVR.DeleteShow()
+        Me.Hide()
+        HDTV_DVR.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Companion: nothing in the program says more of it than its label, so it is only marked.
+    ''' </summary>
+    Private Sub btn3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Highlight(btn3)
+    End Sub
+
+    ''' <summary>
+    ''' The menu is driven from the remote too; a press elsewhere on the screen brings the remote to
+    ''' the front.
+    ''' </summary>
+    Private Sub DVRGOFrame_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        RemoteControl.BringToFront()
+    End Sub
+
+    Private Sub _description_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRGOFrame_MouseDown(sender, e)
+    End Sub
+
+    Private Sub _mediaart_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRGOFrame_MouseDown(sender, e)
+    End Sub
+
+    Private Sub DVRGoMenu_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRGOFrame_MouseDown(sender, e)
+    End Sub
+
+    Private Sub Panel1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRGOFrame_MouseDown(sender, e)
+    End Sub
+
+    Private Sub _Progress_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRGOFrame_MouseDown(sender, e)
+    End Sub
+
+    Private Sub DVR_Header_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRGOFrame_MouseDown(sender, e)
+    End Sub
+
+    Private Sub DiskArray_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        DVRGOFrame_MouseDown(sender, e)
+    End Sub
+
 End Class

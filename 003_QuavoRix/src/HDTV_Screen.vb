@@ -149,9 +149,23 @@ Public Class HDTV_Screen
         HDTV_Screen_KeyDown(sender, New KeyEventArgs(CType(e.nKeyCode, Keys)))
     End Sub
     ''' <summary>
-    ''' Records what is on the tuned channel (the remote's record button and shortcut).
+    ''' Records what is on the tuned channel (the remote's record button and shortcut): the guide's
+    ''' show airing now on it, through the DVR interface, unless it is recorded already.
     ''' </summary>
     Public Sub Record()
+        If Not My.Settings.DeviceOk Then Exit Sub
+        Try
+            Dim guide As New DataSet
+            guide.ReadXml(My.Settings.ProgramGuide.Replace(My.Resources.replace, My.Settings.ServiceHost))
+            For Each show As DataRow In guide.Tables(0).Select("channelid = " & My.Settings.LastChannel)
+                If show("starttime") <= Now AndAlso Now < CDate(show("starttime")).AddMinutes(show("runtime")) Then
+                    If Not HDTV_DVR.DVRS.CheckForRecording(show("broadcastid")) Then HDTV_DVR.DVRS.Record(show("broadcastid"))
+                End If
+            Next
+        Catch ex As Exception
+            Dim _log As New ErrorLogger
+            _log.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName & " " & Application.ProductVersion)
+        End Try
     End Sub
 
     ''' <summary>

@@ -22,10 +22,10 @@ startprocess:
 
             Dim ds As New System.Data.DataSet
 
-            ' Each request swaps the "servicehost" placeholder in DVRInterface for
+            ' Each request swaps the *webcast* placeholder in DVRInterface for
             ' My.Settings.ServiceHost, then appends the path and query. _current is sent as 0 when
             ' omitted.
-            ds.ReadXml(My.Settings.DVRInterface.Replace("servicehost", My.Settings.ServiceHost) & _
+            ds.ReadXml(My.Settings.DVRInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & "/" & _
           "Account/savedvrpos?id=" & _dvrid & "&_current=" & _current & "&_duration=" & _duration)
 
             ' The reply's first cell of the first table is returned as text.
@@ -46,7 +46,7 @@ startprocess:
 
             Dim ds As New System.Data.DataSet
 
-            ds.ReadXml(My.Settings.DVRInterface.Replace("servicehost", My.Settings.ServiceHost) & _
+            ds.ReadXml(My.Settings.DVRInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & "/" & _
           "Account/deletedvr?id=" & _id)
             ' Makes the first column a unique primary key, so a reply with duplicate values there
             ' throws. The value is read from a column named Exists.
@@ -65,7 +65,7 @@ startprocess:
 
             Dim ds As New System.Data.DataSet
 
-            ds.ReadXml(My.Settings.DVRInterface.Replace("servicehost", My.Settings.ServiceHost) & _
+            ds.ReadXml(My.Settings.DVRInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & "/" & _
             "Account/deletedvrbybroadcast?_id=" & _id & "&name=" & My.Settings.Account & "&serial=" & My.Settings.DeviceID)
 
             ds.Tables(0).Constraints.Add("Exists", ds.Tables(0).Columns(0), True)
@@ -92,7 +92,7 @@ startprocess:
 
             Dim ds As New System.Data.DataSet
 
-            ds.ReadXml(My.Settings.DVRInterface.Replace("servicehost", My.Settings.ServiceHost) & _
+            ds.ReadXml(My.Settings.DVRInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & "/" & _
                   "Account/getavailabledvrs?name=" & My.Settings.Account & "&serial=" & My.Settings.DeviceID & "&sort=" & _sort)
             ds.Tables(0).Constraints.Add("Exists", ds.Tables(0).Columns(0), True)
 
@@ -113,7 +113,7 @@ startprocess:
 
             Dim ds As New System.Data.DataSet
 
-            ds.ReadXml(My.Settings.DVRInterface.Replace("servicehost", My.Settings.ServiceHost) & _
+            ds.ReadXml(My.Settings.DVRInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & "/" & _
             "Account/getdvrgb?name=" & My.Settings.Account & "&serial=" & My.Settings.DeviceID)
 
             ' Any failure gives 0, the same value as no storage used.
@@ -124,13 +124,29 @@ startprocess:
         GoTo skip
 skip:
     End Function
+    ''' <summary>
+    ''' Records a broadcast through the DVR interface for this account and device; True once the
+    ''' interface holds the recording. Any failure reads as "not recorded".
+    ''' </summary>
+    Function Record(ByVal _broadcastid As Integer) As Boolean
+        Try
+            Dim ds As New System.Data.DataSet
+
+            ds.ReadXml(My.Settings.DVRInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & "/" & _
+                  "Account/recorddvr?name=" & My.Settings.Account & "&serial=" & My.Settings.DeviceID & "&_broadcastid=" & _broadcastid)
+
+            Return ds.Tables(0).Rows(0)("Exists")
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
     Public _currentstring As String
     Public _durationstring As String
     Function CheckForRecording(ByVal _broadcastid As Integer) As Boolean
         Try
             Dim ds As New System.Data.DataSet
 
-            ds.ReadXml(My.Settings.DVRInterface.Replace("servicehost", My.Settings.ServiceHost) & _
+            ds.ReadXml(My.Settings.DVRInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & "/" & _
                   "Account/checkdvr?name=" & My.Settings.Account & "&serial=" & My.Settings.DeviceID & "&_broadcastid=" & _broadcastid)
 
             ' Any failure, including a missing row or column, reads as "not recorded".

@@ -1,5 +1,7 @@
-' Tests of QuavoRix's DVR: the local DVR database (DVRService and the DS001DataSet table adapter on
-' the SQL CE stand-in, a SQLite file beside the program).
+' Tests of QuavoRix's DVR: recording from the remote, the DVR screens (HDTV_DVR, HDTV_DVR_GO) over the
+' webcast stand-in's DVR interface, and the local DVR database (DVRService and the DS001DataSet table
+' adapter on the SQL CE stand-in, a SQLite file beside the program). Each test records under its own
+' account, so the recordings the stand-in keeps don't mix.
 Public Class DVRTests
     Implements IClassFixture(Of WebcastFixture)
 
@@ -7,6 +9,190 @@ Public Class DVRTests
 
     Public Sub New(ByVal webcast As WebcastFixture)
         _webcast = webcast
+    End Sub
+
+    Private Shared Function DefaultForm(Of T As Form)() As T
+        Dim forms As Object = GetType(QuavoRix.HDTV_DVR).Assembly.GetType("QuavoRix.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
+        Return forms.GetType().GetProperty(GetType(T).Name).GetValue(forms)
+    End Function
+
+    Private Shared Function Find(ByVal form As Form, ByVal name As String) As Control
+        Return form.Controls.Find(name, True)(0)
+    End Function
+
+    ' The DVR list under a new account holding the first show of each of the first channels of the guide
+    ' (recorded through the DVR interface), not yet shown.
+    Private Function Recorded(ByVal account As String, ByVal channels As Integer) As QuavoRix.HDTV_DVR
+        WebcastFixture.Settings()("Account") = account
+        Dim dvr As QuavoRix.HDTV_DVR = DefaultForm(Of QuavoRix.HDTV_DVR)()
+        dvr.Hide()
+        Dim guide As New Data.DataSet
+        guide.ReadXml("http://" & _webcast.Host & "/schemas_local/guide.aspx")
+        For Each show As Data.DataRow In guide.Tables(0).Rows.Cast(Of Data.DataRow).GroupBy(Function(r) r("channelid")).Take(channels).Select(Function(g) g.First())
+            Assert.True(dvr.DVRS.Record(show("broadcastid")))
+        Next
+        Return dvr
+    End Function
+
+    Private Shared Function Row(ByVal dvr As QuavoRix.HDTV_DVR, ByVal n As Integer) As Label
+        Return Find(dvr, "Row" & n)
+    End Function
+
+    ' Q7: the remote's record button records the show airing on the tuned channel, once, and only
+    ' behind the licence check.
+    <Fact>
+    Public Sub Record_FromRemote_RecordsShowOnTunedChannel()
+        Dim dvr As QuavoRix.HDTV_DVR = Recorded("rec", 0)
+        Dim screen As QuavoRix.HDTV_Screen = DefaultForm(Of QuavoRix.HDTV_Screen)()
+        screen.LoadLineup()
+        WebcastFixture.Settings()("LastChannel") = 2
+        screen.Record()
+        Assert.Equal(0, dvr.DVRS.GetRecordindgs("date").Tables(0).Rows.Count)
+
+        WebcastFixture.Settings()("DeviceOk") = True
+        Try
+            screen.Tune(2)
+            screen.Record()
+            screen.Record()
+            screen.Tune(4)
+            screen.Record()
+        Finally
+            WebcastFixture.Settings()("DeviceOk") = False
+        End Try
+
+        Dim shows As Data.DataTable = dvr.DVRS.GetRecordindgs("channel").Tables(0)
+        Assert.Equal({2, 4}, shows.Rows.Cast(Of Data.DataRow).Select(Function(r) CInt(r("channelid"))))
+        Assert.True(dvr.DVRS.CheckForRecording(shows.Rows(1)("broadcastid")))
+        Assert.True(shows.Rows(0)("starttime") <= Now)
+    End Sub
+
+    ' Q7: shown, the DVR list fills its rows with the recordings in title order: title, Tag
+    ' \broadcastid\mediaid\url, dvr id as TabIndex and the clock image; the first row is highlighted.
+    <Fact>
+    Public Sub HDTV_DVR_Shown_ListsRecordings()
+        Dim dvr As QuavoRix.HDTV_DVR = Recorded("list", 2)
+        dvr.Show()
+        Dim show As Data.DataRow = dvr._recordings.Tables(0).Rows(0)
+
+        Assert.Equal("Good Day", Row(dvr, 1).Text)
+        Assert.Equal("Morning Edition - Holiday Travel", Row(dvr, 2).Text)
+        Assert.Equal("\" & show("broadcastid") & "\" & show("mediaid") & "\" & show("url"), Row(dvr, 1).Tag)
+        Assert.Equal(show("id"), Row(dvr, 1).TabIndex)
+        Assert.NotNull(Row(dvr, 1).Image)
+        Assert.Same(Row(dvr, 1), dvr.DVRSctl)
+        Assert.Equal("", Row(dvr, 3).Text)
+        dvr.Hide()
+    End Sub
+
+    ' Q7: Sort steps through title, channel and date (wrapping at both ends) and lists again.
+    <Fact>
+    Public Sub Sort_StepsThroughOrders()
+        Dim dvr As QuavoRix.HDTV_DVR = Recorded("sort", 2)
+        dvr.Show()
+        dvr.Sort("up")
+        Assert.Equal("Sort Order: (Channel)", Find(dvr, "DVR_Sort").Text)
+        Assert.Equal("Morning Edition - Holiday Travel", Row(dvr, 1).Text)
+        dvr.Sort("down")
+        dvr.Sort("down")
+        Assert.Equal("Sort Order: (Date)", Find(dvr, "DVR_Sort").Text)
+        dvr.Sort("up")
+        Assert.Equal("Sort Order: (Title)", Find(dvr, "DVR_Sort").Text)
+        Assert.Equal("Good Day", Row(dvr, 1).Text)
+        dvr.Hide()
+    End Sub
+
+    ' Q7: moving down past Row6 turns to the next page, moving up from its Row1 back to the last row of
+    ' the page before; the first show's row and the last show's row stop the highlight.
+    <Fact>
+    Public Sub NavDownUp_PagesAtTheRowsEnds()
+        Dim dvr As QuavoRix.HDTV_DVR = Recorded("pages", 8)
+        dvr.Show()
+        dvr.NavUp()
+        Assert.Equal("Row1", dvr.DVRSctl.Name)
+        For i As Integer = 1 To 6
+            dvr.NavDown()
+        Next
+        Assert.Equal(2, dvr._showpage)
+        Assert.Equal("Row1", dvr.DVRSctl.Name)
+        Assert.Equal("", Row(dvr, 3).Text)
+        Assert.True(Find(dvr, "btn_less").Visible)
+        dvr.NavDown()
+        dvr.NavDown()
+        Assert.Equal("Row2", dvr.DVRSctl.Name)
+        dvr.NavUp()
+        dvr.NavUp()
+        Assert.Equal(1, dvr._showpage)
+        Assert.Equal("Row6", dvr.DVRSctl.Name)
+        dvr.Hide()
+    End Sub
+
+    ' Q7: a chosen recording plays on the main screen from the DVR interface's broadcast address
+    ' (BuildURL over TargetHost and the antenna's address), behind the licence check; back on the list
+    ' its position is kept.
+    <Fact>
+    Public Sub PlayShow_PlaysRecordingAndKeepsPosition()
+        Dim dvr As QuavoRix.HDTV_DVR = Recorded("play", 1)
+        Using splash As New QuavoRix.WMCTVHD_Splash
+            splash.GetAntenna()
+        End Using
+        Dim tv As AxWMPLib.AxWindowsMediaPlayer = Find(DefaultForm(Of QuavoRix.HDTV_Screen)(), "TV")
+        dvr.Show()
+        dvr.SelectShow()
+        Dim go As QuavoRix.HDTV_DVR_GO = DefaultForm(Of QuavoRix.HDTV_DVR_GO)()
+        Assert.True(go.Visible)
+        Assert.StartsWith("Morning Edition", Find(go, "_description").Text)
+        Assert.False(dvr.PlayShow())
+
+        WebcastFixture.Settings()("DeviceOk") = True
+        Try
+            Assert.True(dvr.PlayShow())
+        Finally
+            WebcastFixture.Settings()("DeviceOk") = False
+        End Try
+        Dim show As Data.DataRow = dvr._recordings.Tables(0).Rows(0)
+        Assert.Equal("mms://" & _webcast.Host & "//tsbroadcast//" & WebcastFixture.Settings()("DeviceID") & "//" & show("id") & ".ts", tv.URL)
+        Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, tv.playState)
+        Assert.Equal(show("duration"), CInt(tv.currentMedia.duration))
+        Assert.False(go.Visible)
+
+        tv.Ctlcontrols.currentPosition = 600
+        dvr.Show()
+        Assert.InRange(CInt(dvr.SelectedShow()("position")), 600, 610)
+        dvr.Hide()
+    End Sub
+
+    ' Q7: deleting the chosen recording lists the others again.
+    <Fact>
+    Public Sub DeleteShow_RemovesRecording()
+        Dim dvr As QuavoRix.HDTV_DVR = Recorded("delete", 2)
+        dvr.Show()
+        Assert.True(dvr.DeleteShow())
+        Assert.Equal("Morning Edition - Holiday Travel", Row(dvr, 1).Text)
+        Assert.Equal("", Row(dvr, 2).Text)
+        Assert.Equal(1, dvr.DVRS.GetRecordindgs("title").Tables(0).Rows.Count)
+        dvr.Hide()
+    End Sub
+
+    ' Q7: the space used is the recordings' size over the room of the DVR disks the settings name
+    ' (20 GB kept free, +60 for DVR80), shown as a percentage with the disks on the storage line.
+    <Fact>
+    Public Sub SpaceUsed_ShowsPercentOfDisks()
+        Dim dvr As QuavoRix.HDTV_DVR = Recorded("space", 2)
+        Dim gb As Decimal
+        WebcastFixture.Settings()("DVR80") = True
+        Try
+            dvr.Show()
+            gb = dvr._recordings.Tables(0).Rows.Cast(Of Data.DataRow).Sum(Function(r) CDec(r("sizegb")))
+            Assert.Equal(gb, dvr.SpaceUsed())
+            Assert.Equal(gb / 80, dvr.PercentUsed())
+            Find(dvr, "DVR_Space").Refresh()
+            Find(dvr, "DiskArray").Refresh()
+            Assert.Equal("Space Used: " & Math.Round(gb / 80 * 100, 1) & "% ", Find(dvr, "DVR_Space").Text)
+            Assert.Equal("  Used MB  1 x 500 Blu-ray DVR  None  None", Find(dvr, "DiskArray").Text)
+        Finally
+            WebcastFixture.Settings()("DVR80") = False
+            dvr.Hide()
+        End Try
     End Sub
 
     ' Q8: a recording added to the dvr table is found by its id and broadcast time, and is gone once deleted.

@@ -4,7 +4,17 @@
 Public Class WebcastFixture
     Public ReadOnly Host As String
 
+    ' One stand-in serves every test class of the run: with a second HttpListener in the process, Mono
+    ' now and then dies on an accept (EndPointListener.ProcessAccept, ArgumentNullException).
+    Private Shared _host As String
+
     Public Sub New()
+        If _host IsNot Nothing Then
+            Host = _host
+            Settings("ServiceHost") = Host
+            Settings("WebcastIP") = Host
+            Return
+        End If
         Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         probe.Start()
         Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
@@ -13,6 +23,7 @@ Public Class WebcastFixture
         server.IsBackground = True
         server.Start()
         Host = "127.0.0.1:" & port
+        _host = Host
         For i As Integer = 1 To 50
             Try
                 Using client As New Net.Sockets.TcpClient("127.0.0.1", port)

@@ -644,6 +644,8 @@ Public Class HDTV_DVR
     ''' </summary>
     Private Sub HDTV_DVR_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Me.Visible Then Exit Sub
+        HDTV_Screen.Place(Me, ContentAlignment.MiddleCenter)
+        Me.TopMost = True ' over the picture, as HDTV_DVR_GO and the other screens are
         LeavePlayback()
         Sort(Nothing)
     End Sub
@@ -664,16 +666,15 @@ Public Class HDTV_DVR
     ''' </summary>
     Public Sub SelectShow()
         If SelectedShow() Is Nothing Then Exit Sub
-        HDTV_DVR_GO.Location = Me.Location
         Me.Hide()
-        HDTV_DVR_GO.Show()
+        HDTV_Screen.Place(HDTV_DVR_GO, ContentAlignment.MiddleCenter)
     End Sub
 
     Private _playingurl As String
 
     ''' <summary>
-    ''' Plays the highlighted recording on the main screen's player from where it was left. A device
-    ''' the licence check refused plays nothing.
+    ''' Plays the highlighted recording on the main screen's player from where it was left, its title,
+    ''' progress and time over the picture. A device the licence check refused plays nothing.
     ''' </summary>
     Public Function PlayShow() As Boolean
         If Not My.Settings.DeviceOk Then Return False
@@ -687,6 +688,11 @@ Public Class HDTV_DVR
         _NowPlaying = True
         HDTV_DVR_GO.Hide()
         Me.Hide()
+        OnDemandProgressBarTitle.Show()
+        OnDemandProgressBarTitle._title.Text = DVRSctl.Text
+        OnDemandProgressBar.Show()
+        OnDemandProgressBarTime.Show()
+        OnDemandProgressBarTime.Play()
         Return True
     End Function
 

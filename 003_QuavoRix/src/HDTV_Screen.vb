@@ -307,11 +307,13 @@ Public Class HDTV_Screen
     End Sub
 
     ''' <summary>
-    ''' Hides the screens shown over live TV: guide, guide info, DVR, ad screen and the overlays.
+    ''' Leaves a recording being watched (its position kept) and hides the screens shown over live TV:
+    ''' guide, guide info, DVR, ad screen and the overlays.
     ''' </summary>
     Public Sub CloseScreens()
+        HDTV_DVR.LeavePlayback()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-            If TypeOf f Is HDTV_Guide OrElse TypeOf f Is HDTV_GuideInfo OrElse TypeOf f Is HDTV_DVR OrElse TypeOf f Is HDTV_AdScreen OrElse
+            If TypeOf f Is HDTV_Guide OrElse TypeOf f Is HDTV_GuideInfo OrElse TypeOf f Is HDTV_DVR OrElse TypeOf f Is HDTV_DVR_GO OrElse TypeOf f Is HDTV_AdScreen OrElse
                TypeOf f Is HDTV_Guide_Short OrElse TypeOf f Is DisplayTime OrElse TypeOf f Is DisplayChannel OrElse TypeOf f Is DisplayTuner OrElse
                TypeOf f Is DisplayVolume OrElse TypeOf f Is TVRatings OrElse TypeOf f Is OnDemandProgressBar OrElse
                TypeOf f Is OnDemandProgressBarTime OrElse TypeOf f Is OnDemandProgressBarTitle Then f.Hide()

@@ -111,6 +111,7 @@ Public Class RemoteControl
     End Sub
 
     Private Sub btn_play_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If HDTV_DVR.Visible OrElse HDTV_DVR_GO.Visible Then HDTV_DVR.PlayShow() : Exit Sub
         HDTV_Screen.TV.Ctlcontrols.play()
         ShowTransport().Play()
     End Sub
@@ -176,6 +177,7 @@ Public Class RemoteControl
     End Sub
 
     Private Sub btn_guide_ok_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If HDTV_DVR.Visible Then HDTV_DVR.SelectShow() : Exit Sub
         HDTV_GuideInfo.Show()
     End Sub
 
@@ -425,5 +427,21 @@ Public Class RemoteControl
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' While the DVR list is up, the guide's arrows move its highlight (up/down, a page with page
+    ''' up/down) and left/right change its sort order; OK opens the show's menu and play plays it.
+    ''' </summary>
+    Private Sub DVRNav(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_guide_up.Click, btn_guide_down.Click, btn_guide_left.Click, btn_guide_right.Click, btn_guide_pageup.Click, btn_guide_pagedown.Click
+        If Not HDTV_DVR.Visible Then Exit Sub
+        Select Case True
+            Case sender Is btn_guide_up : HDTV_DVR.NavUp()
+            Case sender Is btn_guide_down : HDTV_DVR.NavDown()
+            Case sender Is btn_guide_left : HDTV_DVR.Sort("down")
+            Case sender Is btn_guide_right : HDTV_DVR.Sort("up")
+            Case sender Is btn_guide_pageup : HDTV_DVR.Nav("moremenu")
+            Case sender Is btn_guide_pagedown : HDTV_DVR.Nav("dwn")
+        End Select
+    End Sub
 
 End Class

@@ -154,6 +154,8 @@ Public Class DVRTests
         Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, tv.playState)
         Assert.Equal(show("duration"), CInt(tv.currentMedia.duration))
         Assert.False(go.Visible)
+        Assert.Equal("Morning Edition - Holiday Travel", Find(DefaultForm(Of QuavoRix.OnDemandProgressBarTitle)(), "_title").Text)
+        Assert.True(DefaultForm(Of QuavoRix.OnDemandProgressBarTime)().Visible)
 
         tv.Ctlcontrols.currentPosition = 600
         dvr.Show()

@@ -39,7 +39,7 @@ Public Class DVRTests
     End Function
 
     ' Q7: the remote's record button records the show airing on the tuned channel, once, and only
-    ' behind the licence check.
+    ' behind the licence check; deleting by broadcast drops the recording.
     <Fact>
     Public Sub Record_FromRemote_RecordsShowOnTunedChannel()
         Dim dvr As QuavoRix.HDTV_DVR = Recorded("rec", 0)
@@ -64,6 +64,9 @@ Public Class DVRTests
         Assert.Equal({2, 4}, shows.Rows.Cast(Of Data.DataRow).Select(Function(r) CInt(r("channelid"))))
         Assert.True(dvr.DVRS.CheckForRecording(shows.Rows(1)("broadcastid")))
         Assert.True(shows.Rows(0)("starttime") <= Now)
+
+        Assert.True(dvr.DVRS.DeleteByBroadcast(shows.Rows(1)("broadcastid")))
+        Assert.False(dvr.DVRS.CheckForRecording(shows.Rows(1)("broadcastid")))
     End Sub
 
     ' Q7: shown, the DVR list fills its rows with the recordings in title order: title, Tag

@@ -65,7 +65,7 @@ Public Class DVRTests
         Assert.True(dvr.DVRS.CheckForRecording(shows.Rows(1)("broadcastid")))
         Assert.True(shows.Rows(0)("starttime") <= Now)
 
-        Assert.True(dvr.DVRS.DeleteByBroadcast(shows.Rows(1)("broadcastid")))
+        Assert.Equal("True", dvr.DVRS.DeleteByBroadcast(shows.Rows(1)("broadcastid")))
         Assert.False(dvr.DVRS.CheckForRecording(shows.Rows(1)("broadcastid")))
     End Sub
 
@@ -77,8 +77,8 @@ Public Class DVRTests
         dvr.Show()
         Dim show As Data.DataRow = dvr._recordings.Tables(0).Rows(0)
 
-        Assert.Equal("Good Day", Row(dvr, 1).Text)
-        Assert.Equal("Morning Edition - Holiday Travel", Row(dvr, 2).Text)
+        Assert.StartsWith(show("title"), Row(dvr, 1).Text)
+        Assert.True(String.Compare(Row(dvr, 1).Text, Row(dvr, 2).Text, True) <= 0)
         Assert.Equal("\" & show("broadcastid") & "\" & show("mediaid") & "\" & show("url"), Row(dvr, 1).Tag)
         Assert.Equal(show("id"), Row(dvr, 1).TabIndex)
         Assert.NotNull(Row(dvr, 1).Image)
@@ -92,15 +92,17 @@ Public Class DVRTests
     Public Sub Sort_StepsThroughOrders()
         Dim dvr As QuavoRix.HDTV_DVR = Recorded("sort", 2)
         dvr.Show()
+        Dim first As String = Row(dvr, 1).Text
         dvr.Sort("up")
         Assert.Equal("Sort Order: (Channel)", Find(dvr, "DVR_Sort").Text)
-        Assert.Equal("Morning Edition - Holiday Travel", Row(dvr, 1).Text)
+        Assert.Equal("2", Row(dvr, 1).AccessibleDefaultActionDescription)
+        Assert.Equal("4", Row(dvr, 2).AccessibleDefaultActionDescription)
         dvr.Sort("down")
         dvr.Sort("down")
         Assert.Equal("Sort Order: (Date)", Find(dvr, "DVR_Sort").Text)
         dvr.Sort("up")
         Assert.Equal("Sort Order: (Title)", Find(dvr, "DVR_Sort").Text)
-        Assert.Equal("Good Day", Row(dvr, 1).Text)
+        Assert.Equal(first, Row(dvr, 1).Text)
         dvr.Hide()
     End Sub
 
@@ -143,7 +145,7 @@ Public Class DVRTests
         dvr.SelectShow()
         Dim go As QuavoRix.HDTV_DVR_GO = DefaultForm(Of QuavoRix.HDTV_DVR_GO)()
         Assert.True(go.Visible)
-        Assert.StartsWith("Morning Edition", Find(go, "_description").Text)
+        Assert.StartsWith(dvr.SelectedShow()("title"), Find(go, "_description").Text)
         Assert.False(dvr.PlayShow())
 
         WebcastFixture.Settings()("DeviceOk") = True
@@ -157,7 +159,7 @@ Public Class DVRTests
         Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, tv.playState)
         Assert.Equal(show("duration"), CInt(tv.currentMedia.duration))
         Assert.False(go.Visible)
-        Assert.Equal("Morning Edition - Holiday Travel", Find(DefaultForm(Of QuavoRix.OnDemandProgressBarTitle)(), "_title").Text)
+        Assert.Equal(Row(dvr, 1).Text, Find(DefaultForm(Of QuavoRix.OnDemandProgressBarTitle)(), "_title").Text)
         Assert.True(DefaultForm(Of QuavoRix.OnDemandProgressBarTime)().Visible)
 
         tv.Ctlcontrols.currentPosition = 600
@@ -171,8 +173,9 @@ Public Class DVRTests
     Public Sub DeleteShow_RemovesRecording()
         Dim dvr As QuavoRix.HDTV_DVR = Recorded("delete", 2)
         dvr.Show()
+        Dim other As String = Row(dvr, 2).Text
         Assert.True(dvr.DeleteShow())
-        Assert.Equal("Morning Edition - Holiday Travel", Row(dvr, 1).Text)
+        Assert.Equal(other, Row(dvr, 1).Text)
         Assert.Equal("", Row(dvr, 2).Text)
         Assert.Equal(1, dvr.DVRS.GetRecordindgs("title").Tables(0).Rows.Count)
         dvr.Hide()

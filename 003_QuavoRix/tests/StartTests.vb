@@ -3,14 +3,13 @@
 ' refuses every device.
 Public Class WebcastFixture
     Public ReadOnly Host As String
-
-    ' One stand-in serves every test class of the run: with a second HttpListener in the process, Mono
-    ' now and then dies on an accept (EndPointListener.ProcessAccept, ArgumentNullException).
-    Private Shared _host As String
+    ' One stand-in serves every test class: a third HttpListener in the same Mono process makes an
+    ' accept fail with an unhandled ArgumentNullException that ends the run.
+    Private Shared _started As String
 
     Public Sub New()
-        If _host IsNot Nothing Then
-            Host = _host
+        If _started IsNot Nothing Then
+            Host = _started
             Settings("ServiceHost") = Host
             Settings("WebcastIP") = Host
             Return
@@ -23,7 +22,7 @@ Public Class WebcastFixture
         server.IsBackground = True
         server.Start()
         Host = "127.0.0.1:" & port
-        _host = Host
+        _started = Host
         For i As Integer = 1 To 50
             Try
                 Using client As New Net.Sockets.TcpClient("127.0.0.1", port)

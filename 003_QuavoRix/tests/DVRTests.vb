@@ -3,7 +3,7 @@
 ' adapter on the SQL CE stand-in, a SQLite file beside the program). Each test records under its own
 ' account, so the recordings the stand-in keeps don't mix.
 Public Class DVRTests
-    Implements IClassFixture(Of WebcastFixture)
+    Implements IClassFixture(Of WebcastFixture), IDisposable
 
     Private ReadOnly _webcast As WebcastFixture
 
@@ -11,21 +11,15 @@ Public Class DVRTests
         _webcast = webcast
     End Sub
 
-    Private Shared Function DefaultForm(Of T As Form)() As T
-        Dim forms As Object = GetType(QuavoRix.HDTV_DVR).Assembly.GetType("QuavoRix.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
-        Return forms.GetType().GetProperty(GetType(T).Name).GetValue(forms)
-    End Function
-
-    Private Shared Function Find(ByVal form As Form, ByVal name As String) As Control
-        Return form.Controls.Find(name, True)(0)
-    End Function
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
 
     ' The DVR list under a new account holding the first show of each of the first channels of the guide
     ' (recorded through the DVR interface), not yet shown.
     Private Function Recorded(ByVal account As String, ByVal channels As Integer) As QuavoRix.HDTV_DVR
         WebcastFixture.Settings()("Account") = account
         Dim dvr As QuavoRix.HDTV_DVR = DefaultForm(Of QuavoRix.HDTV_DVR)()
-        dvr.Hide()
         Dim guide As New Data.DataSet
         guide.ReadXml("http://" & _webcast.Host & "/schemas_local/guide.aspx")
         For Each show As Data.DataRow In guide.Tables(0).Rows.Cast(Of Data.DataRow).GroupBy(Function(r) r("channelid")).Take(channels).Select(Function(g) g.First())
@@ -50,15 +44,11 @@ Public Class DVRTests
         Assert.Equal(0, dvr.DVRS.GetRecordindgs("date").Tables(0).Rows.Count)
 
         WebcastFixture.Settings()("DeviceOk") = True
-        Try
-            screen.Tune(2)
-            screen.Record()
-            screen.Record()
-            screen.Tune(4)
-            screen.Record()
-        Finally
-            WebcastFixture.Settings()("DeviceOk") = False
-        End Try
+        screen.Tune(2)
+        screen.Record()
+        screen.Record()
+        screen.Tune(4)
+        screen.Record()
 
         Dim shows As Data.DataTable = dvr.DVRS.GetRecordindgs("channel").Tables(0)
         Assert.Equal({2, 4}, shows.Rows.Cast(Of Data.DataRow).Select(Function(r) CInt(r("channelid"))))
@@ -84,7 +74,6 @@ Public Class DVRTests
         Assert.NotNull(Row(dvr, 1).Image)
         Assert.Same(Row(dvr, 1), dvr.DVRSctl)
         Assert.Equal("", Row(dvr, 3).Text)
-        dvr.Hide()
     End Sub
 
     ' Q7: Sort steps through title, channel and date (wrapping at both ends) and lists again.
@@ -103,7 +92,6 @@ Public Class DVRTests
         dvr.Sort("up")
         Assert.Equal("Sort Order: (Title)", Find(dvr, "DVR_Sort").Text)
         Assert.Equal(first, Row(dvr, 1).Text)
-        dvr.Hide()
     End Sub
 
     ' Q7: moving down past Row6 turns to the next page, moving up from its Row1 back to the last row of
@@ -128,7 +116,6 @@ Public Class DVRTests
         dvr.NavUp()
         Assert.Equal(1, dvr._showpage)
         Assert.Equal("Row6", dvr.DVRSctl.Name)
-        dvr.Hide()
     End Sub
 
     ' Q7: a chosen recording plays on the main screen from the DVR interface's broadcast address
@@ -149,11 +136,7 @@ Public Class DVRTests
         Assert.False(dvr.PlayShow())
 
         WebcastFixture.Settings()("DeviceOk") = True
-        Try
-            Assert.True(dvr.PlayShow())
-        Finally
-            WebcastFixture.Settings()("DeviceOk") = False
-        End Try
+        Assert.True(dvr.PlayShow())
         Dim show As Data.DataRow = dvr._recordings.Tables(0).Rows(0)
         Assert.Equal("mms://" & _webcast.Host & "//tsbroadcast//" & WebcastFixture.Settings()("DeviceID") & "//" & show("id") & ".ts", tv.URL)
         Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, tv.playState)
@@ -163,9 +146,9 @@ Public Class DVRTests
         Assert.True(DefaultForm(Of QuavoRix.OnDemandProgressBarTime)().Visible)
 
         tv.Ctlcontrols.currentPosition = 600
+        DefaultForm(Of QuavoRix.HDTV_Screen)().CloseScreens()
         dvr.Show()
         Assert.InRange(CInt(dvr.SelectedShow()("position")), 600, 610)
-        dvr.Hide()
     End Sub
 
     ' Q7: deleting the chosen recording lists the others again.
@@ -178,7 +161,6 @@ Public Class DVRTests
         Assert.Equal(other, Row(dvr, 1).Text)
         Assert.Equal("", Row(dvr, 2).Text)
         Assert.Equal(1, dvr.DVRS.GetRecordindgs("title").Tables(0).Rows.Count)
-        dvr.Hide()
     End Sub
 
     ' Q7: the space used is the recordings' size over the room of the DVR disks the settings name
@@ -199,7 +181,6 @@ Public Class DVRTests
             Assert.Equal("  Used MB  1 x 500 Blu-ray DVR  None  None", Find(dvr, "DiskArray").Text)
         Finally
             WebcastFixture.Settings()("DVR80") = False
-            dvr.Hide()
         End Try
     End Sub
 

@@ -151,6 +151,25 @@ Public Class DVRTests
         Assert.InRange(CInt(dvr.SelectedShow()("position")), 600, 610)
     End Sub
 
+    ' Q7: while the DVR list is up, the remote's guide arrows move and sort it, OK opens the show's menu
+    ' and play plays the show.
+    <Fact>
+    Public Sub Remote_DrivesDVRList()
+        Dim dvr As QuavoRix.HDTV_DVR = Recorded("remote", 2)
+        Dim remote As QuavoRix.RemoteControl = DefaultForm(Of QuavoRix.RemoteControl)()
+        Press(remote, "btn_dvr_Click")
+        Press(remote, "DVRNav", Find(remote, "btn_guide_down"), EventArgs.Empty)
+        Assert.Equal("Row2", dvr.DVRSctl.Name)
+        Press(remote, "DVRNav", Find(remote, "btn_guide_right"), EventArgs.Empty)
+        Assert.Equal("Sort Order: (Channel)", Find(dvr, "DVR_Sort").Text)
+
+        Press(remote, "btn_guide_ok_Click")
+        Assert.True(DefaultForm(Of QuavoRix.HDTV_DVR_GO)().Visible)
+        WebcastFixture.Settings()("DeviceOk") = True
+        Press(remote, "btn_play_Click")
+        Assert.EndsWith("//" & dvr.SelectedShow()("id") & ".ts", Player(DefaultForm(Of QuavoRix.HDTV_Screen)()).URL)
+    End Sub
+
     ' Q7: deleting the chosen recording lists the others again.
     <Fact>
     Public Sub DeleteShow_RemovesRecording()

@@ -96,10 +96,7 @@ Public Class HDTV_GuideInfo
                 SetReminder.Show()
             Case 2
                 Try
-                    ' The DVR interface's record entry point (XMLDVRService.Record) comes with the DVR
-                    ' screens; it is called late bound.
-                    Dim dvr As Object = New XMLDVRService
-                    Recorded = dvr.Record(show("broadcastid"))
+                    Recorded = New XMLDVRService().Record(show("broadcastid"))
                 Catch ex As Exception
                     Dim el As New ErrorLogger
                     el.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " " & Application.ProductVersion)

@@ -701,9 +701,14 @@ Public Class HDTV_DVR
     ''' once the player has moved on to something else.
     ''' </summary>
     Public Sub LeavePlayback()
-        If _NowPlaying AndAlso HDTV_Screen.TV.URL = _playingurl Then
-            DVRS.SavePlaybackPosition(DVRS.Identity, CInt(HDTV_Screen.TV.currentMedia.duration), CInt(HDTV_Screen.TV.Ctlcontrols.currentPosition))
-        End If
+        Try
+            If _NowPlaying AndAlso HDTV_Screen.TV.URL = _playingurl Then
+                DVRS.SavePlaybackPosition(DVRS.Identity, CInt(HDTV_Screen.TV.currentMedia.duration), CInt(HDTV_Screen.TV.Ctlcontrols.currentPosition))
+            End If
+        Catch ex As Exception
+            Dim LogError As ErrorLogger = New ErrorLogger()
+            LogError.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " v" & Application.ProductVersion)
+        End Try
         _NowPlaying = False
     End Sub
 
@@ -713,7 +718,13 @@ Public Class HDTV_DVR
     ''' </summary>
     Public Function DeleteShow() As Boolean
         If SelectedShow() Is Nothing Then Return False
-        Dim _deleted As Boolean = DVRS.Delete(DVRSctl_DVRID)
+        Dim _deleted As Boolean
+        Try
+            _deleted = DVRS.Delete(DVRSctl_DVRID)
+        Catch ex As Exception
+            Dim LogError As ErrorLogger = New ErrorLogger()
+            LogError.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " v" & Application.ProductVersion)
+        End Try
         BuildShows(_showpage, False, CInt(DVR_Sort.Tag) + 1, False)
         Return _deleted
     End Function

@@ -22,6 +22,9 @@ if [ -z "${DISPLAY:-}" ]; then
   sleep 1
 fi
 
+# The tests' user settings (Mono keeps them under $XDG_DATA_HOME) start afresh each run, so a value
+# a test saved never carries over into the next run.
+export XDG_DATA_HOME=$(mktemp -d)
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 PASSED=0; FAILED=0; STATUS=0
 for dll in */tests/bin/Debug/net48/*.Tests.dll; do
@@ -40,5 +43,6 @@ PY
   PASSED=$((PASSED + p)); FAILED=$((FAILED + f))
 done
 [ "$FAILED" -eq 0 ] || STATUS=1
+rm -rf "$XDG_DATA_HOME"
 echo "$PASSED passed, $FAILED failed"
 exit $STATUS

@@ -623,9 +623,7 @@ Private Delegate Function ExportLicenseDelegate(ByVal parmLicenseNumber As Strin
                     mLicenseStatus = "Lease-Expired"
                 Case CPROT_LEASE_USES_LIMITED
                     mLicenseSummary = My.Settings.CA_Status_Leased_Limited_Uses
-                    ' This status has spaces around the dash, unlike "Lease-Activated" above.
-                    ' Comparisons must match it character for character.
-                    mLicenseStatus = "Lease - Activated"
+                    mLicenseStatus = "Lease-Activated"
                 Case CPROT_LEASE_OR_USES_RETURNED_TO_SERVER
                     mLicenseSummary = My.Settings.CA_Status_License_Returned
                     mLicenseStatus = "Deactivated"

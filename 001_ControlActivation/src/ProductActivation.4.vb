@@ -400,15 +400,7 @@ Partial Public Class ProductActivation
                     ScreenMode = 1
                     ScreenSetup()
                 ElseIf optTry.Checked Then
-                    ' ...start trial
-                    Try
-                        RunApplication()
-                    Catch
-                        MessageBox.Show(My.Settings.Text_Application_Not_Present, My.Settings.CA_Information)
-                        Exit Sub
-                    End Try
-
-                    CloseDown()
+                    ' ...the trial terms: btnStartTrial starts the trial once they are accepted
                     ScreenMode = 5
                     ScreenSetup()
                 ElseIf optBuy.Checked Then
@@ -437,14 +429,7 @@ Partial Public Class ProductActivation
                     ScreenMode = 1
                     ScreenSetup()
                 ElseIf optTrialTry.Checked Then
-                    ' ...start trial
-                    Try
-                        RunApplication()
-                    Catch
-                        MessageBox.Show(My.Settings.Text_Application_Not_Present, My.Settings.CA_Information)
-                        Exit Sub
-                    End Try
-                    CloseDown()
+                    ' ...the trial terms: btnStartTrial starts the trial once they are accepted
                     ScreenMode = 5
                     ScreenSetup()
                 ElseIf optTrialBuy.Checked Then

@@ -10,11 +10,67 @@ Public Class ProductActivationTests
         Return form.Controls.Find(name, True)(0)
     End Function
 
+    ' A new dialog. Mono's PictureBox loads each location it is given through one WebClient and
+    ' throws when a second comes while a load still runs (the designer names the logo directly and
+    ' through a binding, then Load names it again): the test drops the binding and waits for the
+    ' designer's load, so that Load's own load is the only one running.
+    Private Shared Function NewForm() As ControlActivation.ProductActivation
+        Dim form As New ControlActivation.ProductActivation
+        Dim download = GetType(PictureBox).GetField("image_download", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Find(form, "picVendorLogo").DataBindings.Clear()
+        For i = 1 To 300
+            Dim client = CType(download.GetValue(Find(form, "picVendorLogo")), Net.WebClient)
+            If client Is Nothing OrElse Not client.IsBusy Then Exit For
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Next
+        Return form
+    End Function
+
+    Private Shared Sub Click(ByVal form As Form, ByVal name As String)
+        Dim target As Control = Find(form, name)
+        If TypeOf target Is LinkLabel Then
+            GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {New LinkLabelLinkClickedEventArgs(CType(target, LinkLabel).Links(0))})
+        Else
+            CType(target, IButtonControl).PerformClick()
+        End If
+    End Sub
+
+    ' Puts a licence state into oProductActivation (only a test does this: the library refuses).
+    Private Shared Sub SetLicence(ByVal status As String, ByVal period As Integer, ByVal periodType As String)
+        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim licence = GetType(ControlActivation.clsProductActivation)
+        licence.GetField("mLicenseStatus", flags).SetValue(ControlActivation.modVar.oProductActivation, status)
+        licence.GetField("mLicensePeriod", flags).SetValue(ControlActivation.modVar.oProductActivation, period)
+        licence.GetField("mPeriodType", flags).SetValue(ControlActivation.modVar.oProductActivation, periodType)
+    End Sub
+
+    ' Opens the dialog with Load's screen logic reading the given licence state in place of the
+    ' refusing audit's: it is put into oProductActivation after the audit, when ScreenConfigure
+    ' fills the terms box.
+    Private Shared Function OpenWith(ByVal status As String, ByVal period As Integer, ByVal periodType As String) As ControlActivation.ProductActivation
+        Dim form = NewForm()
+        AddHandler Find(form, "rtbTermsAndConditions").TextChanged, Sub() SetLicence(status, period, periodType)
+        form.Show()
+        Return form
+    End Function
+
+    Private Shared ReadOnly LicenseFile As String = Path.Combine(ControlActivation.modVar.mApplicationPath, "License.txt")
+
+    ' The licence server stand-in on a port of this class, named to the library through FILECHCK_HOST.
+    Private Shared Function StartLicenceServer() As Diagnostics.Process
+        Dim exe = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/LicenceServer/bin/Debug/net48/LicenceServer.exe"))
+        Dim server = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", """" & exe & """ 18096") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        server.StandardOutput.ReadLine()
+        Environment.SetEnvironmentVariable("FILECHCK_HOST", "127.0.0.1:18096")
+        Return server
+    End Function
+
     ' CA1: with no licence the audit gives status None, and Load picks the activation-required
     ' screen (mode 0) with its texts.
     <Fact>
     Public Sub Load_NoLicence_ShowsActivationRequiredScreen()
-        Using form As New ControlActivation.ProductActivation
+        Using form = NewForm()
             form.Show()
 
             Assert.Equal("None", ControlActivation.modVar.oProductActivation.LicenseStatus)
@@ -27,6 +83,196 @@ Public Class ProductActivationTests
             Assert.Equal("Activate Example Application", Find(form, "optActivate").Text)
             Assert.Equal("Example Application", form.Text)
         End Using
+    End Sub
+
+    ' CA1: the trial panel Load builds from the licence state (days left on a bar clamped to
+    ' Trial_Period_Days, plural and singular texts, expired title, no Try once nothing is left),
+    ' and the deactivate screen for an activated licence.
+    <Fact>
+    Public Sub Load_LicenceState_PicksTrialOrDeactivateScreen()
+        Try
+            Using form = OpenWith("Evaluation-Ok", 40, "Trial")
+                Assert.Equal(6S, ScreenMode(form))
+                Assert.True(Find(form, "pnlTrialApplication").Visible)
+                Assert.Equal("Trial version of Example Application", Find(form, "lblScreenTitle").Text)
+                Assert.Equal(30, CType(Find(form, "uprgbar"), ProgressBar).Value)
+                Assert.Equal("Trial period: 40 days left", Find(form, "grpTrailPeriod").Text)
+                Assert.Equal("Continue the Trial of Example Application (40 days left)", Find(form, "optTrialTry").Text)
+            End Using
+            Using form = OpenWith("Evaluation-Ok", 1, "Uses")
+                Assert.Equal(1, CType(Find(form, "uprgbar"), ProgressBar).Value)
+                Assert.Equal("Lease period: 1 use left", Find(form, "grpTrailPeriod").Text)
+                Assert.Equal("Continue the Lease of Example Application (1 use left)", Find(form, "optTrialTry").Text)
+            End Using
+            Using form = OpenWith("Lease-Expired", 0, "Lease")
+                Assert.Equal(0, CType(Find(form, "uprgbar"), ProgressBar).Value)
+                Assert.Equal("Your lease period has expired", Find(form, "grpTrailPeriod").Text)
+                Assert.False(Find(form, "optTrialTry").Visible)
+            End Using
+            Using form = OpenWith("Lease-Activated", 20, "Lease")
+                Assert.Equal(7S, ScreenMode(form))
+                Assert.True(Find(form, "pnlDeactivateApplication").Visible)
+                Assert.Equal("Deactivate Example Application", Find(form, "lblScreenTitle").Text)
+            End Using
+        Finally
+            SetLicence("None", 0, "")
+        End Try
+    End Sub
+
+    ' CA2: "-c buy" without store support starts the purchase address and closes, run the way a
+    ' user runs it: the program from a copy of its folder whose settings name no store and, as the
+    ' purchase address, a script that notes its start (no browser runs here).
+    <Fact>
+    Public Sub CommandLineBuy_NoStore_StartsPurchaseAddressAndCloses()
+        Dim dir = Path.Combine(Path.GetTempPath(), "ca-buy-" & Guid.NewGuid().ToString("N"))
+        Dim exe = Path.Combine(dir, "app", "ControlActivation.exe")
+        Dim script = Path.Combine(dir, "buy.sh")
+        Try
+            Directory.CreateDirectory(Path.GetDirectoryName(exe))
+            For Each f In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
+                File.Copy(f, Path.Combine(dir, "app", Path.GetFileName(f)))
+            Next
+            File.WriteAllText(script, "#!/bin/sh" & vbLf & "touch """ & dir & "/started""" & vbLf)
+            Diagnostics.Process.Start("chmod", "+x " & script).WaitForExit()
+            File.WriteAllText(exe & ".config", Text.RegularExpressions.Regex.Replace(File.ReadAllText(exe & ".config"), "(name=""Application_Purchase_URL"" serializeAs=""String"">\s*<value>)[^<]*", "${1}" & script))
+            ' Mono reads user settings from $XDG_DATA_HOME/<program>/<exe>_Url_<SHA-1 of its file URL>/user.config.
+            Dim hash = String.Concat(Security.Cryptography.SHA1.Create().ComputeHash(Text.Encoding.UTF8.GetBytes("file://" & exe)).Select(Function(b) b.ToString("x2")))
+            Dim userConfig = Path.Combine(dir, "ControlActivation", "ControlActivation.exe_Url_" & hash, "user.config")
+            Directory.CreateDirectory(Path.GetDirectoryName(userConfig))
+            File.WriteAllText(userConfig, "<configuration><userSettings><ControlActivation.My.MySettings><setting name=""FASTSPRING_STORE"" serializeAs=""String""><value /></setting></ControlActivation.My.MySettings></userSettings></configuration>")
+            Dim start As New Diagnostics.ProcessStartInfo("mono", """" & exe & """ -c buy") With {.UseShellExecute = False}
+            start.EnvironmentVariables("XDG_DATA_HOME") = dir
+            Using child = Diagnostics.Process.Start(start)
+                If Not child.WaitForExit(60000) Then child.Kill()
+                Assert.True(child.HasExited AndAlso child.ExitCode = 0)
+            End Using
+            Assert.True(File.Exists(Path.Combine(dir, "started")))
+        Finally
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    ' CA3: online activation: the licence server finds the number not registered, the library
+    ' refuses it, its message is shown and nothing is saved to License.txt.
+    <Fact>
+    Public Sub ActivateOnline_LibraryRefuses_ShowsItsMessage()
+        Dim server = StartLicenceServer()
+        Try
+            Using form = NewForm()
+                form.Show()
+                Click(form, "btnContinue")
+                Find(form, "txtLicense").Text = "12345-12345-12345"
+                Dim seen = Dialogs.Answering(DialogResult.OK, Sub() Click(form, "btnActivate"))
+                Assert.Equal({"Product Activation " & "InternetActivate".PadRight(50) & ":-69  :Error:Execution Error - The license number is not authorized."}, seen)
+                Assert.Equal(1S, ScreenMode(form))
+                Assert.False(File.Exists(LicenseFile))
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("FILECHCK_HOST", Nothing)
+            server.Kill()
+            server.WaitForExit()
+        End Try
+    End Sub
+
+    ' The activate screen's entry rules: the saved number shown grouped, the clipboard pasted as
+    ' it is, and numbers or unlock codes of wrong characters or length turned back before any call.
+    <Fact>
+    Public Sub ActivateScreen_EntryRules()
+        Try
+            File.WriteAllText(LicenseFile, "123456789012345678" & vbLf)
+            Using form = NewForm()
+                form.Show()
+                Click(form, "btnContinue")
+                Assert.Equal("123456-789012-345678", Find(form, "txtLicense").Text)
+                Clipboard.SetText("12345-1234x-12345")
+                Click(form, "btnPaste")
+                Assert.Equal("12345-1234x-12345", Find(form, "txtLicense").Text)
+                Dim seen = Dialogs.Answering(DialogResult.OK, Sub()
+                                                                  Click(form, "btnActivate")
+                                                                  Find(form, "txtLicense").Text = "1234-5678"
+                                                                  Click(form, "btnActivate")
+                                                                  Click(form, "lnklblManualActiviate")
+                                                                  Find(form, "txtUnlockCode").Text = "12a45"
+                                                                  Click(form, "btnActivate")
+                                                                  Find(form, "txtUnlockCode").Text = "1234-5678"
+                                                                  Click(form, "btnActivate")
+                                                              End Sub)
+                Assert.Equal({"Product Activation A license number contains digits only.",
+                              "Product Activation The code you entered does not have the right number of characters.",
+                              "Product Activation An unlock code contains digits only.",
+                              "Product Activation An unlock code has 5, 10, 15 or 16 digits."}, seen)
+            End Using
+        Finally
+            File.Delete(LicenseFile)
+        End Try
+    End Sub
+
+    ' CA4: manual activation: the installation ID shown in blocks of four and copied, then the
+    ' unlock code entered is refused by the library with its message.
+    <Fact>
+    Public Sub ManualActivation_UnlockCodeRefused_ShowsItsMessage()
+        Using form = NewForm()
+            form.Show()
+            Click(form, "btnContinue")
+            Click(form, "lnklblManualActiviate")
+            Assert.True(Find(form, "pnlInstallationID").Visible)
+            Assert.Equal("Enter your license number and the unlock code:", Find(form, "lblEnterCode").Text)
+            Dim id As String = ""
+            ControlActivation.modVar.oProductActivation.nDisplayInstallationID(id)
+            Assert.Matches("^\d{4}-\d{4}-\d{4}-\d{4}$", Find(form, "txtInstallationID").Text)
+            Assert.Equal(id, Find(form, "txtInstallationID").Text.Replace("-", ""))
+            Click(form, "btnCopy_InstallationID")
+            Assert.Equal(Find(form, "txtInstallationID").Text, Clipboard.GetText())
+            Find(form, "txtUnlockCode").Text = "12345-12345"
+            Dim seen = Dialogs.Answering(DialogResult.OK, Sub() Click(form, "btnActivate"))
+            Assert.Equal({"Product Activation " & "InstallLicense".PadRight(50) & ":-3   :Error:Execution Error - The unlock code is not valid."}, seen)
+        End Using
+    End Sub
+
+    ' CA5: Try leads to the terms; Start trial is enabled only while they are accepted, and it
+    ' starts the application (not installed here: its message) and closes the dialog.
+    <Fact>
+    Public Sub Try_TermsThenStartTrial()
+        Dim form = NewForm()
+        form.Show()
+        CType(Find(form, "optTry"), RadioButton).Checked = True
+        Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Click(form, "btnContinue")))
+        Assert.Equal(5S, ScreenMode(form))
+        Assert.True(Find(form, "pnlTryApplication").Visible)
+        Dim startTrial = Find(form, "btnStartTrial")
+        Assert.False(startTrial.Enabled)
+        CType(Find(form, "optAccept"), RadioButton).PerformClick()
+        Assert.True(startTrial.Enabled)
+        CType(Find(form, "optDecline"), RadioButton).PerformClick()
+        Assert.False(startTrial.Enabled)
+        CType(Find(form, "optAccept"), RadioButton).PerformClick()
+        Dim seen = Dialogs.Answering(DialogResult.OK, Sub() Click(form, "btnStartTrial"))
+        Assert.Equal({"Product Activation The application could not be started."}, seen)
+        Assert.True(form.IsDisposed)
+    End Sub
+
+    ' CA6: deactivation of the saved licence number online (refused by the library), then
+    ' manually: Remove is confirmed and refused, so no removal code is shown.
+    <Fact>
+    Public Sub Deactivate_OnlineAndManual_LibraryRefuses()
+        Try
+            File.WriteAllText(LicenseFile, "123451234512345" & vbLf)
+            Using form = OpenWith("Activated", 0, "")
+                Assert.Equal("12345-12345-12345", Find(form, "txtDeactivateLN").Text)
+                CType(Find(form, "optDeactivateYes"), RadioButton).Checked = True
+                Dim seen = Dialogs.Answering(DialogResult.OK, Sub() Click(form, "btnContinue"))
+                Assert.Equal({"Product Activation " & "ReturnLicense".PadRight(50) & ":-4   :Error:Execution Error - The product is not authorized."}, seen)
+                Click(form, "lnklblManualDeactivation")
+                Assert.Equal(9S, ScreenMode(form))
+                seen = Dialogs.Answering(DialogResult.Yes, Sub() Click(form, "btnRemove"))
+                Assert.Equal({"Product Activation Are you sure?", "Product Activation " & "RemoveLicense".PadRight(50) & ":-4   :Error:Execution Error - The product is not authorized."}, seen)
+                Assert.Equal("", Find(form, "txtRemovalCode").Text)
+                Assert.True(Find(form, "btnRemove").Enabled)
+            End Using
+        Finally
+            SetLicence("None", 0, "")
+            File.Delete(LicenseFile)
+        End Try
     End Sub
 
 End Class

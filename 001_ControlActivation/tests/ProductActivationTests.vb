@@ -57,15 +57,6 @@ Public Class ProductActivationTests
 
     Private Shared ReadOnly LicenseFile As String = Path.Combine(ControlActivation.modVar.mApplicationPath, "License.txt")
 
-    ' The licence server stand-in on a port of this class, named to the library through FILECHCK_HOST.
-    Private Shared Function StartLicenceServer() As Diagnostics.Process
-        Dim exe = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/LicenceServer/bin/Debug/net48/LicenceServer.exe"))
-        Dim server = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", """" & exe & """ 18096") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        server.StandardOutput.ReadLine()
-        Environment.SetEnvironmentVariable("FILECHCK_HOST", "127.0.0.1:18096")
-        Return server
-    End Function
-
     ' CA1: with no licence the audit gives status None, and Load picks the activation-required
     ' screen (mode 0) with its texts.
     <Fact>
@@ -156,22 +147,15 @@ Public Class ProductActivationTests
     ' refuses it, its message is shown and nothing is saved to License.txt.
     <Fact>
     Public Sub ActivateOnline_LibraryRefuses_ShowsItsMessage()
-        Dim server = StartLicenceServer()
-        Try
-            Using form = NewForm()
-                form.Show()
-                Click(form, "btnContinue")
-                Find(form, "txtLicense").Text = "12345-12345-12345"
-                Dim seen = Dialogs.Answering(DialogResult.OK, Sub() Click(form, "btnActivate"))
-                Assert.Equal({"Product Activation " & "InternetActivate".PadRight(50) & ":-69  :Error:Execution Error - The license number is not authorized."}, seen)
-                Assert.Equal(1S, ScreenMode(form))
-                Assert.False(File.Exists(LicenseFile))
-            End Using
-        Finally
-            Environment.SetEnvironmentVariable("FILECHCK_HOST", Nothing)
-            server.Kill()
-            server.WaitForExit()
-        End Try
+        Using server As New LicenceServer(18096), form = NewForm()
+            form.Show()
+            Click(form, "btnContinue")
+            Find(form, "txtLicense").Text = "12345-12345-12345"
+            Dim seen = Dialogs.Answering(DialogResult.OK, Sub() Click(form, "btnActivate"))
+            Assert.Equal({"Product Activation " & "InternetActivate".PadRight(50) & ":-69  :Error:Execution Error - The license number is not authorized."}, seen)
+            Assert.Equal(1S, ScreenMode(form))
+            Assert.False(File.Exists(LicenseFile))
+        End Using
     End Sub
 
     ' The activate screen's entry rules: the saved number shown grouped, the clipboard pasted as

@@ -289,17 +289,33 @@ Public Class HDTV_Screen
         HDTV_Screen_KeyDown(sender, New KeyEventArgs(CType(e.nKeyCode, Keys)))
     End Sub
     ''' <summary>
-    ''' Records what is on the tuned channel (the remote's record button and shortcut).
+    ''' Records what is on the tuned channel (the remote's record button and shortcut): the guide's
+    ''' show airing now on it, through the DVR interface, unless it is recorded already.
     ''' </summary>
     Public Sub Record()
+        If Not My.Settings.DeviceOk Then Exit Sub
+        Try
+            Dim guide As New DataSet
+            guide.ReadXml(My.Settings.ProgramGuide.Replace(My.Resources.replace, My.Settings.ServiceHost))
+            For Each show As DataRow In guide.Tables(0).Select("channelid = " & My.Settings.LastChannel)
+                If show("starttime") <= Now AndAlso Now < CDate(show("starttime")).AddMinutes(show("runtime")) Then
+                    If Not HDTV_DVR.DVRS.CheckForRecording(show("broadcastid")) Then HDTV_DVR.DVRS.Record(show("broadcastid"))
+                End If
+            Next
+        Catch ex As Exception
+            Dim _log As New ErrorLogger
+            _log.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName & " " & Application.ProductVersion)
+        End Try
     End Sub
 
     ''' <summary>
-    ''' Hides the screens shown over live TV: guide, guide info, DVR, ad screen and the overlays.
+    ''' Leaves a recording being watched (its position kept) and hides the screens shown over live TV:
+    ''' guide, guide info, DVR, ad screen and the overlays.
     ''' </summary>
     Public Sub CloseScreens()
+        HDTV_DVR.LeavePlayback()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-            If TypeOf f Is HDTV_Guide OrElse TypeOf f Is HDTV_GuideInfo OrElse TypeOf f Is HDTV_DVR OrElse TypeOf f Is HDTV_AdScreen OrElse
+            If TypeOf f Is HDTV_Guide OrElse TypeOf f Is HDTV_GuideInfo OrElse TypeOf f Is HDTV_DVR OrElse TypeOf f Is HDTV_DVR_GO OrElse TypeOf f Is HDTV_AdScreen OrElse
                TypeOf f Is HDTV_Guide_Short OrElse TypeOf f Is DisplayTime OrElse TypeOf f Is DisplayChannel OrElse TypeOf f Is DisplayTuner OrElse
                TypeOf f Is DisplayVolume OrElse TypeOf f Is TVRatings OrElse TypeOf f Is OnDemandProgressBar OrElse
                TypeOf f Is OnDemandProgressBarTime OrElse TypeOf f Is OnDemandProgressBarTitle Then f.Hide()

@@ -25,6 +25,9 @@ fi
 # The tests' user settings (Mono keeps them under $XDG_DATA_HOME) start afresh each run, so a value
 # a test saved never carries over into the next run.
 export XDG_DATA_HOME=$(mktemp -d)
+# As in start.sh: web requests to hosts the code names outside this machine (the location lookup)
+# go to a closed local port and fail there; the stand-ins on 127.0.0.1 are reached directly.
+export http_proxy=http://127.0.0.1:9 no_proxy=127.0.0.1,localhost
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 PASSED=0; FAILED=0; STATUS=0
 for dll in */tests/bin/Debug/net48/*.Tests.dll; do

@@ -32,7 +32,9 @@ RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.conso
 PASSED=0; FAILED=0; STATUS=0
 for dll in */tests/bin/Debug/net48/*.Tests.dll; do
   xml=$(mktemp)
-  ( cd "$(dirname "$dll")" && mono "$RUNNER" "$(basename "$dll")" -xml "$xml" ) || STATUS=1
+  # Mono now and then hangs on exit after the runner has written its results: the results count.
+  ( cd "$(dirname "$dll")" && timeout -k 10 1200 mono "$RUNNER" "$(basename "$dll")" -xml "$xml" )
+  rc=$?; [ $rc -eq 0 ] || [ $rc -eq 124 -a -s "$xml" ] || STATUS=1
   read -r p f < <(python3 - "$xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 try:

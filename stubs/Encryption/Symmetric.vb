@@ -2,7 +2,6 @@
 ' with System.Security.Cryptography. The key Data is hashed (SHA-256) into the cipher key. With
 ' the default initialization vector the IV is derived from the key, so the same text and key
 ' always give the same Base64; otherwise a random IV is sent in front of the cipher text.
-Imports System.Security.Cryptography
 
 Public Class Symmetric
 

@@ -3,7 +3,6 @@
 ' DidLoadStore once the caller's own work is done (posted to its synchronization context, as a
 ' page load would finish). It never reports a paid order by itself: only a test's own call to
 ' ReceiveOrder raises DidReceiveOrder.
-Imports System.Threading
 
 Public Class DidLoadStoreEventArgs
     Inherits EventArgs

@@ -25,15 +25,15 @@ fi
 # The tests' user settings (Mono keeps them under $XDG_DATA_HOME) start afresh each run, so a value
 # a test saved never carries over into the next run.
 export XDG_DATA_HOME=$(mktemp -d)
-# As in start.sh: web requests to hosts the code names outside this machine (the location lookup)
-# go to a closed local port and fail there; the stand-ins on 127.0.0.1 are reached directly.
-export http_proxy=http://127.0.0.1:9 no_proxy=127.0.0.1,localhost
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 PASSED=0; FAILED=0; STATUS=0
 for dll in */tests/bin/Debug/net48/*.Tests.dll; do
   xml=$(mktemp)
+  # As in start.sh: QuavoRix's web requests to hosts it names outside this machine (the location
+  # lookup) go to a closed local port and fail there; the stand-ins on 127.0.0.1 are reached directly.
+  case "$dll" in 003_QuavoRix/*) PROXY="http_proxy=http://127.0.0.1:9 no_proxy=127.0.0.1,localhost" ;; *) PROXY= ;; esac
   # Mono now and then hangs on exit after the runner has written its results: the results count.
-  ( cd "$(dirname "$dll")" && timeout -k 10 1200 mono "$RUNNER" "$(basename "$dll")" -xml "$xml" )
+  ( cd "$(dirname "$dll")" && env $PROXY timeout -k 10 1200 mono "$RUNNER" "$(basename "$dll")" -xml "$xml" )
   rc=$?; [ $rc -eq 0 ] || [ $rc -eq 124 -a -s "$xml" ] || STATUS=1
   read -r p f < <(python3 - "$xml" <<'PY'
 import sys, xml.etree.ElementTree as ET

@@ -164,6 +164,9 @@ Public Class HDTV_Screen
                 _form.Location = New Point(area.Left + (area.Width - _form.Width) \ 2, area.Top + (area.Height - _form.Height) \ 2)
         End Select
         If Not _form.Visible Then _form.Show()
+        ' An overlay takes no keys: if it took the keyboard on showing, the player has it again, as
+        ' after a press on the picture. The lock screens and the ad screen (KeyPreview) take keys.
+        If Not (_form.KeyPreview OrElse TypeOf _form Is ParentalChannelLockOff OrElse TypeOf _form Is ParentalChannelLock) Then _form.BeginInvoke(Sub() If _form.ContainsFocus Then TV.Focus())
     End Sub
 
     ''' <summary>

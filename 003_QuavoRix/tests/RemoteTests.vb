@@ -114,6 +114,21 @@ Public Class RemoteTests
         Assert.False(DefaultForm(Of QuavoRix.DisplayTuner)().Visible)
     End Sub
 
+    ' Digits typed in one go after a press on the picture all reach the main screen: each overlay
+    ' shown on the way (the tuner, the channel banner) leaves the keyboard with the player.
+    <Fact>
+    Public Sub TypedDigits_KeepTheKeyboardWithThePlayer()
+        Dim screen = TunedScreen(101)
+        screen.Show()
+        Player(screen).Focus()
+        For Each key As Keys In {Keys.D1, Keys.D0, Keys.D2}
+            Application.DoEvents()
+            Assert.True(Player(screen).Focused)
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Player(screen), {New KeyEventArgs(key)})
+        Next
+        Assert.Equal(102, WebcastFixture.Settings()("LastChannel"))
+    End Sub
+
     ' Q3: info shows the banner and time, ratings the channel's rating, pause the paused player with
     ' its time and bar, stop hides them; keys reach the same buttons.
     <Fact>

@@ -24,10 +24,6 @@ Namespace AxWMPLib
         Public ReadOnly Property Ctlcontrols As WMPControls
         Public ReadOnly Property settings As New WMPSettings()
         Public Property currentMedia As WMPMedia
-        Public Property fullScreen As Boolean
-        Public Property uiMode As String = "full"
-        Public Property stretchToFit As Boolean
-        Public Property enableContextMenu As Boolean = True
         Public Property OcxState As AxHost.State
 
         Public Sub New()
@@ -35,7 +31,7 @@ Namespace AxWMPLib
             BackColor = Color.Black
         End Sub
 
-        ' Opens the media; with settings.autoStart it starts playing.
+        ' Opens the media and starts playing.
         Public Property URL As String
             Get
                 Return _url
@@ -52,11 +48,7 @@ Namespace AxWMPLib
                 Dim media As New WMPMedia(_url)
                 currentMedia = media
                 Raise(Sub() RaiseEvent MediaChange(Me, New _WMPOCXEvents_MediaChangeEvent(media)))
-                If settings.autoStart Then
-                    Ctlcontrols.play()
-                Else
-                    SetPlayState(WMPPlayState.wmppsReady)
-                End If
+                Ctlcontrols.play()
             End Set
         End Property
 
@@ -76,7 +68,6 @@ Namespace AxWMPLib
                     Case WMPPlayState.wmppsScanReverse : Return "Rewind"
                     Case WMPPlayState.wmppsBuffering : Return "Buffering"
                     Case WMPPlayState.wmppsTransitioning : Return "Connecting..."
-                    Case WMPPlayState.wmppsReady : Return "Ready"
                     Case Else : Return ""
                 End Select
             End Get

@@ -13,11 +13,7 @@ Namespace WMPLib
         wmppsScanForward = 4
         wmppsScanReverse = 5
         wmppsBuffering = 6
-        wmppsWaiting = 7
-        wmppsMediaEnded = 8
         wmppsTransitioning = 9
-        wmppsReady = 10
-        wmppsReconnecting = 11
     End Enum
 
     Public Class WMPControls
@@ -99,13 +95,11 @@ Namespace WMPLib
     End Class
 
     Public Class WMPMedia
-        Public ReadOnly Property sourceURL As String
         Public ReadOnly Property name As String
         Public ReadOnly Property duration As Double
         Private ReadOnly _attributes As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
         Friend Sub New(ByVal url As String)
-            sourceURL = url
             Dim u As Uri = Nothing
             Dim path As String = url
             If Uri.TryCreate(url, UriKind.Absolute, u) AndAlso Not u.IsFile Then path = u.AbsolutePath
@@ -137,12 +131,7 @@ Namespace WMPLib
         End Property
 
         Public Function getItemInfo(ByVal bstrItemName As String) As String
-            Select Case If(bstrItemName, "").ToLowerInvariant()
-                Case "title", "name" : Return name
-                Case "duration" : Return duration.ToString(Globalization.CultureInfo.InvariantCulture)
-                Case "sourceurl" : Return sourceURL
-                Case Else : Return If(_attributes.ContainsKey(bstrItemName), _attributes(bstrItemName), "")
-            End Select
+            Return If(_attributes.ContainsKey(bstrItemName), _attributes(bstrItemName), "")
         End Function
 
         Friend Shared Function TimeString(ByVal seconds As Double) As String
@@ -155,7 +144,6 @@ Namespace WMPLib
     Public Class WMPSettings
         Private _volume As Integer = 50
 
-        Public Property autoStart As Boolean = True
         Public Property mute As Boolean
 
         Public Property volume As Integer

@@ -547,12 +547,6 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property ProgramGuide() As String
-            Get
-                Return ResourceManager.GetString("ProgramGuide", resourceCulture)
-            End Get
-        End Property
-
         Friend ReadOnly Property replace() As String
             Get
                 Return ResourceManager.GetString("replace", resourceCulture)
@@ -580,12 +574,6 @@ Namespace My.Resources
         Friend ReadOnly Property TOU_RATE() As String
             Get
                 Return ResourceManager.GetString("TOU_RATE", resourceCulture)
-            End Get
-        End Property
-
-        Friend ReadOnly Property WebcastIP() As String
-            Get
-                Return ResourceManager.GetString("WebcastIP", resourceCulture)
             End Get
         End Property
     End Module

@@ -1494,14 +1494,14 @@ Namespace My
             End Get
         End Property
 
-        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("Yes, deactivate the license")> _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("Yes")> _
         Public ReadOnly Property Text_PanelMain_DeActivateApplication_Yes() As String
             Get
                 Return CType(Me("Text_PanelMain_DeActivateApplication_Yes"), String)
             End Get
         End Property
 
-        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("No, start the application")> _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("No")> _
         Public ReadOnly Property Text_PanelMain_DeActivateApplication_No() As String
             Get
                 Return CType(Me("Text_PanelMain_DeActivateApplication_No"), String)
@@ -1704,14 +1704,14 @@ Namespace My
             End Get
         End Property
 
-        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("I accept the terms and conditions")> _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("I accept")> _
         Public ReadOnly Property Text_PanelMain_TryApplication_Accept() As String
             Get
                 Return CType(Me("Text_PanelMain_TryApplication_Accept"), String)
             End Get
         End Property
 
-        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("I do not accept the terms and conditions")> _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("I decline")> _
         Public ReadOnly Property Text_PanelMain_TryApplication_Decline() As String
             Get
                 Return CType(Me("Text_PanelMain_TryApplication_Decline"), String)

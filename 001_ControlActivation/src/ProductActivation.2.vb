@@ -32,6 +32,7 @@ Partial Public Class ProductActivation
         If ErrorText <> "" Then
             MessageBox.Show(ErrorText, My.Settings.CA_Information)
             CloseDown()
+            Exit Sub
         End If
 
         ' And evaluates both operands, so the store setting is read even when the status is not

@@ -76,6 +76,30 @@ Public Class ProductActivationTests
         End Using
     End Sub
 
+    ' Issue 18: an error from the licence audit at start shows its message and closes the dialog,
+    ' and Load goes no further. The audit errs here as with no licensing library where the program
+    ' names it; the library is back once the dialog is closed, so the rest of Load would run (and
+    ' throw) on the disposed form.
+    <Fact>
+    Public Sub Load_AuditError_ShowsMessageAndCloses()
+        Dim licence = ControlActivation.modVar.oProductActivation
+        Dim thrown As New List(Of Exception)
+        Dim handler As New Threading.ThreadExceptionEventHandler(Sub(s, e) thrown.Add(e.Exception))
+        AddHandler Application.ThreadException, handler
+        Try
+            ControlActivation.modVar.oProductActivation = New ControlActivation.clsProductActivation(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "filechck.dll"))
+            Dim form = NewForm()
+            AddHandler form.Disposed, Sub() ControlActivation.modVar.oProductActivation = licence
+            Dim seen = Dialogs.Answering(DialogResult.OK, Sub() form.Show())
+            Assert.Equal({"Product Activation " & "AuditLicense".PadRight(50) & ":0    :Error:Execution Error - The activation could not be completed. Please check your Internet connection or contact support."}, seen)
+            Assert.True(form.IsDisposed)
+            Assert.Empty(thrown)
+        Finally
+            RemoveHandler Application.ThreadException, handler
+            ControlActivation.modVar.oProductActivation = licence
+        End Try
+    End Sub
+
     ' CA1: the trial panel Load builds from the licence state (days left on a bar clamped to
     ' Trial_Period_Days, plural and singular texts, expired title, no Try once nothing is left),
     ' and the deactivate screen for an activated licence.

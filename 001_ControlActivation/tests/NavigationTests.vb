@@ -149,8 +149,14 @@ Friend Module Screens
         Return form.Controls.Find(name, True)(0)
     End Function
 
-    Public Sub Click(ByVal form As Form, ByVal button As String)
-        CType(Find(form, button), Button).PerformClick()
+    ' Clicks a button, or a link label's first link.
+    Public Sub Click(ByVal form As Form, ByVal name As String)
+        Dim target As Control = Find(form, name)
+        If TypeOf target Is LinkLabel Then
+            GetType(LinkLabel).GetMethod("OnLinkClicked", Members).Invoke(target, {New LinkLabelLinkClickedEventArgs(CType(target, LinkLabel).Links(0))})
+        Else
+            CType(target, IButtonControl).PerformClick()
+        End If
     End Sub
 
     ' Runs a private step or handler of the dialog (handlers get no sender and no event data).

@@ -2,40 +2,6 @@
 ' licensing library and licence server stand-ins, which never license anything.
 Public Class ProductActivationTests
 
-    Private Shared Function ScreenMode(ByVal form As ControlActivation.ProductActivation) As Short
-        Return CShort(GetType(ControlActivation.ProductActivation).GetField("ScreenMode", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form))
-    End Function
-
-    Private Shared Function Find(ByVal form As Form, ByVal name As String) As Control
-        Return form.Controls.Find(name, True)(0)
-    End Function
-
-    ' A new dialog. Mono's PictureBox loads each location it is given through one WebClient and
-    ' throws when a second comes while a load still runs (the designer names the logo directly and
-    ' through a binding, then Load names it again): the test drops the binding and waits for the
-    ' designer's load, so that Load's own load is the only one running.
-    Private Shared Function NewForm() As ControlActivation.ProductActivation
-        Dim form As New ControlActivation.ProductActivation
-        Dim download = GetType(PictureBox).GetField("image_download", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        Find(form, "picVendorLogo").DataBindings.Clear()
-        For i = 1 To 300
-            Dim client = CType(download.GetValue(Find(form, "picVendorLogo")), Net.WebClient)
-            If client Is Nothing OrElse Not client.IsBusy Then Exit For
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Next
-        Return form
-    End Function
-
-    Private Shared Sub Click(ByVal form As Form, ByVal name As String)
-        Dim target As Control = Find(form, name)
-        If TypeOf target Is LinkLabel Then
-            GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {New LinkLabelLinkClickedEventArgs(CType(target, LinkLabel).Links(0))})
-        Else
-            CType(target, IButtonControl).PerformClick()
-        End If
-    End Sub
-
     ' Puts a licence state into oProductActivation (only a test does this: the library refuses).
     Private Shared Sub SetLicence(ByVal status As String, ByVal period As Integer, ByVal periodType As String)
         Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
@@ -49,7 +15,7 @@ Public Class ProductActivationTests
     ' refusing audit's: it is put into oProductActivation after the audit, when ScreenConfigure
     ' fills the terms box.
     Private Shared Function OpenWith(ByVal status As String, ByVal period As Integer, ByVal periodType As String) As ControlActivation.ProductActivation
-        Dim form = NewForm()
+        Dim form As New ControlActivation.ProductActivation
         AddHandler Find(form, "rtbTermsAndConditions").TextChanged, Sub() SetLicence(status, period, periodType)
         form.Show()
         Return form
@@ -61,12 +27,12 @@ Public Class ProductActivationTests
     ' screen (mode 0) with its texts.
     <Fact>
     Public Sub Load_NoLicence_ShowsActivationRequiredScreen()
-        Using form = NewForm()
+        Using form As New ControlActivation.ProductActivation
             form.Show()
 
             Assert.Equal("None", ControlActivation.modVar.oProductActivation.LicenseStatus)
             Assert.Equal("No license is installed.", ControlActivation.modVar.oProductActivation.LicenseSummary)
-            Assert.Equal(0S, ScreenMode(form))
+            Assert.Equal(0S, Screens.Mode(form))
             Assert.True(Find(form, "pnlActivationRequired").Visible)
             Assert.False(Find(form, "pnlTrialApplication").Visible)
             Assert.False(Find(form, "pnlDeactivateApplication").Visible)
@@ -88,7 +54,7 @@ Public Class ProductActivationTests
         AddHandler Application.ThreadException, handler
         Try
             ControlActivation.modVar.oProductActivation = New ControlActivation.clsProductActivation(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "filechck.dll"))
-            Dim form = NewForm()
+            Dim form As New ControlActivation.ProductActivation
             AddHandler form.Disposed, Sub() ControlActivation.modVar.oProductActivation = licence
             Dim seen = Dialogs.Answering(DialogResult.OK, Sub() form.Show())
             Assert.Equal({"Product Activation " & "AuditLicense".PadRight(50) & ":0    :Error:Execution Error - The activation could not be completed. Please check your Internet connection or contact support."}, seen)
@@ -107,7 +73,7 @@ Public Class ProductActivationTests
     Public Sub Load_LicenceState_PicksTrialOrDeactivateScreen()
         Try
             Using form = OpenWith("Evaluation-Ok", 40, "Trial")
-                Assert.Equal(6S, ScreenMode(form))
+                Assert.Equal(6S, Screens.Mode(form))
                 Assert.True(Find(form, "pnlTrialApplication").Visible)
                 Assert.Equal("Trial version of Example Application", Find(form, "lblScreenTitle").Text)
                 Assert.Equal(30, CType(Find(form, "uprgbar"), ProgressBar).Value)
@@ -125,7 +91,7 @@ Public Class ProductActivationTests
                 Assert.False(Find(form, "optTrialTry").Visible)
             End Using
             Using form = OpenWith("Lease-Activated", 20, "Lease")
-                Assert.Equal(7S, ScreenMode(form))
+                Assert.Equal(7S, Screens.Mode(form))
                 Assert.True(Find(form, "pnlDeactivateApplication").Visible)
                 Assert.Equal("Deactivate Example Application", Find(form, "lblScreenTitle").Text)
             End Using
@@ -171,13 +137,13 @@ Public Class ProductActivationTests
     ' refuses it, its message is shown and nothing is saved to License.txt.
     <Fact>
     Public Sub ActivateOnline_LibraryRefuses_ShowsItsMessage()
-        Using server As New LicenceServer(18096), form = NewForm()
+        Using server As New LicenceServer(18096), form = New ControlActivation.ProductActivation
             form.Show()
             Click(form, "btnContinue")
             Find(form, "txtLicense").Text = "12345-12345-12345"
             Dim seen = Dialogs.Answering(DialogResult.OK, Sub() Click(form, "btnActivate"))
             Assert.Equal({"Product Activation " & "InternetActivate".PadRight(50) & ":-69  :Error:Execution Error - The license number is not authorized."}, seen)
-            Assert.Equal(1S, ScreenMode(form))
+            Assert.Equal(1S, Screens.Mode(form))
             Assert.False(File.Exists(LicenseFile))
         End Using
     End Sub
@@ -188,7 +154,7 @@ Public Class ProductActivationTests
     Public Sub ActivateScreen_EntryRules()
         Try
             File.WriteAllText(LicenseFile, "123456789012345678" & vbLf)
-            Using form = NewForm()
+            Using form As New ControlActivation.ProductActivation
                 form.Show()
                 Click(form, "btnContinue")
                 Assert.Equal("123456-789012-345678", Find(form, "txtLicense").Text)
@@ -219,7 +185,7 @@ Public Class ProductActivationTests
     ' unlock code entered is refused by the library with its message.
     <Fact>
     Public Sub ManualActivation_UnlockCodeRefused_ShowsItsMessage()
-        Using form = NewForm()
+        Using form As New ControlActivation.ProductActivation
             form.Show()
             Click(form, "btnContinue")
             Click(form, "lnklblManualActiviate")
@@ -241,11 +207,11 @@ Public Class ProductActivationTests
     ' starts the application (not installed here: its message) and closes the dialog.
     <Fact>
     Public Sub Try_TermsThenStartTrial()
-        Dim form = NewForm()
+        Dim form As New ControlActivation.ProductActivation
         form.Show()
         CType(Find(form, "optTry"), RadioButton).Checked = True
         Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Click(form, "btnContinue")))
-        Assert.Equal(5S, ScreenMode(form))
+        Assert.Equal(5S, Screens.Mode(form))
         Assert.True(Find(form, "pnlTryApplication").Visible)
         Dim startTrial = Find(form, "btnStartTrial")
         Assert.False(startTrial.Enabled)
@@ -271,7 +237,7 @@ Public Class ProductActivationTests
                 Dim seen = Dialogs.Answering(DialogResult.OK, Sub() Click(form, "btnContinue"))
                 Assert.Equal({"Product Activation " & "ReturnLicense".PadRight(50) & ":-4   :Error:Execution Error - The product is not authorized."}, seen)
                 Click(form, "lnklblManualDeactivation")
-                Assert.Equal(9S, ScreenMode(form))
+                Assert.Equal(9S, Screens.Mode(form))
                 seen = Dialogs.Answering(DialogResult.Yes, Sub() Click(form, "btnRemove"))
                 Assert.Equal({"Product Activation Are you sure?", "Product Activation " & "RemoveLicense".PadRight(50) & ":-4   :Error:Execution Error - The product is not authorized."}, seen)
                 Assert.Equal("", Find(form, "txtRemovalCode").Text)

@@ -44,9 +44,10 @@ case "$NAME" in
     EXE=$ROOT/$EXE; cd "$(dirname "$EXE")"
     ;;
   quavorix)
-    # Webcast stand-in on 127.0.0.1:18080, the service host QuavoRix reads its XML from.
+    # Webcast stand-in on 127.0.0.1:18080, the service host QuavoRix reads its XML from, and on
+    # 127.0.0.1:18082 the web proxy that answers for the location service.
     dotnet build stubs/Webcast/Webcast.vbproj -nologo -v q >/dev/null || { echo "webcast stand-in does not build" >&2; exit 1; }
-    mono stubs/Webcast/bin/Debug/net48/Webcast.exe 18080 >/dev/null 2>&1 &
+    mono stubs/Webcast/bin/Debug/net48/Webcast.exe 18080 --proxy 18082 >/dev/null 2>&1 &
     PIDS+=($!)
     for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/18080) 2>/dev/null && break; sleep 0.2; done
     # The user settings ServiceHost and WebcastIP name a fixed service host; the user.config Mono
@@ -77,9 +78,9 @@ for name, v in sorted(values.items()):
     ET.SubElement(ET.SubElement(group, 'setting', name=name, serializeAs='String'), 'value').text = v
 ET.ElementTree(root).write(path, encoding='utf-8', xml_declaration=True)
 PY
-    # UsrGeoLocation asks a fixed outside host where this machine is; a closed local proxy keeps
-    # every non-loopback request off the network, so that lookup fails and is logged.
-    export http_proxy=http://127.0.0.1:9 no_proxy=127.0.0.1,localhost
+    # UsrGeoLocation asks a fixed outside host where this machine is: every non-loopback request
+    # goes to the stand-in's proxy, which answers that one from its location data and refuses the rest.
+    export http_proxy=http://127.0.0.1:18082 no_proxy=127.0.0.1,localhost
     ;;
 esac
 

@@ -171,18 +171,4 @@ Public Class ParentalLockTests
         Assert.Equal("2 hrs, 05 seconds in total", t.TStr(7205, True))
     End Sub
 
-    ' The location reply's fields (here the stand-in's, read without the constructor, which asks an
-    ' outside host), and state names to the abbreviations the lineup's codes use.
-    <Fact>
-    Public Sub UsrGeoLocation_FieldsAndStateAbbr()
-        Dim geo As QuavoRix.UsrGeoLocation = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(QuavoRix.UsrGeoLocation))
-        Dim reply As New Data.DataSet
-        reply.ReadXml("http://" & _webcast.Host & "/geo/192.0.2.7")
-        geo.GetLocation = reply
-        Assert.Equal({"California", "CA", "CA", "Los Angeles", "United States", "34.0522", "-118.2437"},
-                     {geo.State, geo.StateAbbrev, geo.StateCode, geo.City, geo.Country, geo.Latitude, geo.Longitude})
-        Assert.Equal("NY", geo.GetStateAbbr("new york"))
-        Assert.Null(geo.GetStateAbbr("Ontario"))
-    End Sub
-
 End Class

@@ -1,8 +1,9 @@
-' Tests of QuavoRix's start as My.MyApplication runs it: the licence check on the splash and tuning
-' on the main screen, against the webcast stand-in (started here on a free port on 127.0.0.1), which
-' refuses every device.
+' Tests of QuavoRix's start as My.MyApplication runs it: the licence check on the splash, the location
+' lookup and tuning on the main screen, against the webcast stand-in (started here on free ports on
+' 127.0.0.1, with its web proxy for the location service), which refuses every device.
 Public Class WebcastFixture
     Public ReadOnly Host As String
+    Public Shared Proxy As String
     ' One stand-in serves every test class: a third HttpListener in the same Mono process makes an
     ' accept fail with an unhandled ArgumentNullException that ends the run.
     Private Shared _started As String
@@ -14,14 +15,16 @@ Public Class WebcastFixture
             Settings("WebcastIP") = Host
             Return
         End If
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-        probe.Stop()
-        Dim server As New Threading.Thread(Sub() Webcast.Program.Main({port.ToString()}))
+        Dim probes() As Net.Sockets.TcpListener = {New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0), New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)}
+        Array.ForEach(probes, Sub(p) p.Start())
+        Dim port As Integer = CType(probes(0).LocalEndpoint, Net.IPEndPoint).Port
+        Dim proxyPort As Integer = CType(probes(1).LocalEndpoint, Net.IPEndPoint).Port
+        Array.ForEach(probes, Sub(p) p.Stop())
+        Dim server As New Threading.Thread(Sub() Webcast.Program.Main({port.ToString(), "--proxy", proxyPort.ToString()}))
         server.IsBackground = True
         server.Start()
         Host = "127.0.0.1:" & port
+        Proxy = "http://127.0.0.1:" & proxyPort
         _started = Host
         For i As Integer = 1 To 50
             Try
@@ -89,6 +92,25 @@ Public Class StartTests
             Assert.True(splash.GotSponsor)
             Assert.Equal("Brought to you by Lone Star Hardware", Find(splash, "lbl_sponsor").Text)
         End Using
+    End Sub
+
+    ' Q10: the start-up location lookup asks its fixed outside host through the web proxy (here the
+    ' stand-in's) for the address in IPAddress; state names give the abbreviations the lineup's codes use.
+    <Fact>
+    Public Sub UsrGeoLocation_AsksLocationServiceThroughProxy()
+        Dim before As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(WebcastFixture.Proxy)
+        WebcastFixture.Settings()("IPAddress") = "192.0.2.7"
+        Try
+            Dim geo As New QuavoRix.UsrGeoLocation
+            Assert.Equal({"California", "CA", "CA", "Los Angeles", "United States", "34.0522", "-118.2437"},
+                         {geo.State, geo.StateAbbrev, geo.StateCode, geo.City, geo.Country, geo.Latitude, geo.Longitude})
+            Assert.Equal("NY", geo.GetStateAbbr("new york"))
+            Assert.Null(geo.GetStateAbbr("Ontario"))
+        Finally
+            Net.WebRequest.DefaultWebProxy = before
+            WebcastFixture.Settings()("IPAddress") = ""
+        End Try
     End Sub
 
     ' Q1: with no service host answering, the check still refuses: DeviceOk stays False and the

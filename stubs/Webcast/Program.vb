@@ -1,5 +1,8 @@
 ' Stand-in for the webcast service host QuavoRix reads its XML from (the *webcast* / ServiceHost URLs in its
 ' settings). A small HttpListener server on 127.0.0.1 only; port from the command line (default 18080).
+' Also the location service UsrGeoLocation asks (a fixed outside host): a web proxy on a second port of
+' 127.0.0.1 (--proxy, default 18082) answers that host's GET http://<host>/<address>?xml from data/ and
+' every other outside request with an error, passing nothing on.
 ' Serves the data files in data/ as XML with an inline schema (so empty answers still hold a table and
 ' columns keep their types), the guide laid out around the current time, song info, images and media
 ' stand-ins; keeps the DVR recordings and parental locks it is sent in memory, per account and device;
@@ -13,16 +16,28 @@
         Private _adTurn As Integer
 
         Public Function Main(ByVal args() As String) As Integer
-            Dim port As Integer = 18080
+            Dim port As Integer = 18080, proxyPort As Integer = 18082
             For i As Integer = 0 To args.Length - 1
                 If args(i) = "--lock-key" AndAlso i + 1 < args.Length Then
                     LockKey = args(i + 1)
                     i += 1
+                ElseIf args(i) = "--proxy" AndAlso i + 1 < args.Length AndAlso Integer.TryParse(args(i + 1), proxyPort) Then
+                    i += 1
                 ElseIf Not Integer.TryParse(args(i), port) Then
-                    Console.Error.WriteLine("usage: Webcast.exe [port] [--lock-key KEY]")
+                    Console.Error.WriteLine("usage: Webcast.exe [port] [--lock-key KEY] [--proxy PORT]")
                     Return 2
                 End If
             Next
+            ' Mono's HttpListener refuses a proxied request (its host is not the prefix's): a TcpListener takes them.
+            Dim proxy As New Sockets.TcpListener(IPAddress.Loopback, proxyPort)
+            proxy.Start()
+            Dim proxying As New Threading.Thread(Sub()
+                                                     Do
+                                                         Proxied(proxy.AcceptTcpClient())
+                                                     Loop
+                                                 End Sub)
+            proxying.IsBackground = True
+            proxying.Start()
             Dim listener As New HttpListener()
             listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
             listener.Start()
@@ -114,14 +129,47 @@
             ctx.Response.Close()
         End Sub
 
-        ' The table as XML with its schema.
         Private Sub Reply(ByVal ctx As HttpListenerContext, ByVal table As DataTable)
+            Send(ctx, 200, "text/xml; charset=utf-8", Xml(table))
+        End Sub
+
+        ' The table as XML with its schema.
+        Private Function Xml(ByVal table As DataTable) As Byte()
             Dim ds As New DataSet(table.TableName & "s")
             ds.Tables.Add(table)
             Using ms As New MemoryStream()
                 ds.WriteXml(ms, XmlWriteMode.WriteSchema)
-                Send(ctx, 200, "text/xml; charset=utf-8", ms.ToArray())
+                Return ms.ToArray()
             End Using
+        End Function
+
+        ' A request sent here as to a web proxy (its request line names the whole address): the location
+        ' service's is answered with the asked address's location, any other with 502; nothing is passed on.
+        Private Sub Proxied(ByVal client As Sockets.TcpClient)
+            Try
+                Using client
+                    Dim stream As Sockets.NetworkStream = client.GetStream()
+                    Dim reader As New StreamReader(stream)
+                    Dim line As String = reader.ReadLine()
+                    Console.WriteLine("proxy: " & line)
+                    Do While reader.ReadLine() <> ""
+                    Loop
+                    Dim url As Uri = Nothing
+                    Dim status As String = "502 Bad Gateway", type As String = "text/plain"
+                    Dim body() As Byte = Encoding.UTF8.GetBytes("no request leaves this machine")
+                    If Uri.TryCreate(line.Split(" "c)(1), UriKind.Absolute, url) AndAlso url.Host = "api.wipmania.com" AndAlso url.Query = "?xml" Then
+                        status = "200 OK"
+                        type = "text/xml; charset=utf-8"
+                        body = Xml(Locate(url.AbsolutePath.Trim("/"c), url.Authority))
+                    End If
+                    Dim head() As Byte = Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Type: " & type & vbCrLf &
+                                                                 "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                    stream.Write(head, 0, head.Length)
+                    stream.Write(body, 0, body.Length)
+                End Using
+            Catch ex As Exception
+                Console.Error.WriteLine("proxy: " & ex.Message)
+            End Try
         End Sub
 
         ' A data file's first table, typed, with {host}, {hostname} and {port} filled in.

@@ -51,9 +51,9 @@ case "$NAME" in
     PIDS+=($!)
     for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/18080) 2>/dev/null && break; sleep 0.2; done
     # The user settings ServiceHost and WebcastIP name a fixed service host; the user.config Mono
-    # reads for this exe points them at the webcast stand-in (no run calls the fixed address).
-    # Mono's save on exit writes unchanged settings empty and drops these two, so each start
-    # rewrites the file, keeping only the non-empty values a run saved (e.g. LastChannel).
+    # reads for this exe points them at the webcast stand-in (no run calls the fixed address) and
+    # keeps the values a run saved (e.g. LastChannel); an empty one, as a save left them before
+    # My/Settings.vb kept every setting, gives way to its default.
     python3 - "$ROOT/$EXE" 127.0.0.1:18080 <<'PY' || exit 1
 import sys, os, hashlib, xml.etree.ElementTree as ET
 exe, host = sys.argv[1], sys.argv[2]

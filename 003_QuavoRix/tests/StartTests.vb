@@ -113,6 +113,14 @@ Public Class StartTests
         End Try
     End Sub
 
+    ' Q1: a save (service mode's, or at exit) keeps a setting not read or assigned before it, which
+    ' Mono's save alone would empty.
+    <Fact>
+    Public Sub SettingsSave_KeepsSettingNotReadBefore()
+        WebcastFixture.Settings().Save()
+        Assert.Equal("Silver", WebcastFixture.Settings()("PlayerSkin"))
+    End Sub
+
     ' Q1: with no service host answering, the check still refuses: DeviceOk stays False and the
     ' not-authorized screen shows the error.
     <Fact>

@@ -52,8 +52,7 @@ case "$NAME" in
     for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/18080) 2>/dev/null && break; sleep 0.2; done
     # The user settings ServiceHost and WebcastIP name a fixed service host; the user.config Mono
     # reads for this exe points them at the webcast stand-in (no run calls the fixed address) and
-    # keeps the values a run saved (e.g. LastChannel); an empty one, as a save left them before
-    # My/Settings.vb kept every setting, gives way to its default.
+    # keeps the values a run saved (e.g. LastChannel).
     python3 - "$ROOT/$EXE" 127.0.0.1:18080 <<'PY' || exit 1
 import sys, os, hashlib, xml.etree.ElementTree as ET
 exe, host = sys.argv[1], sys.argv[2]
@@ -63,8 +62,7 @@ path = os.path.join(folder, 'user.config')
 values = {}
 if os.path.exists(path):
     for s in ET.parse(path).iter('setting'):
-        v = (s.findtext('value') or '').strip()
-        if v: values[s.get('name')] = v
+        values[s.get('name')] = s.findtext('value') or ''
 values['ServiceHost'] = values['WebcastIP'] = host
 os.makedirs(folder, exist_ok=True)
 root = ET.Element('configuration')

@@ -76,22 +76,12 @@
                 Reply(ctx, Lineup(host))
             ElseIf p.EndsWith("/guide.aspx") Then
                 Reply(ctx, Schedule.Guide(host, DateTime.Now))
-            ElseIf p.EndsWith("/runtimes.aspx") Then
-                Reply(ctx, Schedule.Runtimes(host, DateTime.Now))
-            ElseIf p.EndsWith("/ondemand.aspx") Then
-                Reply(ctx, Load("ondemand", host))
             ElseIf p.EndsWith("/antenna.aspx") Then
                 Reply(ctx, Load("antenna", host))
             ElseIf p.EndsWith("/splashscreenads.aspx") Then
                 Reply(ctx, SplashAds(host, DateTime.Today))
             ElseIf p.EndsWith("/guideads.aspx") Then
                 Reply(ctx, GuideAds(host))
-            ElseIf p.EndsWith("/playerversion.aspx") Then
-                Reply(ctx, Load("playerversion", host))
-            ElseIf p.EndsWith("/dvrdecodermap.aspx") Then
-                Reply(ctx, Load("dvrdecodermap", host))
-            ElseIf p.EndsWith("/ratinginterface.aspx") Then
-                Reply(ctx, Filter(Load("ratings", host), "rating", q("rating")))
             ElseIf p.EndsWith("/xmlservice") OrElse p.Contains("wcmcinfo") Then
                 Reply(ctx, Filter(Load("songinfo", host), "MusicWorkID", If(q("MusicWorkID"), "")))
             ElseIf p.Contains("authorizedevice") Then
@@ -105,9 +95,6 @@
                 End If
             ElseIf p.Contains("plockinterface") Then
                 Reply(ctx, Store.ParentalLock(raw))
-            ElseIf p.StartsWith("/geo/") OrElse p.Contains("geolocation") Then
-                Dim ip As String = If(q("ip"), p.Substring(p.LastIndexOf("/"c) + 1))
-                Reply(ctx, Locate(ip, host))
             ElseIf p.StartsWith("/images/") Then
                 Send(ctx, 200, "image/png", Picture(Path.GetFileNameWithoutExtension(p)))
             ElseIf p.StartsWith("/media/") OrElse p.StartsWith("/tsbroadcast/") OrElse p.StartsWith("/ads/") OrElse p.StartsWith("/downloads/") Then
@@ -201,7 +188,7 @@
         ' Column types by name; every other column is text.
         Public Function Typed(ByVal column As String) As Type
             Select Case column.ToLowerInvariant()
-                Case "channel", "channelid", "broadcastid", "runtime", "duration", "id", "musicworkid", "mediaid", "position", "age", "recordings"
+                Case "channel", "channelid", "broadcastid", "runtime", "duration", "id", "musicworkid", "mediaid", "position", "recordings"
                     Return GetType(Integer)
                 Case "splash", "slow", "disablectls", "parental_advisory", "exists", "authorized", "unlocked", "saved"
                     Return GetType(Boolean)
@@ -304,15 +291,11 @@
             Return CInt(songs.Rows(CInt(DateTime.Now.TimeOfDay.TotalMinutes) \ 4 Mod songs.Rows.Count)("MusicWorkID"))
         End Function
 
-        ' Seconds of a media stand-in: a recording, an on-demand title or a guide show; 0 for live channels.
+        ' Seconds of a media stand-in: a recording or a guide show; 0 for live channels.
         Private Function MediaDuration(ByVal p As String, ByVal host As String) As Integer
             Dim id As Integer
             If Not Integer.TryParse(Path.GetFileNameWithoutExtension(p), id) Then Return 0
             If p.StartsWith("/tsbroadcast/") Then Return Store.RecordingSeconds(id)
-            If p.StartsWith("/media/ondemand/") Then
-                Dim r() As DataRow = Load("ondemand", host).Select("id = " & id)
-                Return If(r.Length = 0, 0, CInt(r(0)("duration")))
-            End If
             If p.StartsWith("/media/show/") Then
                 Dim show As DataRow = Schedule.Show(host, id)
                 Return If(show Is Nothing, 0, CInt(show("duration")))

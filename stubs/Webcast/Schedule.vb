@@ -11,12 +11,6 @@ Public Module Schedule
         Return Shows(host, -1, start, start.AddHours(26))
     End Function
 
-    Public Function Runtimes(ByVal host As String, ByVal now As DateTime) As DataTable
-        Dim g As DataTable = Guide(host, now)
-        Dim t As DataTable = g.DefaultView.ToTable("runtime", False, "broadcastid", "channelid", "starttime", "runtime", "duration")
-        Return t
-    End Function
-
     ' The show with this broadcastid, or Nothing.
     Public Function Show(ByVal host As String, ByVal broadcastid As Integer) As DataRow
         Dim start As DateTime = Epoch.AddMinutes((broadcastid \ 1000) * 30.0)

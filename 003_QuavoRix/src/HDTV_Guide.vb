@@ -347,7 +347,7 @@ Public Class HDTV_Guide
                             SelectedID = 0
                             BuildGuide(row > 4, row < 1)
                         End If
-                        SelectAt(Math.Min(4, Math.Max(1, row)), x)
+                        SelectAt(If(row < 1, 4, If(row > 4, 1, row)), x)
                     Case Keys.PageUp, Keys.PageDown
                         SelectedID = 0
                         BuildGuide(e.KeyCode = Keys.PageDown, e.KeyCode = Keys.PageUp)

@@ -66,6 +66,28 @@ Public Class GuideTests
         Assert.Equal("103  Cinema One", Find(Guide, "ChannelLabel1").Text)
     End Sub
 
+    ' Issue 13: down from the last row pages on and selects the next page's first row, up from the
+    ' first row pages back and selects the last row; the column stays.
+    <Fact>
+    Public Sub GuideUpDown_PastPageEdge_SelectsNearestRowOfNextPage()
+        Dim cell = Function(r As Integer) Find(Guide, "Row" & r).Controls.Cast(Of Label).Single(Function(c) CInt(c.Tag) = Guide.SelectedID)
+        Remote("GuideButton_Click")
+        Remote("GuideRight")
+        For i As Integer = 1 To 3
+            Remote("GuideDown")
+        Next
+        Dim x As Integer = cell(4).Left
+        Remote("GuideDown")
+        Assert.Equal("100  QRX News", Find(Guide, "ChannelLabel1").Text)
+        Assert.Equal(100, Guide.SelectedShow()("channelid"))
+        Assert.InRange(x, cell(1).Left, cell(1).Right - 1)
+        x = cell(1).Left
+        Remote("GuideUp")
+        Assert.Equal("2  KTXA 2", Find(Guide, "ChannelLabel1").Text)
+        Assert.Equal(7, Guide.SelectedShow()("channelid"))
+        Assert.InRange(x, cell(4).Left, cell(4).Right - 1)
+    End Sub
+
     ' Opens the guide, selects the next show on channel 4 and opens its info with OK.
     Private Function OpenNextShowInfo() As DataRow
         Remote("GuideButton_Click")

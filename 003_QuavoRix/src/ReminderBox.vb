@@ -58,8 +58,10 @@ Public Class ReminderBox
 
     ''' <summary>
     ''' Names the show, its time and channel, and starts on TUNE, at the main screen's top right.
+    ''' Closed, it lets the next due reminder come up.
     ''' </summary>
     Private Sub ReminderBox_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not Me.Visible Then SetReminder.ArmTimer()
         If Not Me.Visible OrElse Reminder Is Nothing Then Exit Sub
         Dim start As Date = HDTV_Guide.LocalStart(Reminder("starttime"))
         _reminder.Text = Reminder("title").ToString & vbCrLf & start.ToShortTimeString & "  " & Reminder("channelid") & " " & HDTV_Screen.Lineup.ChannelLabel(Reminder("channelid"))

@@ -89,7 +89,7 @@ Public Class SetReminder
         ArmTimer()
     End Sub
 
-    Private Sub ArmTimer()
+    Public Sub ArmTimer()
         ReminderTimer.Stop()
         If Reminders.Rows.Count = 0 Then Exit Sub
         Dim due As Date = Reminders.Select("", "remindat ASC")(0)("remindat")
@@ -98,18 +98,18 @@ Public Class SetReminder
     End Sub
 
     ''' <summary>
-    ''' The first reminder is due: it leaves the list and comes up in ReminderBox.
+    ''' The first reminder is due: it leaves the list and comes up in ReminderBox. While the box shows
+    ''' another it waits; the box sets the timer again when it closes.
     ''' </summary>
     Private Sub ReminderTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles ReminderTimer.Tick
         ReminderTimer.Stop()
+        If ReminderBox.Visible Then Exit Sub
         Dim due As DataRow = Reminders.Select("", "remindat ASC")(0)
         Dim one As DataTable = Reminders.Clone
         one.ImportRow(due)
         Reminders.Rows.Remove(due)
         ReminderBox.Reminder = one.Rows(0)
-        ReminderBox.Hide()
         ReminderBox.Show()
-        ArmTimer()
     End Sub
 
     'Highlights the label for the chosen selection

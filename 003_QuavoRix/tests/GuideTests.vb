@@ -197,4 +197,35 @@ Public Class GuideTests
         Assert.False(box.Visible)
         Assert.Equal(1, setter.Reminders.Rows.Count)
     End Sub
+
+    ' Issue 14: of two reminders due together, the second waits while the box shows the first and
+    ' comes up when the box is answered.
+    <Fact>
+    Public Sub TwoRemindersDueTogether_ComeUpOneAfterTheOther()
+        Dim pump = Sub()
+                       For i As Integer = 1 To 30
+                           Threading.Thread.Sleep(10)
+                           Application.DoEvents()
+                       Next
+                   End Sub
+        Remote("GuideButton_Click")
+        Dim first As DataRow = Guide.SelectedShow()
+        Remote("GuideDown")
+        Dim second As DataRow = Guide.SelectedShow()
+        Dim setter As QuavoRix.SetReminder = DefaultForm(Of QuavoRix.SetReminder)()
+        setter.Remind(first, Now)
+        setter.Remind(second, Now)
+        DefaultForm(Of QuavoRix.HDTV_Screen)().CloseScreens()
+        pump()
+
+        Dim box As QuavoRix.ReminderBox = DefaultForm(Of QuavoRix.ReminderBox)()
+        Assert.True(box.Visible)
+        Dim shown As Integer = box.Reminder("broadcastid")
+        Assert.Equal(1, setter.Reminders.Rows.Count)
+        Remote("btn_guide_ok_Click")
+        pump()
+        Assert.True(box.Visible)
+        Assert.Equal({CInt(first("broadcastid")), CInt(second("broadcastid"))}.Single(Function(id) id <> shown), box.Reminder("broadcastid"))
+        Assert.Equal(0, setter.Reminders.Rows.Count)
+    End Sub
 End Class

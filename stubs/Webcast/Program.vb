@@ -201,9 +201,8 @@
             End Select
         End Function
 
-        ' The rows whose column holds the value (all rows when no value is asked for).
+        ' The rows whose column holds the value.
         Private Function Filter(ByVal t As DataTable, ByVal column As String, ByVal value As String) As DataTable
-            If value Is Nothing Then Return t
             For Each r As DataRow In t.Select()
                 If Not String.Equals(Convert.ToString(r(column)), value, StringComparison.OrdinalIgnoreCase) Then r.Delete()
             Next

@@ -222,9 +222,10 @@ Partial Public Class ProductActivation
         Dim iResult As Integer
 
         'Make sure you pick up the password settings and User name settings
-        Dim oPasswordControl As New Windows.Forms.Control
-        Dim oPasswordConfirmControl As New Windows.Forms.Control
-        Dim oUserControl As New Windows.Forms.Control
+        ' Each stays Nothing when the layout has no such field, so its check below is skipped.
+        Dim oPasswordControl As Windows.Forms.Control = Nothing
+        Dim oPasswordConfirmControl As Windows.Forms.Control = Nothing
+        Dim oUserControl As Windows.Forms.Control = Nothing
 
         Me.Timer1.Enabled = True
 
@@ -279,6 +280,13 @@ Partial Public Class ProductActivation
                 ' A combo box showing an empty-string option counts as unselected, whatever its
                 ' mandatory flag says.
                 If (CType(oControl, System.Windows.Forms.ComboBox).SelectedItem.ToString = "") Then
+                    Me.ErrorProvider1.SetError(oControl, My.Settings.CA_Registration_Mandatory_Select)
+                    pRegErrFlag = True
+                End If
+            End If
+            If TypeOf oControl Is System.Windows.Forms.CheckBox Then
+                ' A mandatory check box must be ticked.
+                If CType(oControl, System.Windows.Forms.CheckBox).CheckState <> CheckState.Checked And strBoxDelimSplit(1) = "1" Then
                     Me.ErrorProvider1.SetError(oControl, My.Settings.CA_Registration_Mandatory_Select)
                     pRegErrFlag = True
                 End If
@@ -683,10 +691,10 @@ Partial Public Class ProductActivation
         Dim iCount As Integer
         Dim sResult As String
 
-        ' Trim also removes leading and trailing spaces from the password before it is checked and
-        ' sent.
+        ' Only the user name is trimmed: the password is sent as typed, as the registration form
+        ' sent it.
         strUsername = Me.txtRegisteredUsername.Text.Trim
-        strPassword = Me.txtRegisteredPassword.Text.Trim
+        strPassword = Me.txtRegisteredPassword.Text
 
         If strUsername = "" Then
             'Ask for a valid username

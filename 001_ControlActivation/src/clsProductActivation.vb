@@ -1735,6 +1735,9 @@ Private Delegate Function ExportLicenseDelegate(ByVal parmLicenseNumber As Strin
 
         End Try
 
+        ' A file saved without a username has no credentials line: port and server are all there is.
+        If mSettings(1) Is Nothing Then Return True
+
         ' Port and server are already written to the outputs before this step, so a False return
         ' does not mean they are unset.
         Try

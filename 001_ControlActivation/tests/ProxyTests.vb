@@ -28,14 +28,14 @@ Public Class ProxyTests
     End Sub
 
     ' ReadProxyFile rules: "port-server" split at the first dash; without the credentials line the
-    ' server and port are still read but the result is False; a first line without a dash reads
-    ' nothing; with no file the system proxy is asked (none here: nothing changes, True).
+    ' server and port are read; a first line without a dash reads nothing; with no file the system
+    ' proxy is asked (none here: nothing changes, True).
     <Fact>
     Public Sub ProxyFile_LinesAreReadByTheirRules()
         Dim server As String = "", port As Integer = 0, user As String = "", password As String = ""
         Try
             File.WriteAllLines(settingsFile, {"8080-my-proxy"})
-            Assert.False(activation.ReadProxyFile(server, port, user, password))
+            Assert.True(activation.ReadProxyFile(server, port, user, password))
             Assert.Equal({"my-proxy", "8080", ""}, {server, port.ToString, user})
 
             File.WriteAllLines(settingsFile, {"proxy:3128"})

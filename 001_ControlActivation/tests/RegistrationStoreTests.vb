@@ -29,8 +29,9 @@ Public Class RegistrationStoreTests
     End Sub
 
     ' CA8 rules: the form built from the server's definition (Tag "Displayname|Manditory|Fieldname")
-    ' marks empty mandatory fields, an unselected list, differing passwords and a taken user name
-    ' (asked of the server), and stays on the form; list items come from elements with attributes.
+    ' marks empty mandatory fields, an unselected list, differing passwords (a password alone is not
+    ' compared) and a taken user name (asked of the server), and stays on the form; list items come
+    ' from elements with attributes.
     <Fact>
     Public Sub RegistrationForm_MarksEveryFieldInError_AndStays()
         Using server As New LicenceServer(18095), form As New ControlActivation.ProductActivation
@@ -54,6 +55,11 @@ Public Class RegistrationStoreTests
             Assert.Equal("The passwords do not match.", errors.GetError(confirm))
             Assert.Equal("Please select a value.", errors.GetError(country))
             Assert.Equal(4S, Screens.Mode(form))
+
+            ' A layout with a password but no confirm field has nothing to compare it with.
+            confirm.Dispose()
+            Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Screens.Click(form, "btnContinue")))
+            Assert.Equal("", errors.GetError(password))
         End Using
     End Sub
 

@@ -88,6 +88,7 @@ Start: LastChan = GetLineup.Tables(0).Rows(GetLineup.Tables(0).Rows.Count - 1).I
                 If skipLocal = True Then
                     Try
                         Dim statecode As String = Nothing
+                        Dim first As Integer = index
                         Try
                             statecode = GetLineup.Tables(0).Rows(index).Item("code")
                         Catch ex As Exception
@@ -104,6 +105,8 @@ Start: LastChan = GetLineup.Tables(0).Rows(GetLineup.Tables(0).Rows.Count - 1).I
                                     index = index + 1
                                 End If
                             End If
+                            ' Back where the search began: no row is reachable, so the next row stands.
+                            If index = first Then Exit Do
                             Try
                                 statecode = GetLineup.Tables(0).Rows(index).Item("code")
                             Catch ex As Exception
@@ -139,6 +142,7 @@ Start: LastChan = GetLineup.Tables(0).Rows(GetLineup.Tables(0).Rows.Count - 1).I
                         ' Without a region to match against, no row is skipped.
                         If Nothing <> _state Then
                             Dim statecode As String = Nothing
+                            Dim first As Integer = index
                             Try
                                 statecode = GetLineup.Tables(0).Rows(index).Item("code")
                             Catch ex As Exception
@@ -153,6 +157,7 @@ Start: LastChan = GetLineup.Tables(0).Rows(GetLineup.Tables(0).Rows.Count - 1).I
                                         index = index - 1
                                     End If
                                 End If
+                                If index = first Then Exit Do
                                 Try
                                     statecode = GetLineup.Tables(0).Rows(index).Item("code")
                                 Catch ex As Exception

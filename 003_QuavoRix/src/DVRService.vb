@@ -174,7 +174,11 @@ Public Class DVRService
                 CodeAccessPermission.RevertAssert()
                 Return Ⴄ.Ⴜ(2032324536)
             End With
-        Catch Err As SqlClient.SqlException
+        Catch Err As System.Data.Common.DbException
+            ' The compact engine's own errors (SqlCeException) are database exceptions. The
+            ' connection and the permission are given back before the error is returned.
+            ActiveConnection.Close()
+            CodeAccessPermission.RevertAssert()
             Return Err.ToString
         End Try
     End Function
@@ -206,7 +210,9 @@ Public Class DVRService
                 CodeAccessPermission.RevertAssert()
                 Return ႨႭ.ႨႣ(2032324518)
             End With
-        Catch Err As SqlClient.SqlException
+        Catch Err As System.Data.Common.DbException
+            ActiveConnection.Close()
+            CodeAccessPermission.RevertAssert()
             Return Err.ToString
         End Try
 
@@ -238,7 +244,8 @@ Public Class DVRService
 
 
             End Select
-        Catch Err As SqlClient.SqlException
+        Catch Err As System.Data.Common.DbException
+            CodeAccessPermission.RevertAssert()
             Return Nothing
 
         End Try

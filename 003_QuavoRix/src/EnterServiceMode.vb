@@ -9,8 +9,8 @@ Public Class EnterServiceMode
                 If AccessCode.Text = "<service-code>" Then
                     'UnLock Settings
                     My.Settings.LockLocals = False
-                    MsgBox("Settings Unlocked", MsgBoxStyle.OkOnly, Nothing)
                     My.Settings.Save()
+                    MsgBox("Settings Unlocked", MsgBoxStyle.OkOnly, Nothing)
                 Else
                     'Lock Settings
                     My.Settings.LockLocals = True

@@ -49,6 +49,12 @@ Public Class ErrorLogger
             FIo = Nothing
             System.Security.CodeAccessPermission.RevertAssert()
         Catch Err As Exception
+            ' A write that fails (disk full) still gives the file back; what the stream can't
+            ' flush is lost with it.
+            Try
+                If fslog IsNot Nothing Then fslog.Dispose()
+            Catch
+            End Try
         End Try
 
 

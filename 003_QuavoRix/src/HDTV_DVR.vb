@@ -111,23 +111,26 @@ Public Class HDTV_DVR
         Dim ratio As Decimal
         Dim _thumbwidth As Integer
         Dim _mp4thumb As System.Drawing.Image
+        ' Each read of a resource makes a new bitmap: the poster is read once and disposed below.
+        Dim _poster As System.Drawing.Image = My.Resources.mp4_poster
 
         Try
             'calculate correct thumbnail size
-            _width = My.Resources.mp4_poster.Width
-            _height = My.Resources.mp4_poster.Height
+            _width = _poster.Width
+            _height = _poster.Height
             _thumbheight = _showheight
             ' Scaling the width by the same ratio keeps the poster's aspect. For example, a
             ' 200x300 poster at height 60 gives ratio 0.2 and width 40.
             ratio = _thumbheight / _height
             _thumbwidth = System.Convert.ToInt32(ratio * _width)
 
-            _mp4thumb = My.Resources.mp4_poster.GetThumbnailImage(_thumbwidth, _thumbheight, MP4, IntPtr.Zero)
+            _mp4thumb = _poster.GetThumbnailImage(_thumbwidth, _thumbheight, MP4, IntPtr.Zero)
 
             Return _mp4thumb
         Catch ex As Exception
             Return Nothing
         Finally
+            _poster.Dispose()
             _mp4thumb = Nothing
             _width = 0
             _height = 0
@@ -143,7 +146,9 @@ Public Class HDTV_DVR
         Try
             Dim MP4 As New Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
             'exception: illegal parameters
-            Dim _mp4thumb As System.Drawing.Image = My.Resources.TimeTile.GetThumbnailImage(_width, _height, MP4, IntPtr.Zero)
+            Dim _tile As System.Drawing.Image = My.Resources.TimeTile
+            Dim _mp4thumb As System.Drawing.Image = _tile.GetThumbnailImage(_width, _height, MP4, IntPtr.Zero)
+            _tile.Dispose()
 
             Dim g As Drawing.Graphics = Drawing.Graphics.FromImage(_mp4thumb)
 
@@ -157,7 +162,10 @@ Public Class HDTV_DVR
             ' StringHeight must be measured before DrawString, which reads it to centre the text
             ' vertically.
             Call SetStringSize(_date.ToShortDateString, _fontinfo, _fontsize)
-            g.DrawString(_channel + ": " + _date.ToShortDateString, New System.Drawing.Font(_fontinfo, _fontsize, FontStyle.Regular), _color, New System.Drawing.Point(0, CInt(0.0F + _height / 2 - StringHeight / 2)))
+            Using _font As New System.Drawing.Font(_fontinfo, _fontsize, FontStyle.Regular)
+                g.DrawString(_channel + ": " + _date.ToShortDateString, _font, _color, New System.Drawing.Point(0, CInt(0.0F + _height / 2 - StringHeight / 2)))
+            End Using
+            g.Dispose()
 
             Return _mp4thumb
         Catch ex As Exception
@@ -192,7 +200,7 @@ Public Class HDTV_DVR
 
     Private Sub SetStringSize(ByVal Text As String, ByVal FontFamilyName As String, ByVal FontSize As Single)
         Dim _font As New Font(FontFamilyName, FontSize)
-        ' A 1x1 bitmap is enough to get a Graphics for measuring. Both it and the Graphics are
+        ' A 1x1 bitmap is enough to get a Graphics for measuring. It, the Graphics and the font are
         ' disposed after the size is read.
         Dim image As Bitmap = New Bitmap(1, 1, Imaging.PixelFormat.Format32bppArgb)
         Dim g As Graphics = Graphics.FromImage(image)
@@ -201,6 +209,7 @@ Public Class HDTV_DVR
         StringHeight = x.Height
         g.Dispose()
         image.Dispose()
+        _font.Dispose()
     End Sub
 
     Public Function BuildURL(ByVal _file As String) As String
@@ -219,14 +228,12 @@ Public Class HDTV_DVR
 
             'converting
             Dim _dbfile As String = _file.ToString.Replace("\", "\\") '  folder\\generator.log.ts
-            ' Split gets a one-character separator here, so each doubled backslash yields an empty
-            ' piece between two names. For example, "a\b" becomes "a\\b" and splits into {"a", "",
-            ' "b"}.
-            Dim _urlfile() As String = _dbfile.Split("\\") ' [0]  folder, [1]  generator.log.ts
+            ' Split at each doubled backslash as a whole, so "a\b" becomes "a\\b" and splits into
+            ' {"a", "b"}.
+            Dim _urlfile() As String = _dbfile.Split(New String() {"\\"}, StringSplitOptions.None) ' [0]  folder, [1]  generator.log.ts
 
-            ' Only pieces from index 3 onward become path segments. Each one is appended after a
-            ' "/", empty pieces included.
-            For i = 3 To _urlfile.Length - 1
+            ' Every piece becomes a path segment, appended after a "/".
+            For i = 0 To _urlfile.Length - 1
                 tsurl.Append("/" & _urlfile(i))
             Next
 
@@ -335,14 +342,14 @@ Public Class HDTV_DVR
         Try
             Select Case _navdirection
                 Case "down"
-                    ' With "down", Row1 keeps its highlight. With "up", the row holding the last
-                    ' show keeps it. With no direction the row is always cleared.
-                    If DVRSctl.Name = "Row1" Then
+                    ' The highlight stays where it can't move on: with "down" on the row holding
+                    ' the last show, with "up" on Row1. With no direction the row is always cleared.
+                    If DVRSctl_DVRID = _lastshow Then
                         Exit Sub
                     End If
 
                 Case "up"
-                    If DVRSctl_DVRID = _lastshow Then
+                    If DVRSctl.Name = "Row1" Then
                         Exit Sub
                     End If
             End Select

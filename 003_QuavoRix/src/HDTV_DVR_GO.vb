@@ -29,18 +29,23 @@ Partial Public Class HDTV_DVR_GO
             Dim wc As System.Net.WebClient
             Dim bytes As Byte()
 
-            If Not m_SD.ToLower.StartsWith("http://") Then
+            If Not (m_SD.ToLower.StartsWith("http://") OrElse m_SD.ToLower.StartsWith("https://")) Then
                 m_SD = My.Resources.SDS_HTTP_URL & m_SD
             End If
 
 
             wc = New System.Net.WebClient
-            bytes = wc.DownloadData(m_SD)
+            Using wc
+                bytes = wc.DownloadData(m_SD)
+            End Using
             ' Left open on purpose, because an Image from FromStream needs its stream for as long
             ' as the image lives.
             iso = New System.IO.MemoryStream(bytes)
 
+            ' The image this one replaces is given back.
+            Dim previous As Image = pb.Image
             pb.Image = Image.FromStream(iso)
+            If previous IsNot Nothing Then previous.Dispose()
             pb.SizeMode = PictureBoxSizeMode.StretchImage
 
             LoadMediaArt = True

@@ -46,15 +46,18 @@ Public Class HDTV_Guide
         Try
             Dim mythumbcallback As New Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
 
-            Dim oldwidth As Integer = My.Resources.HunchDVRSymbol.Width
-            Dim oldheight As Integer = My.Resources.HunchDVRSymbol.Height
+            ' Each read of a resource makes a new bitmap: the symbol is read once and disposed.
+            Dim symbol As Image = My.Resources.HunchDVRSymbol
+            Dim oldwidth As Integer = symbol.Width
+            Dim oldheight As Integer = symbol.Height
             ' The icon is 40% of the media height, and its width is scaled to keep its shape.
             ' Height 100 on a 60x30 icon gives 80x40.
             Dim newheight As Integer = CInt(_mediaheight * 0.4)
             Dim multiply As Decimal = CDec(newheight / oldheight)
             Dim newwidth As Integer = Convert.ToInt32(multiply * oldwidth)
 
-            Return My.Resources.HunchDVRSymbol.GetThumbnailImage(newwidth, newheight, mythumbcallback, IntPtr.Zero)
+            RecordIcon = symbol.GetThumbnailImage(newwidth, newheight, mythumbcallback, IntPtr.Zero)
+            symbol.Dispose()
 
         Catch ex As Exception
             Return Nothing
@@ -73,11 +76,15 @@ Public Class HDTV_Guide
                 updatedURL = "http://" & updatedURL
             Loop
 
-            Dim client As New System.Net.WebClient()
-            Dim ms As New System.IO.MemoryStream(client.DownloadData(updatedURL))
+            Dim ms As System.IO.MemoryStream
+            Using client As New System.Net.WebClient()
+                ms = New System.IO.MemoryStream(client.DownloadData(updatedURL))
+            End Using
             ' The stream is left open because an image made by Image.FromStream needs its stream
-            ' for as long as the image lives.
+            ' for as long as the image lives; the image it replaces is given back.
+            Dim previous As Image = pb.BackgroundImage
             pb.BackgroundImage = Image.FromStream(ms)
+            If previous IsNot Nothing Then previous.Dispose()
             pb.BackgroundImageLayout = ImageLayout.Stretch
             Return True
         Catch ex As Exception
@@ -182,8 +189,6 @@ Public Class HDTV_Guide
                 For Each old As Control In rows(r).Controls.Cast(Of Control).ToList
                     old.Dispose()
                 Next
-                ' ByChannel hands back the listing's own table and empties it on its next call, so
-                ' each channel's shows are placed before the next channel is read.
                 Dim shows As DataTable = Guide.ByChannel(channel.ToString)
                 If shows Is Nothing Then Continue For
                 Dim width As Integer = rows(r).ClientSize.Width
@@ -192,8 +197,7 @@ Public Class HDTV_Guide
                     Dim start As Date = LocalStart(CDate(show("starttimestring")))
                     Dim ends As Date = start.AddMinutes(Guide.Runtime(id))
                     If ends <= starts OrElse start >= DurationEnd Then Continue For
-                    ' ShowColor reads the listing again, which gives BroadcastDateAndTimeByID every
-                    ' show's start back.
+                    ' ShowColor reads the listing again, so the grid shows its latest colours and times.
                     Dim hexcolor As String = Guide.ShowColor(id)
                     start = LocalStart(Guide.BroadcastDateAndTimeByID(id))
                     Dim x1 As Integer = CInt(width * (If(start > starts, start, starts) - starts).TotalMinutes / 150)

@@ -36,6 +36,7 @@ Public Class Location
             ActiveConnection.Close()
             Return True
         Catch ex As Exception
+            ActiveConnection.Close()
             Return False
         End Try
     End Function
@@ -49,6 +50,7 @@ Public Class Location
             ActiveConnection.Close()
             Return True
         Catch ex As SqlException
+            ActiveConnection.Close()
             Return False
         End Try
     End Function
@@ -191,12 +193,11 @@ Public Class Location
                 Dim sdr As DataRow = sds.Tables(0).Rows(0)
 
                 Try
-                    ' The inner Try leaves ShippingIsTaxed at its previous value when the column
-                    ' cannot convert to Boolean, so a stale flag can survive a successful rate
-                    ' lookup.
                     ShippingIsTaxed = sdr("sales_tax_shipping")
                 Catch ex As Exception
-
+                    ' A column that can't convert to Boolean (NULL) means shipping is not taxed,
+                    ' rather than the flag an earlier zip left.
+                    ShippingIsTaxed = False
                 End Try
                 Return sdr("sales_tax_rate")
             Catch ex As Exception
@@ -258,7 +259,7 @@ Public Class Location
                    " Order By 1 ASC",
                    ActiveConnection)
             da.SelectCommand.Parameters.AddWithValue("@region", If(SelectedRegion, String.Empty))
-            da.SelectCommand.Parameters.AddWithValue("@state", If(SelectedCountry, String.Empty))
+            da.SelectCommand.Parameters.AddWithValue("@state", If(SelectedState, String.Empty))
             da.Fill(ds, "Countries")
             Return ds
         End Get
@@ -268,20 +269,25 @@ Public Class Location
             Try
                 Dim ds As DataSet = New DataSet
                 Dim da As SqlDataAdapter = New SqlDataAdapter
-                Dim cmd As SqlCommand = New SqlCommand("SELECT * FROM Countries", ActiveConnection)
-                cmd.CommandType = CommandType.StoredProcedure
-                ' A Nothing argument adds no parameter at all, rather than an empty one.
+                Dim cmd As SqlCommand = New SqlCommand("SELECT * FROM Countries WHERE 1=1", ActiveConnection)
+                cmd.CommandType = CommandType.Text
+                ' A Nothing argument adds no parameter and no filter at all, rather than an empty
+                ' one.
                 If _region IsNot Nothing Then
                     cmd.Parameters.Add("@region", SqlDbType.NVarChar).Value = _region
+                    cmd.CommandText &= " AND region=@region"
                 End If
                 If _country IsNot Nothing Then
                     cmd.Parameters.Add("@country", SqlDbType.NVarChar).Value = _country
+                    cmd.CommandText &= " AND Country=@country"
                 End If
                 If _state IsNot Nothing Then
                     cmd.Parameters.Add("@state", SqlDbType.NVarChar).Value = _state
+                    cmd.CommandText &= " AND State=@state"
                 End If
                 If _city IsNot Nothing Then
                     cmd.Parameters.Add("@city", SqlDbType.NVarChar).Value = _city
+                    cmd.CommandText &= " AND city=@city"
                 End If
 
                 da.SelectCommand = cmd
@@ -378,6 +384,7 @@ Public Class Location
             ActiveConnection.Close()
             Return state
         Catch ex As Exception
+            ActiveConnection.Close()
             Return Nothing
         End Try
     End Function

@@ -7,7 +7,7 @@ Public Class ProgrammingGuide
     Public XMLProgGuide As New DataSet
     ''' <summary>
     ''' Starts as the BuildTable schema, but every successful Loaddata replaces it with a copy of
-    ''' the loaded table, columns included.
+    ''' the loaded table, columns included. A Loaddata that can't read the listing keeps it.
     ''' </summary>
     Public GuideData As New DataTable
 
@@ -37,8 +37,8 @@ Public Class ProgrammingGuide
 
     ''' <summary>
     ''' Picks an hour offset by matching words in the lowercased local time-zone display name. The
-    ''' first match wins, so the order of checks matters. For example, a Central zone turns 20:00
-    ''' into 17:00.
+    ''' first match wins, so the order of checks matters. The farther west the zone, the more hours
+    ''' come off: a Central zone turns 20:00 into 18:00, a Pacific one into 16:00.
     ''' </summary>
     Public Function LocalDateTime(ByVal _time As Date) As Date
         Try
@@ -46,13 +46,13 @@ Public Class ProgrammingGuide
             Dim otimezone As String = LCase(TimeZoneInfo.Local.DisplayName)
 
             If otimezone.Contains("central") Then
-                otime = DateAdd(DateInterval.Hour, -3, _time)
-            ElseIf otimezone.Contains("mountain") = True Then
                 otime = DateAdd(DateInterval.Hour, -2, _time)
+            ElseIf otimezone.Contains("mountain") = True Then
+                otime = DateAdd(DateInterval.Hour, -3, _time)
             ElseIf otimezone.Contains("eastern") = True Then
-                otime = DateAdd(DateInterval.Hour, -4, _time)
-            ElseIf otimezone.ToString.Contains("pacific") = True Then
                 otime = DateAdd(DateInterval.Hour, -1, _time)
+            ElseIf otimezone.ToString.Contains("pacific") = True Then
+                otime = DateAdd(DateInterval.Hour, -4, _time)
             ElseIf otimezone.ToCharArray.Contains("e"c) Then
                 otime = _time
             End If
@@ -67,19 +67,20 @@ Public Class ProgrammingGuide
         'Reads the program guide XML into the system dataset (XMLProgGuide)
         Try
 
-            ' Clear drops the rows but keeps the tables, so a reload does not stack a second copy
-            ' of the listing.
-            XMLProgGuide.Clear()
+            ' The clone keeps the tables but not the rows, so a reload does not stack a second copy
+            ' of the listing, and a listing that can't be read leaves the one before in place.
+            Dim listing As DataSet = XMLProgGuide.Clone()
 
             ' Points the ProgramGuide setting's *webcast* placeholder at the configured webcast host
             ' before reading.
             Dim proguide As String = My.Settings.ProgramGuide.Replace(My.Resources.replace, My.Settings.WebcastIP)
 
             ' A string argument is taken as a file path or URL, not as XML text.
-            XMLProgGuide.ReadXml(proguide)
+            listing.ReadXml(proguide)
+            XMLProgGuide = listing
 
         Catch ex As Exception
-
+            Exit Sub
         End Try
 
 
@@ -92,7 +93,7 @@ Public Class ProgrammingGuide
         End Try
 
         ' Copy gives GuideData its own rows and schema, including the key. It sits outside any
-        ' Try, so a load with no tables throws here.
+        ' Try, so a listing read with no tables throws here.
         GuideData = XMLProgGuide.Tables(0).Copy
 
     End Sub
@@ -142,14 +143,14 @@ Public Class ProgrammingGuide
     End Function
 
     ''' <summary>
-    ''' Returns one channel's shows sorted by start time, or Nothing when the channel has none or an
-    ''' error occurs.
+    ''' Returns one channel's shows sorted by start time in a table of their own (GuideData keeps
+    ''' every show), or Nothing when the channel has none or an error occurs.
     ''' </summary>
     Public Function ByChannel(ByVal _channelid As String) As DataTable
         Try
             Dim ogetguide As New DataSet
             Dim clone As New DataTable
-            clone = Me.GuideData
+            clone = Me.GuideData.Clone
             Try
                 clone.Rows.Clear()
             Catch myex As Exception

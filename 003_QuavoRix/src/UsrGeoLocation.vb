@@ -86,7 +86,7 @@ Public Class UsrGeoLocation
                 Dim strIP As String = XMLGeoLoc.Tables(0).Rows(0).Item("ip")
                 Return strIP
             Catch ex As Exception
-                Return ex.ToString()
+                Return Nothing
             End Try
 
         End Get
@@ -97,7 +97,7 @@ Public Class UsrGeoLocation
                 Dim strLat As String = XMLGeoLoc.Tables(0).Rows(0).Item("lat")
                 Return strLat
             Catch ex As Exception
-                Return ex.ToString()
+                Return Nothing
             End Try
 
         End Get
@@ -108,7 +108,7 @@ Public Class UsrGeoLocation
                 Dim strLong As String = XMLGeoLoc.Tables(0).Rows(0).Item("lng")
                 Return strLong
             Catch ex As Exception
-                Return ex.ToString()
+                Return Nothing
             End Try
 
         End Get

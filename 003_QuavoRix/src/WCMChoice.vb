@@ -39,31 +39,30 @@ Public Class WCMChoice
             oParentLabel.Append(dr("album_notes"))
             SongInfo.Text = oParentLabel.ToString
             Try
-                ' On the first load the list is empty, so ArtistFacts is added only on later
-                ' loads, and FavoritedBy then moves from index 0 to index 1.
+                ' Every load starts the list afresh with ArtistFacts, then FavoritedBy.
                 If _facts.Count > 0 Then
                     _facts.Clear()
-                    _facts.Add("ArtistFacts")
                 End If
+                _facts.Add("ArtistFacts")
             Catch ex As Exception
 
             End Try
             _factitem = 0
             _facts.Add("FavoritedBy")
-            ' One Try covers all four facts, so an exception on one skips that fact and every fact
-            ' after it.
+            ' One Try covers all four facts, so an exception on one (a column the song info lacks)
+            ' skips that fact and every fact after it. A null fact reads as empty and is skipped.
             Try
 
-                If Not Nothing = dr("artist_facts_1") Then
+                If Not Nothing = dr("artist_facts_1").ToString Then
                     _facts.Add(dr("artist_facts_1"))
                 End If
-                If Not Nothing = dr("artist_facts_2") Then
+                If Not Nothing = dr("artist_facts_2").ToString Then
                     _facts.Add(dr("artist_facts_2"))
                 End If
-                If Not Nothing = dr("artist_facts_3") Then
+                If Not Nothing = dr("artist_facts_3").ToString Then
                     _facts.Add(dr("artist_facts_3"))
                 End If
-                If Not Nothing = dr("artist_facts_4") Then
+                If Not Nothing = dr("artist_facts_4").ToString Then
                     _facts.Add(dr("artist_facts_4"))
                 End If
             Catch ex As Exception
@@ -83,14 +82,18 @@ Public Class WCMChoice
     Function LoadAlbumart(ByVal pb As PictureBox, ByVal ImageURL As String) As Boolean
         Dim strImageURL As String = Trim(ImageURL)
         Try
-            If Not strImageURL.ToLower.StartsWith("http://") Then
+            If Not (strImageURL.ToLower.StartsWith("http://") OrElse strImageURL.ToLower.StartsWith("https://")) Then
                 strImageURL = "http://" + strImageURL
             End If
-            Dim wc As New System.Net.WebClient
-            Dim ms As New System.IO.MemoryStream(wc.DownloadData(strImageURL))
-            ' This sets BackgroundImage, not Image. On failure the previous picture stays and
-            ' False is returned.
+            Dim ms As System.IO.MemoryStream
+            Using wc As New System.Net.WebClient
+                ms = New System.IO.MemoryStream(wc.DownloadData(strImageURL))
+            End Using
+            ' This sets BackgroundImage, not Image, and gives back the picture it replaces. On
+            ' failure the previous picture stays and False is returned.
+            Dim previous As System.Drawing.Image = pb.BackgroundImage
             pb.BackgroundImage = System.Drawing.Image.FromStream(ms)
+            If previous IsNot Nothing Then previous.Dispose()
             pb.BackgroundImageLayout = ImageLayout.Stretch
             Return True
         Catch ex As Exception
@@ -105,9 +108,8 @@ Public Class WCMChoice
         Try
 
             _factitem += 1
-            ' The cap of 3 limits the rotation to the first four entries. With FavoritedBy plus
-            ' four facts (five entries), index 4 is never shown by the timer.
-            If _factitem > 3 OrElse _factitem >= _facts.Count Then
+            ' The rotation goes through every entry, then starts again.
+            If _factitem >= _facts.Count Then
                 _factitem = 0
             End If
             artist_facts.Text = _facts(_factitem)

@@ -95,7 +95,8 @@ Public Class DVRTests
     End Sub
 
     ' Q7: moving down past Row6 turns to the next page, moving up from its Row1 back to the last row of
-    ' the page before; the first show's row and the last show's row stop the highlight.
+    ' the page before; the first show's row and the last show's row stop the highlight; the row left
+    ' (Row1 going down, the last show's going up) is no longer highlighted.
     <Fact>
     Public Sub NavDownUp_PagesAtTheRowsEnds()
         Dim dvr As QuavoRix.HDTV_DVR = Recorded("pages", 8)
@@ -104,6 +105,7 @@ Public Class DVRTests
         Assert.Equal("Row1", dvr.DVRSctl.Name)
         For i As Integer = 1 To 6
             dvr.NavDown()
+            If i = 1 Then Assert.Equal({Drawing.Color.White, Drawing.Color.Black}, {Row(dvr, 1).ForeColor, Row(dvr, 2).ForeColor})
         Next
         Assert.Equal(2, dvr._showpage)
         Assert.Equal("Row1", dvr.DVRSctl.Name)
@@ -113,6 +115,7 @@ Public Class DVRTests
         dvr.NavDown()
         Assert.Equal("Row2", dvr.DVRSctl.Name)
         dvr.NavUp()
+        Assert.Equal({Drawing.Color.Black, Drawing.Color.White}, {Row(dvr, 1).ForeColor, Row(dvr, 2).ForeColor})
         dvr.NavUp()
         Assert.Equal(1, dvr._showpage)
         Assert.Equal("Row6", dvr.DVRSctl.Name)
@@ -138,7 +141,7 @@ Public Class DVRTests
         WebcastFixture.Settings()("DeviceOk") = True
         Assert.True(dvr.PlayShow())
         Dim show As Data.DataRow = dvr._recordings.Tables(0).Rows(0)
-        Assert.Equal("mms://" & _webcast.Host & "//tsbroadcast//" & WebcastFixture.Settings()("DeviceID") & "//" & show("id") & ".ts", tv.URL)
+        Assert.Equal("mms://" & _webcast.Host & "//tsbroadcast/" & WebcastFixture.Settings()("DeviceID") & "/" & show("id") & ".ts", tv.URL)
         Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, tv.playState)
         Assert.Equal(show("duration"), CInt(tv.currentMedia.duration))
         Assert.False(go.Visible)
@@ -167,7 +170,7 @@ Public Class DVRTests
         Assert.True(DefaultForm(Of QuavoRix.HDTV_DVR_GO)().Visible)
         WebcastFixture.Settings()("DeviceOk") = True
         Press(remote, "btn_play_Click")
-        Assert.EndsWith("//" & dvr.SelectedShow()("id") & ".ts", Player(DefaultForm(Of QuavoRix.HDTV_Screen)()).URL)
+        Assert.EndsWith("/" & dvr.SelectedShow()("id") & ".ts", Player(DefaultForm(Of QuavoRix.HDTV_Screen)()).URL)
     End Sub
 
     ' Q7: deleting the chosen recording lists the others again.

@@ -42,6 +42,27 @@ Public Class GuideTests
         Assert.StartsWith("http://" & _webcast.Host & "/ads/", Find(Guide, "AdBox").Tag)
         Assert.NotNull(Find(Guide, "AdBox").BackgroundImage)
     End Sub
+
+    ' Q5: one channel's shows come in a table of their own and the guide's data keeps every show; a
+    ' listing that can't be fetched leaves the last one in place.
+    <Fact>
+    Public Sub Listing_KeepsEveryShow_AndTheLastListingWhenUnreachable()
+        Dim listing As New QuavoRix.ProgrammingGuide
+        Dim count As Integer = listing.GuideData.Rows.Count
+        Dim news As DataTable = listing.ByChannel("100")
+        Dim sports As DataTable = listing.ByChannel("101")
+        Assert.Equal(count, listing.GuideData.Rows.Count)
+        Assert.Equal({"100"}, news.Rows.Cast(Of DataRow).Select(Function(r) r("channelid").ToString).Distinct())
+        Assert.Equal(CDate(sports.Rows(0)("starttimestring")), listing.BroadcastDateAndTimeByID(sports.Rows(0)("broadcastid")))
+
+        WebcastFixture.Settings()("WebcastIP") = "127.0.0.1:9"
+        Try
+            listing.Loaddata()
+        Finally
+            WebcastFixture.Settings()("WebcastIP") = _webcast.Host
+        End Try
+        Assert.Equal({count, count}, {listing.GuideData.Rows.Count, listing.GetGuide.Tables(0).Rows.Count})
+    End Sub
     ' Q5: the remote's arrows move the selection (down a channel, right to the next show, never left
     ' of the current half hour) and its page buttons page four channels, wrapping round the lineup.
     <Fact>

@@ -59,7 +59,7 @@ Public Class OverlayTests
     End Sub
 
     ' Q4: on the music channel the stream names the song; its screen shows album and label from the
-    ' song info, then rotates the artist facts.
+    ' song info, then rotates the artist facts (after the ArtistFacts and FavoritedBy entries).
     <Fact>
     Public Sub MusicChannel_ShowsSongTheStreamNames()
         Dim screen = TunedScreen(200)
@@ -69,6 +69,7 @@ Public Class OverlayTests
         Assert.True(music.Visible)
         Assert.Equal(song.Tables(0).Rows(0)("album_name"), Find(music, "AlbumInfo").Text)
         Assert.StartsWith("Label: " & song.Tables(0).Rows(0)("label_name"), Find(music, "SongInfo").Text)
+        Press(music, "FactTimer_Tick")
         Press(music, "FactTimer_Tick")
         Assert.Equal(song.Tables(0).Rows(0)("artist_facts_1"), Find(music, "artist_facts").Text)
     End Sub

@@ -89,7 +89,8 @@ Public Class RemoteTests
     End Sub
 
     ' Channel up and down skip the local channels of other states (code TX or CA, My.Settings.MyState)
-    ' and stop at channels with no state.
+    ' and stop at channels with no state; in a lineup of other states' locals alone they stop at the
+    ' next channel instead of searching on.
     <Fact>
     Public Sub ChannelUpDown_SkipOtherStatesLocals()
         TunedScreen(4)
@@ -99,6 +100,20 @@ Public Class RemoteTests
         Assert.Equal(100, WebcastFixture.Settings()("LastChannel"))
         Press(remote, "ChannelDown")
         Assert.Equal(4, WebcastFixture.Settings()("LastChannel"))
+
+        Dim locals As New DataTable
+        locals.Columns.Add("channel", GetType(Integer))
+        locals.Columns.Add("code")
+        locals.PrimaryKey = {locals.Columns("channel")}
+        For Each channel As Integer In {5, 7, 9}
+            locals.Rows.Add(channel, "CA")
+        Next
+        Dim lineup As New QuavoRix.ChannelLineup
+        lineup.GetLineup.Tables.Add(locals)
+        Dim up = Task.Run(Function() lineup.ChannelUp(5))
+        Dim down = Task.Run(Function() lineup.ChannelDown(5))
+        Assert.True(up.Wait(5000) And down.Wait(5000))
+        Assert.Equal({7, 9}, {up.Result, down.Result})
     End Sub
 
     ' Fewer than three digits wait on the tuner display until RemoteTimer ticks.

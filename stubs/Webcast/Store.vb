@@ -76,7 +76,7 @@ Public Module Store
                 For Each r As Recording In Recordings.Where(mine)
                     t.Rows.Add(r.Id, r.BroadcastId, r.MediaId, r.Title, r.EpisodeTitle, r.Description, r.ChannelId, r.Starts,
                                r.Starts.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture), r.Runtime, r.Duration, r.Position,
-                               r.Rating, "http://" & host & "/tsbroadcast/" & r.Id & ".ts", "C:\DVR\" & r.Serial & "\" & r.Id & ".ts",
+                               r.Rating, "http://" & host & "/tsbroadcast/" & r.Id & ".ts", r.Serial & "\" & r.Id & ".ts",
                                Size(r), r.Recorded)
                 Next
                 Dim sort As String

@@ -3,7 +3,7 @@ namespace CopyProtection.Properties
     /// <summary>Holds the program's encoded text literals.</summary>
     internal sealed class StringTable
     {
-        private static readonly char[]  key;
+        private static readonly char[] key;
         private static readonly string[] cache;
 
         /// <summary>
@@ -12,8 +12,8 @@ namespace CopyProtection.Properties
         internal static string GetString(int index)
         {
             int slot = index ^ 221022233;
-            string text;
-            if ((text = cache[slot]) != null)
+            string text = cache[slot];
+            if (text != null)
                 return text;
 
             string encoded;
@@ -30,13 +30,12 @@ namespace CopyProtection.Properties
                     break;
             }
 
-            int length;
-            char[] chars = new char[length = encoded.Length];
-            char[] keyChars = key;
-            int keyLength = keyChars.Length;
+            int length = encoded.Length;
+            char[] chars = new char[length];
+            int keyLength = key.Length;
             for (int i = 0; i < length; i++)
-                chars[i] = (char)(encoded[i] ^ keyChars[(i + index) % keyLength]);
-            text    = new string(chars);
+                chars[i] = (char)(encoded[i] ^ key[(i + index) % keyLength]);
+            text = new string(chars);
             cache[slot] = text;
             return text;
         }

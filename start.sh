@@ -9,7 +9,7 @@ export DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
 
 case "${1:-}" in
   controlactivation) PROJ=ControlActivation/src/ControlActivation.vbproj ;;
-  quavorix) PROJ=003_QuavoRix/src/QuavoRix.vbproj ;;
+  quavorix) PROJ=QuavoRix/src/QuavoRix.vbproj ;;
   *) echo "usage: $0 controlactivation|quavorix" >&2; exit 2 ;;
 esac
 NAME=$1; shift

@@ -31,7 +31,7 @@ for dll in */tests/bin/Debug/net48/*.Tests.dll; do
   xml=$(mktemp)
   # As in start.sh: QuavoRix's web requests to hosts it names outside this machine (the location
   # lookup) go to a closed local port and fail there; the stand-ins on 127.0.0.1 are reached directly.
-  case "$dll" in 003_QuavoRix/*) PROXY="http_proxy=http://127.0.0.1:9 no_proxy=127.0.0.1,localhost" ;; *) PROXY= ;; esac
+  case "$dll" in QuavoRix/*) PROXY="http_proxy=http://127.0.0.1:9 no_proxy=127.0.0.1,localhost" ;; *) PROXY= ;; esac
   # Mono now and then hangs on exit after the runner has written its results: the results count.
   ( cd "$(dirname "$dll")" && env $PROXY timeout -k 10 1200 mono "$RUNNER" "$(basename "$dll")" -xml "$xml" )
   rc=$?; [ $rc -eq 0 ] || [ $rc -eq 124 -a -s "$xml" ] || STATUS=1

@@ -4,7 +4,7 @@ Public Class LicensingTests
 
     Private Shared ReadOnly Licence As ControlActivation.clsProductActivation = ControlActivation.modVar.oProductActivation
 
-    ' CA13: every return code the class names (CPROT_*, below zero) turns into its own message from
+    ' Every return code the class names (CPROT_*, below zero) turns into its own message from
     ' the settings; success, the authorized code and codes it does not name have none.
     <Fact>
     Public Sub ErrorCodes_EachTurnsIntoItsMessage()
@@ -20,7 +20,7 @@ Public Class LicensingTests
         Assert.Equal("", Licence.nErrorMessage(-42))
     End Sub
 
-    ' CA13: the layout of an error and of a command-line result: section padded to 50, code to 5,
+    ' The layout of an error and of a command-line result: section padded to 50, code to 5,
     ' then "Error" or the parameter, then the message, parts trimmed and joined by colons.
     <Fact>
     Public Sub FormatErrorAndResult_Layout()

@@ -1,9 +1,9 @@
-' Tests of the activation dialog's screens reached by its links and buttons: certificates (CA7),
-' help, support, About and status (CA11), back/cancel/continue and starting the protected
-' application (CA12). The licensing library stand-in refuses every licence.
+' Tests of the activation dialog's screens reached by its links and buttons: certificates,
+' help, support, About and status, back/cancel/continue and starting the protected
+' application. The licensing library stand-in refuses every licence.
 Public Class NavigationTests
 
-    ' CA7: import a certificate (screen 11) and export one for deactivation (screen 12); the
+    ' Import a certificate (screen 11) and export one for deactivation (screen 12); the
     ' library refuses both, and the dialog shows its refusal and stays on the screen.
     <Fact>
     Public Sub Certificates_ImportAndExport_ShowTheLibraryRefusal()
@@ -40,7 +40,7 @@ Public Class NavigationTests
         End Using
     End Sub
 
-    ' CA7 rules: a certificate must be 16 or 187 characters and an export licence number 15 or
+    ' Certificate rules: a certificate must be 16 or 187 characters and an export licence number 15 or
     ' 18 digits (delimiters removed); anything else is turned back before the library is called.
     <Fact>
     Public Sub Certificates_EntriesOfTheWrongForm_AreTurnedBack()
@@ -58,7 +58,7 @@ Public Class NavigationTests
         End Using
     End Sub
 
-    ' CA11: Help opens the help file shipped next to the program through the shell (no browser
+    ' Help opens the help file shipped next to the program through the shell (no browser
     ' here, so the dialog says the page could not be opened); support web and e-mail links and the
     ' vendor logo likewise; About shows the product; the title-bar help button shows the status.
     <Fact>
@@ -85,7 +85,7 @@ Public Class NavigationTests
         End Using
     End Sub
 
-    ' CA12: Continue and Back walk between the panels; Cancel closes the dialog; choosing not to
+    ' Continue and Back walk between the panels; Cancel closes the dialog; choosing not to
     ' deactivate runs the protected application (absent here: the dialog says so) and closes.
     <Fact>
     Public Sub BackCancelContinue_WalkThePanels_AndRunTheApplication()

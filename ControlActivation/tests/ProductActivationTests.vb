@@ -23,7 +23,7 @@ Public Class ProductActivationTests
 
     Private Shared ReadOnly LicenseFile As String = Path.Combine(ControlActivation.modVar.mApplicationPath, "License.txt")
 
-    ' CA1: with no licence the audit gives status None, and Load picks the activation-required
+    ' With no licence the audit gives status None, and Load picks the activation-required
     ' screen (mode 0) with its texts.
     <Fact>
     Public Sub Load_NoLicence_ShowsActivationRequiredScreen()
@@ -42,7 +42,7 @@ Public Class ProductActivationTests
         End Using
     End Sub
 
-    ' Issue 18: an error from the licence audit at start shows its message and closes the dialog,
+    ' An error from the licence audit at start shows its message and closes the dialog,
     ' and Load goes no further. The audit errs here as with no licensing library where the program
     ' names it; the library is back once the dialog is closed, so the rest of Load would run (and
     ' throw) on the disposed form.
@@ -66,7 +66,7 @@ Public Class ProductActivationTests
         End Try
     End Sub
 
-    ' CA1: the trial panel Load builds from the licence state (days left on a bar clamped to
+    ' The trial panel Load builds from the licence state (days left on a bar clamped to
     ' Trial_Period_Days, plural and singular texts, expired title, no Try once nothing is left),
     ' and the deactivate screen for an activated licence.
     <Fact>
@@ -100,7 +100,7 @@ Public Class ProductActivationTests
         End Try
     End Sub
 
-    ' CA2: "-c buy" without store support starts the purchase address and closes, run the way a
+    ' "-c buy" without store support starts the purchase address and closes, run the way a
     ' user runs it: the program from a copy of its folder whose settings name no store and, as the
     ' purchase address, a script that notes its start (no browser runs here).
     <Fact>
@@ -133,7 +133,7 @@ Public Class ProductActivationTests
         End Try
     End Sub
 
-    ' CA3: online activation: the licence server finds the number not registered, the library
+    ' Online activation: the licence server finds the number not registered, the library
     ' refuses it, its message is shown and nothing is saved to License.txt.
     <Fact>
     Public Sub ActivateOnline_LibraryRefuses_ShowsItsMessage()
@@ -181,7 +181,7 @@ Public Class ProductActivationTests
         End Try
     End Sub
 
-    ' CA4: manual activation: the installation ID shown in blocks of four and copied, then the
+    ' Manual activation: the installation ID shown in blocks of four and copied, then the
     ' unlock code entered is refused by the library with its message.
     <Fact>
     Public Sub ManualActivation_UnlockCodeRefused_ShowsItsMessage()
@@ -203,7 +203,7 @@ Public Class ProductActivationTests
         End Using
     End Sub
 
-    ' CA5: Try leads to the terms; Start trial is enabled only while they are accepted, and it
+    ' Try leads to the terms; Start trial is enabled only while they are accepted, and it
     ' starts the application (not installed here: its message) and closes the dialog.
     <Fact>
     Public Sub Try_TermsThenStartTrial()
@@ -225,7 +225,7 @@ Public Class ProductActivationTests
         Assert.True(form.IsDisposed)
     End Sub
 
-    ' CA6: deactivation of the saved licence number online (refused by the library), then
+    ' Deactivation of the saved licence number online (refused by the library), then
     ' manually: Remove is confirmed and refused, so no removal code is shown.
     <Fact>
     Public Sub Deactivate_OnlineAndManual_LibraryRefuses()

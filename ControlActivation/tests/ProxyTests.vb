@@ -1,11 +1,11 @@
-' Tests of the proxy settings (CA10): ProxySettings.txt beside the program, its credentials
+' Tests of the proxy settings: ProxySettings.txt beside the program, its credentials
 ' encrypted, read when the dialog loads and set on the licence service client.
 Public Class ProxyTests
 
     Private ReadOnly activation As ControlActivation.clsProductActivation = ControlActivation.modVar.oProductActivation
     Private ReadOnly settingsFile As String = Path.Combine(ControlActivation.modVar.mApplicationPath, "ProxySettings.txt")
 
-    ' CA10: saved settings are read at Load and the service client goes through that proxy with
+    ' Saved settings are read at Load and the service client goes through that proxy with
     ' those credentials; deleting the file removes them.
     <Fact>
     Public Sub SavedProxy_IsReadAtLoad_AndSetOnTheServiceClient()

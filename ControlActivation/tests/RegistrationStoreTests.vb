@@ -1,9 +1,9 @@
-' Tests of customer registration (CA8) against the licence server stand-in, which refuses, and of
-' buying in the embedded store and activating what was bought (CA9) with the billing stand-in,
+' Tests of customer registration against the licence server stand-in, which refuses, and of
+' buying in the embedded store and activating what was bought with the billing stand-in,
 ' which reports an order only when the test itself raises one.
 Public Class RegistrationStoreTests
 
-    ' CA8: an existing account is refused by the server; the new-customer form can't be had (the
+    ' An existing account is refused by the server; the new-customer form can't be had (the
     ' server sends no definition) and the dialog goes back; the register-online link opens the
     ' registration page through the shell (no browser here) and closes the dialog.
     <Fact>
@@ -28,7 +28,7 @@ Public Class RegistrationStoreTests
         End Using
     End Sub
 
-    ' CA8 rules: the form built from the server's definition (Tag "Displayname|Manditory|Fieldname")
+    ' Registration rules: the form built from the server's definition (Tag "Displayname|Manditory|Fieldname")
     ' marks empty mandatory fields, an unselected list, differing passwords (a password alone is not
     ' compared) and a taken user name (asked of the server), and stays on the form; list items come
     ' from elements with attributes.
@@ -63,7 +63,7 @@ Public Class RegistrationStoreTests
         End Using
     End Sub
 
-    ' CA9: Buy opens the store (screen 13) and the page loads; an order for this product lists its
+    ' Buy opens the store (screen 13) and the page loads; an order for this product lists its
     ' licence on screen 14, and activating it ends in the library's refusal.
     <Fact>
     Public Sub Buy_OrderIsListed_AndItsActivationIsRefused()
@@ -89,7 +89,7 @@ Public Class RegistrationStoreTests
         End Using
     End Sub
 
-    ' CA9 rules: an order with no product of this installation, Open in browser (no browser here:
+    ' Store rules: an order with no product of this installation, Open in browser (no browser here:
     ' the dialog says so) and Cancel all go back to the screen shown before the store.
     <Fact>
     Public Sub Store_LeftWithoutAPurchase_ReturnsToTheScreenBefore()

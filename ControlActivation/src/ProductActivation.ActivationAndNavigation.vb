@@ -100,7 +100,7 @@ Partial Public Class ProductActivation
         Try
             ' startup progress bar
             PanelProgress.Visible = False
-            Timer1.Enabled = True
+            tmrProgress.Enabled = True
 
             Dim i As Integer
 
@@ -123,7 +123,7 @@ Partial Public Class ProductActivation
                 Exit Function
             Finally
                 PanelProgress.Visible = False
-                Timer1.Enabled = False
+                tmrProgress.Enabled = False
             End Try
 
             Application.DoEvents()
@@ -135,7 +135,7 @@ Partial Public Class ProductActivation
         Catch ex As Exception
 
             PanelProgress.Visible = False
-            Timer1.Enabled = False
+            tmrProgress.Enabled = False
             MessageBox.Show(ex.Message, My.Settings.CA_Information)
 
             Exit Function
@@ -256,7 +256,7 @@ Partial Public Class ProductActivation
                 ' startup progress bar
                 ' open activate 
                 PanelProgress.Visible = False
-                Timer1.Enabled = True
+                tmrProgress.Enabled = True
 
                 Application.DoEvents()
                 Dim i As Integer
@@ -279,7 +279,7 @@ Partial Public Class ProductActivation
                     Exit Sub
                 Finally
                     PanelProgress.Visible = False
-                    Timer1.Enabled = False
+                    tmrProgress.Enabled = False
                 End Try
                 Application.DoEvents()
 
@@ -289,7 +289,7 @@ Partial Public Class ProductActivation
 
 
                 PanelProgress.Visible = False
-                Timer1.Enabled = False
+                tmrProgress.Enabled = False
 
                 MessageBox.Show(ex.Message, My.Settings.CA_Information)
                 Exit Sub
@@ -505,7 +505,7 @@ Partial Public Class ProductActivation
 
                     ' Display progress bar
                     PanelProgress.Visible = False
-                    Timer1.Enabled = True
+                    tmrProgress.Enabled = True
 
                     Application.DoEvents()
 
@@ -532,7 +532,7 @@ Partial Public Class ProductActivation
 
 
                         PanelProgress.Visible = False
-                        Timer1.Enabled = False
+                        tmrProgress.Enabled = False
                         MessageBox.Show(ex.Message, My.Settings.CA_Information)
                         Exit Sub
                     End Try
@@ -540,7 +540,7 @@ Partial Public Class ProductActivation
 
 
                     PanelProgress.Visible = False
-                    Timer1.Enabled = False
+                    tmrProgress.Enabled = False
 
                     If nResult = 0 Then
                         MessageBox.Show(My.Settings.Text_PanelMain_DeActivateApplication_Successful, My.Settings.CA_Information)

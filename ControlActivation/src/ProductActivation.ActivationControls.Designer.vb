@@ -52,7 +52,7 @@ Partial Class ProductActivation
     Friend WithEvents picPoweredByLogo As System.Windows.Forms.PictureBox
     Friend WithEvents hlpControlActivation As System.Windows.Forms.HelpProvider
     Friend WithEvents tblPanel1 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents tmrProgress As System.Windows.Forms.Timer
     Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
     Friend WithEvents lblDeactivateLN As System.Windows.Forms.Label
     Friend WithEvents txtDeactivateLN As System.Windows.Forms.TextBox

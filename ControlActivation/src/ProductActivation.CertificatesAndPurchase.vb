@@ -270,7 +270,7 @@ Partial Public Class ProductActivation
 
       Try
          PanelProgress.Visible = False
-         Timer1.Enabled = True
+         tmrProgress.Enabled = True
          ' These DoEvents calls let the form repaint and the timer tick before
          ' nInternetActivate blocks the UI thread.
          System.Windows.Forms.Application.DoEvents()
@@ -296,7 +296,7 @@ Partial Public Class ProductActivation
             Exit Sub
          Finally
             PanelProgress.Visible = False
-            Timer1.Enabled = False
+            tmrProgress.Enabled = False
          End Try
          System.Windows.Forms.Application.DoEvents()
 
@@ -317,7 +317,7 @@ Partial Public Class ProductActivation
          ' The outer handler also stops the timer for exceptions raised outside the inner Try,
          ' such as while constructing clsProductActivation.
          PanelProgress.Visible = False
-         Timer1.Enabled = False
+         tmrProgress.Enabled = False
          MessageBox.Show(ex.Message, My.Settings.CA_Information)
 
          Exit Sub

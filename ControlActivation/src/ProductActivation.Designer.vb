@@ -55,7 +55,7 @@ Partial Class ProductActivation
         Me.optTry = New System.Windows.Forms.RadioButton()
         Me.optActivate = New System.Windows.Forms.RadioButton()
         Me.hlpControlActivation = New System.Windows.Forms.HelpProvider()
-        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrProgress = New System.Windows.Forms.Timer(Me.components)
         Me.ErrorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.PanelProgress = New System.Windows.Forms.Panel()
         Me.SpinningLoader = New System.Windows.Forms.PictureBox()
@@ -734,9 +734,9 @@ Partial Class ProductActivation
         Me.optActivate.Text = "Activate application"
         Me.optActivate.UseVisualStyleBackColor = True
         '
-        'Timer1
+        'tmrProgress
         '
-        Me.Timer1.Interval = 1
+        Me.tmrProgress.Interval = 1
         '
         'ErrorProvider1
         '

@@ -23,7 +23,7 @@ Partial Public Class ProductActivation
         System.Windows.Forms.Application.DoEvents()
         ' While enabled, each Tick shows the progress panel; the DoEvents calls let those ticks
         ' run between blocking service calls.
-        Me.Timer1.Enabled = True
+        Me.tmrProgress.Enabled = True
         ' Works out to 600000, which is ten minutes in milliseconds.
         oCA.Timeout = 10 * 60 * 1000
 
@@ -33,7 +33,7 @@ Partial Public Class ProductActivation
         Catch exRegDefError As System.Exception
 
             ' Stop the timer before hiding the panel, or the next Tick would show the panel again.
-            Me.Timer1.Enabled = False
+            Me.tmrProgress.Enabled = False
             Me.PanelProgress.Visible = False
 
             oException = New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
@@ -125,7 +125,7 @@ Partial Public Class ProductActivation
                         ' using the row's Options value.
                         sBoxData = oCA.GetComboData(oProductActivation.Encrypt(rowReg.Item("Options").ToString))
                     Catch exGetComboData As System.Exception
-                        Me.Timer1.Enabled = False
+                        Me.tmrProgress.Enabled = False
                         Me.PanelProgress.Visible = False
 
                         oException = New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
@@ -195,7 +195,7 @@ Partial Public Class ProductActivation
 
         Next
 
-        Me.Timer1.Enabled = False
+        Me.tmrProgress.Enabled = False
         Me.PanelProgress.Visible = False
         ' Reached only when the whole form was built; a failed service call above throws and
         ' leaves the flag as it was.
@@ -227,7 +227,7 @@ Partial Public Class ProductActivation
         Dim oPasswordConfirmControl As Windows.Forms.Control = Nothing
         Dim oUserControl As Windows.Forms.Control = Nothing
 
-        Me.Timer1.Enabled = True
+        Me.tmrProgress.Enabled = True
 
         'Clear previous errors before processing can start
         ' Over a copy of the list: Mono's ErrorProvider adds its icon to the field's parent, which
@@ -313,7 +313,7 @@ Partial Public Class ProductActivation
                 ' already taken.
                 bUnique = oCA.CheckUserName(oProductActivation.Encrypt(oUserControl.Text))
             Catch exCheckUser As System.Exception
-                Me.Timer1.Enabled = False
+                Me.tmrProgress.Enabled = False
                 Me.PanelProgress.Visible = False
 
                 System.Windows.Forms.MessageBox.Show(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30, My.Settings.CA_Information)
@@ -332,7 +332,7 @@ Partial Public Class ProductActivation
 
         ' Nothing is written to ds or sent while any field is in error.
         If pRegErrFlag = True Then
-            Me.Timer1.Enabled = False
+            Me.tmrProgress.Enabled = False
             Me.PanelProgress.Visible = False
             'Exit if mandatory validation stops in place
             Exit Function
@@ -458,7 +458,7 @@ Partial Public Class ProductActivation
             ' then returns False.
             oCA.RegActivate(sXmlRegDef, sLicense)
         Catch exActivate As System.Exception
-            Me.Timer1.Enabled = False
+            Me.tmrProgress.Enabled = False
             Me.PanelProgress.Visible = False
             System.Windows.Forms.MessageBox.Show(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30, My.Settings.CA_Information)
             Exit Function
@@ -476,7 +476,7 @@ Partial Public Class ProductActivation
             Registration_Process = False
         End If
 
-        Me.Timer1.Enabled = False
+        Me.tmrProgress.Enabled = False
         Me.PanelProgress.Visible = False
         Exit Function
 
@@ -519,7 +519,7 @@ Partial Public Class ProductActivation
         End While
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Private Sub tmrProgress_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrProgress.Tick
         'Progress process - call back to determine how far the process is running
         If Me.PanelProgress.Visible = False Then
             'Activate the progress bar
@@ -716,7 +716,7 @@ Partial Public Class ProductActivation
 
         'Turn off Panel progress
         Me.PanelProgress.Visible = False
-        Me.Timer1.Enabled = True
+        Me.tmrProgress.Enabled = True
 
         'Clear app won't wait while doing other processing, therefore call
         ' DoEvents to make it wait 
@@ -736,7 +736,7 @@ Partial Public Class ProductActivation
             sResult = oCA.RegisterExisting(sUser, sPassword, sLicense)
         Catch exRegEx As System.Exception
             Me.PanelProgress.Visible = False
-            Me.Timer1.Enabled = False
+            Me.tmrProgress.Enabled = False
             System.Windows.Forms.MessageBox.Show(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30, My.Settings.CA_Information)
             Exit Sub
 
@@ -747,7 +747,7 @@ Partial Public Class ProductActivation
 
         'Try reading the XML passed back from RegisterExisting the results are either INVALID, ERROR, OKAY
         Me.PanelProgress.Visible = False
-        Me.Timer1.Enabled = False
+        Me.tmrProgress.Enabled = False
         Dim sReadString As String
         sReadString = oProductActivation.Decrypt(sResult)
 

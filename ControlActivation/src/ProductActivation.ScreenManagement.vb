@@ -440,8 +440,8 @@ Partial Public Class ProductActivation
                 PanelProgress.Visible = False
 
 
-                ' Timer1 runs while the store loads; DidLoadStore stops it.
-                Timer1.Enabled = True
+                ' tmrProgress runs while the store loads; DidLoadStore stops it.
+                tmrProgress.Enabled = True
 
                 tblPanel1.Visible = False
                 btnHelp.Visible = True
@@ -481,7 +481,7 @@ Partial Public Class ProductActivation
        
         PanelProgress.Visible = False
 
-        Timer1.Enabled = False
+        tmrProgress.Enabled = False
        
 
         _wpfControl.webBrowser1.Visibility = System.Windows.Visibility.Visible

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The About box opened from the About link (LinkLabel1) of the activation dialog: the product,
+''' The About box opened from the About link (lnklblAbout) of the activation dialog: the product,
 ''' the version of this dialog and where to get support.
 ''' </summary>
 Public NotInheritable Class HelpAbout

@@ -59,7 +59,7 @@ Partial Class ProductActivation
     Friend WithEvents PicActSuccess As System.Windows.Forms.PictureBox
     Friend WithEvents rtbActivateNotes As System.Windows.Forms.RichTextBox
     Friend WithEvents PanelProgress As System.Windows.Forms.Panel
-    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnklblAbout As System.Windows.Forms.LinkLabel
     Friend WithEvents PicActFailure As System.Windows.Forms.PictureBox
     Friend WithEvents pnlInstallationID As System.Windows.Forms.Panel
     Friend WithEvents txtInstallationID As System.Windows.Forms.TextBox

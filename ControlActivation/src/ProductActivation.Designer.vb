@@ -151,7 +151,7 @@ Partial Class ProductActivation
         Me.lblInstallationID = New System.Windows.Forms.Label()
         Me.btnActivate = New System.Windows.Forms.Button()
         Me.btnPaste = New System.Windows.Forms.Button()
-        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
+        Me.lnklblAbout = New System.Windows.Forms.LinkLabel()
         Me.picVendorLogo = New System.Windows.Forms.PictureBox()
         Me.lnklblSupportEmailText = New System.Windows.Forms.LinkLabel()
         Me.lnklblSupportWebText = New System.Windows.Forms.LinkLabel()
@@ -225,7 +225,7 @@ Partial Class ProductActivation
         'grpLeft
         '
         Me.grpLeft.BackColor = System.Drawing.Color.White
-        Me.grpLeft.Controls.Add(Me.LinkLabel1)
+        Me.grpLeft.Controls.Add(Me.lnklblAbout)
         Me.grpLeft.Controls.Add(Me.grpSupport)
         Me.grpLeft.Controls.Add(Me.picTrustedLogo)
         Me.grpLeft.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1745,15 +1745,15 @@ Partial Class ProductActivation
         Me.btnPaste.Text = Global.ControlActivation.My.MySettings.Default.Text_PanelMain_Paste
         Me.btnPaste.UseVisualStyleBackColor = True
         '
-        'LinkLabel1
+        'lnklblAbout
         '
-        Me.LinkLabel1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Global.ControlActivation.My.MySettings.Default, "Text_PanelMain_About", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.LinkLabel1.Location = New System.Drawing.Point(7, 271)
-        Me.LinkLabel1.Name = "LinkLabel1"
-        Me.LinkLabel1.Size = New System.Drawing.Size(132, 26)
-        Me.LinkLabel1.TabIndex = 9
-        Me.LinkLabel1.TabStop = True
-        Me.LinkLabel1.Text = Global.ControlActivation.My.MySettings.Default.Text_PanelMain_About
+        Me.lnklblAbout.DataBindings.Add(New System.Windows.Forms.Binding("Text", Global.ControlActivation.My.MySettings.Default, "Text_PanelMain_About", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.lnklblAbout.Location = New System.Drawing.Point(7, 271)
+        Me.lnklblAbout.Name = "lnklblAbout"
+        Me.lnklblAbout.Size = New System.Drawing.Size(132, 26)
+        Me.lnklblAbout.TabIndex = 9
+        Me.lnklblAbout.TabStop = True
+        Me.lnklblAbout.Text = Global.ControlActivation.My.MySettings.Default.Text_PanelMain_About
         '
         'picVendorLogo
         '

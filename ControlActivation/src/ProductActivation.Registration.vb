@@ -534,7 +534,7 @@ Partial Public Class ProductActivation
 
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub lnklblAbout_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnklblAbout.LinkClicked
         Dim frmabout As New HelpAbout
         frmabout.ShowDialog()
     End Sub

@@ -72,7 +72,7 @@ Public Class NavigationTests
             Assert.Contains("No e-mail program", Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Screens.Run(form, "lnklblSupportEmailText_LinkClicked"))))
             Assert.Contains(notOpened, Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Screens.Raise(Screens.Find(form, "picVendorLogo"), "OnClick", EventArgs.Empty))))
 
-            Dim about = Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Screens.Run(form, "LinkLabel1_LinkClicked")))
+            Dim about = Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Screens.Run(form, "lnklblAbout_LinkClicked")))
             Assert.StartsWith("About Example Application", about)
             Assert.Contains("http://www.example.com/support  support@example.com", about)
 

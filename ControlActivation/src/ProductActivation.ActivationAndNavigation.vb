@@ -466,7 +466,7 @@ Partial Public Class ProductActivation
                 ' still False afterwards. Otherwise the screen stays as it is.
                 If Registration_Process(Retlicense) Then
                     ScreenMode = 2
-                    tblPanel1.Visible = False
+                    tblRegistration.Visible = False
                     ScreenSetup()
                 ElseIf Retlicense = False Then
                     ScreenMode = 3

@@ -51,9 +51,9 @@ Partial Class ProductActivation
     Friend WithEvents picVendorLogo As System.Windows.Forms.PictureBox
     Friend WithEvents picPoweredByLogo As System.Windows.Forms.PictureBox
     Friend WithEvents hlpControlActivation As System.Windows.Forms.HelpProvider
-    Friend WithEvents tblPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tblRegistration As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents tmrProgress As System.Windows.Forms.Timer
-    Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
+    Friend WithEvents erpRegistration As System.Windows.Forms.ErrorProvider
     Friend WithEvents lblDeactivateLN As System.Windows.Forms.Label
     Friend WithEvents txtDeactivateLN As System.Windows.Forms.TextBox
     Friend WithEvents PicActSuccess As System.Windows.Forms.PictureBox

@@ -38,7 +38,7 @@ Partial Class ProductActivation
         Me.txtRegisteredUsername = New System.Windows.Forms.TextBox()
         Me.PicActFailure = New System.Windows.Forms.PictureBox()
         Me.PicActSuccess = New System.Windows.Forms.PictureBox()
-        Me.tblPanel1 = New System.Windows.Forms.TableLayoutPanel()
+        Me.tblRegistration = New System.Windows.Forms.TableLayoutPanel()
         Me.lnklblRegisterOnline = New System.Windows.Forms.LinkLabel()
         Me.pnlActivateApplication = New System.Windows.Forms.Panel()
         Me.lnklblImportCertificate = New System.Windows.Forms.LinkLabel()
@@ -56,7 +56,7 @@ Partial Class ProductActivation
         Me.optActivate = New System.Windows.Forms.RadioButton()
         Me.hlpControlActivation = New System.Windows.Forms.HelpProvider()
         Me.tmrProgress = New System.Windows.Forms.Timer(Me.components)
-        Me.ErrorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
+        Me.erpRegistration = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.PanelProgress = New System.Windows.Forms.Panel()
         Me.SpinningLoader = New System.Windows.Forms.PictureBox()
         Me.pnlManualDeactivation = New System.Windows.Forms.Panel()
@@ -176,7 +176,7 @@ Partial Class ProductActivation
         Me.grpLicense.SuspendLayout()
         Me.pnlInstallationID.SuspendLayout()
         Me.pnlActivationRequired.SuspendLayout()
-        CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.erpRegistration, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelProgress.SuspendLayout()
         CType(Me.SpinningLoader, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlManualDeactivation.SuspendLayout()
@@ -484,7 +484,7 @@ Partial Class ProductActivation
         Me.pnlSuccessfulActivation.Controls.Add(Me.grpAlreadyRegistered)
         Me.pnlSuccessfulActivation.Controls.Add(Me.PicActFailure)
         Me.pnlSuccessfulActivation.Controls.Add(Me.PicActSuccess)
-        Me.pnlSuccessfulActivation.Controls.Add(Me.tblPanel1)
+        Me.pnlSuccessfulActivation.Controls.Add(Me.tblRegistration)
         Me.pnlSuccessfulActivation.Controls.Add(Me.lnklblRegisterOnline)
         Me.pnlSuccessfulActivation.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.pnlSuccessfulActivation.Location = New System.Drawing.Point(162, 379)
@@ -555,18 +555,18 @@ Partial Class ProductActivation
         Me.PicActSuccess.TabIndex = 13
         Me.PicActSuccess.TabStop = False
         '
-        'tblPanel1
+        'tblRegistration
         '
-        Me.tblPanel1.ColumnCount = 2
-        Me.tblPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
-        Me.tblPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
-        Me.tblPanel1.Location = New System.Drawing.Point(19, 58)
-        Me.tblPanel1.Name = "tblPanel1"
-        Me.tblPanel1.RowCount = 2
-        Me.tblPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
-        Me.tblPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
-        Me.tblPanel1.Size = New System.Drawing.Size(200, 65)
-        Me.tblPanel1.TabIndex = 12
+        Me.tblRegistration.ColumnCount = 2
+        Me.tblRegistration.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
+        Me.tblRegistration.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
+        Me.tblRegistration.Location = New System.Drawing.Point(19, 58)
+        Me.tblRegistration.Name = "tblRegistration"
+        Me.tblRegistration.RowCount = 2
+        Me.tblRegistration.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.tblRegistration.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.tblRegistration.Size = New System.Drawing.Size(200, 65)
+        Me.tblRegistration.TabIndex = 12
         '
         'lnklblRegisterOnline
         '
@@ -738,9 +738,9 @@ Partial Class ProductActivation
         '
         Me.tmrProgress.Interval = 1
         '
-        'ErrorProvider1
+        'erpRegistration
         '
-        Me.ErrorProvider1.ContainerControl = Me
+        Me.erpRegistration.ContainerControl = Me
         '
         'PanelProgress
         '
@@ -1869,7 +1869,7 @@ Partial Class ProductActivation
         Me.pnlInstallationID.PerformLayout()
         Me.pnlActivationRequired.ResumeLayout(False)
         Me.pnlActivationRequired.PerformLayout()
-        CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.erpRegistration, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelProgress.ResumeLayout(False)
         Me.PanelProgress.PerformLayout()
         CType(Me.SpinningLoader, System.ComponentModel.ISupportInitialize).EndInit()

@@ -61,8 +61,8 @@ Partial Public Class ProductActivation
         Dim oTextBox As System.Windows.Forms.TextBox
 
         ' Cleared first so that running this again does not stack a second copy of the fields.
-        Me.tblPanel1.Controls.Clear()
-        With Me.tblPanel1
+        Me.tblRegistration.Controls.Clear()
+        With Me.tblRegistration
             .Top = 0
             .Left = 0
             .Height = Me.pnlSuccessfulActivation.Height
@@ -74,7 +74,7 @@ Partial Public Class ProductActivation
         oTextBox = New System.Windows.Forms.TextBox
         oTextBox.Text = My.Settings.CA_Registration_Header_Text
         ' The header has no Tag, so the validation and write-back loops skip it.
-        Me.tblPanel1.Controls.Add(oTextBox)
+        Me.tblRegistration.Controls.Add(oTextBox)
         oTextBox.Margin = New System.Windows.Forms.Padding(10, 0, 100, 0)
         oTextBox.Anchor = (System.Windows.Forms.AnchorStyles.Left _
                     Or System.Windows.Forms.AnchorStyles.Right)
@@ -84,7 +84,7 @@ Partial Public Class ProductActivation
         oTextBox.Height = My.Settings.CA_Registration_Header_Height
         ' The panel is laid out as label and control pairs, so the header spans both columns to
         ' keep later pairs aligned.
-        Me.tblPanel1.SetColumnSpan(oTextBox, 2)
+        Me.tblRegistration.SetColumnSpan(oTextBox, 2)
 
         For Each rowReg In myRows
 
@@ -110,8 +110,8 @@ Partial Public Class ProductActivation
                                 Or System.Windows.Forms.AnchorStyles.Right)
                     ' The label is added before the control so that the label lands in the first
                     ' column and the control in the second.
-                    Me.tblPanel1.Controls.Add(oLabel)
-                    Me.tblPanel1.Controls.Add(oControl)
+                    Me.tblRegistration.Controls.Add(oLabel)
+                    Me.tblRegistration.Controls.Add(oControl)
 
                 Case "2"
                     'Create a combobox control
@@ -144,8 +144,8 @@ Partial Public Class ProductActivation
                     oControl.Margin = New System.Windows.Forms.Padding(10, 0, 100, 0)
                     oControl.Anchor = (System.Windows.Forms.AnchorStyles.Left _
                             Or System.Windows.Forms.AnchorStyles.Right)
-                    Me.tblPanel1.Controls.Add(oLabel)
-                    Me.tblPanel1.Controls.Add(oControl)
+                    Me.tblRegistration.Controls.Add(oLabel)
+                    Me.tblRegistration.Controls.Add(oControl)
 
                 Case "3"
                     'This box eventtype = 3 will be used for either telephone and numeric fieldtypes
@@ -156,8 +156,8 @@ Partial Public Class ProductActivation
                     oLabel.Text = rowReg.Item("Displayname").ToString
                     oLabel.Margin = New System.Windows.Forms.Padding(5, 6, 0, 0)
                     oControl.Margin = New System.Windows.Forms.Padding(10, 0, 100, 0)
-                    Me.tblPanel1.Controls.Add(oLabel)
-                    Me.tblPanel1.Controls.Add(oControl)
+                    Me.tblRegistration.Controls.Add(oLabel)
+                    Me.tblRegistration.Controls.Add(oControl)
 
 
                 Case "4"
@@ -171,8 +171,8 @@ Partial Public Class ProductActivation
                     oLabel.Text = rowReg.Item("Displayname").ToString
                     oLabel.Margin = New System.Windows.Forms.Padding(5, 6, 0, 0)
                     oControl.Margin = New System.Windows.Forms.Padding(10, 0, 100, 0)
-                    Me.tblPanel1.Controls.Add(oLabel)
-                    Me.tblPanel1.Controls.Add(oControl)
+                    Me.tblRegistration.Controls.Add(oLabel)
+                    Me.tblRegistration.Controls.Add(oControl)
 
 
                 Case "5"
@@ -188,8 +188,8 @@ Partial Public Class ProductActivation
                     oControl.Margin = New System.Windows.Forms.Padding(10, 0, 100, 0)
                     oControl.Anchor = (System.Windows.Forms.AnchorStyles.Left _
                             Or System.Windows.Forms.AnchorStyles.Right)
-                    Me.tblPanel1.Controls.Add(oLabel)
-                    Me.tblPanel1.Controls.Add(oControl)
+                    Me.tblRegistration.Controls.Add(oLabel)
+                    Me.tblRegistration.Controls.Add(oControl)
 
             End Select
 
@@ -232,15 +232,15 @@ Partial Public Class ProductActivation
         'Clear previous errors before processing can start
         ' Over a copy of the list: Mono's ErrorProvider adds its icon to the field's parent, which
         ' would otherwise give this loop a new control to mark for every one it marks.
-        For Each oControl In Me.tblPanel1.Controls.Cast(Of Control).ToArray()
+        For Each oControl In Me.tblRegistration.Controls.Cast(Of Control).ToArray()
             ' Clear every old error marker first, so that only problems from this attempt are
             ' shown.
-            Me.ErrorProvider1.SetError(oControl, "")
+            Me.erpRegistration.SetError(oControl, "")
         Next
 
         pRegErrFlag = False
         'We can either validate the data first or clean all the boxes before writing back the data
-        For Each oControl In Me.tblPanel1.Controls
+        For Each oControl In Me.tblRegistration.Controls
 
             'Line using the progress bar
             System.Windows.Forms.Application.DoEvents()
@@ -271,7 +271,7 @@ Partial Public Class ProductActivation
                 If (CType(oControl, System.Windows.Forms.TextBox).Text = "") Then
                     If (strBoxDelimSplit(1) = "1") Then
                         'Mandatory set to yes
-                        Me.ErrorProvider1.SetError(oControl, My.Settings.CA_Registration_Mandatory_Text)
+                        Me.erpRegistration.SetError(oControl, My.Settings.CA_Registration_Mandatory_Text)
                         pRegErrFlag = True
                     End If
                 End If
@@ -280,14 +280,14 @@ Partial Public Class ProductActivation
                 ' A combo box showing an empty-string option counts as unselected, whatever its
                 ' mandatory flag says.
                 If (CType(oControl, System.Windows.Forms.ComboBox).SelectedItem.ToString = "") Then
-                    Me.ErrorProvider1.SetError(oControl, My.Settings.CA_Registration_Mandatory_Select)
+                    Me.erpRegistration.SetError(oControl, My.Settings.CA_Registration_Mandatory_Select)
                     pRegErrFlag = True
                 End If
             End If
             If TypeOf oControl Is System.Windows.Forms.CheckBox Then
                 ' A mandatory check box must be ticked.
                 If CType(oControl, System.Windows.Forms.CheckBox).CheckState <> CheckState.Checked And strBoxDelimSplit(1) = "1" Then
-                    Me.ErrorProvider1.SetError(oControl, My.Settings.CA_Registration_Mandatory_Select)
+                    Me.erpRegistration.SetError(oControl, My.Settings.CA_Registration_Mandatory_Select)
                     pRegErrFlag = True
                 End If
             End If
@@ -298,8 +298,8 @@ Partial Public Class ProductActivation
         If Not (IsNothing(oPasswordControl)) And Not (IsNothing(oPasswordConfirmControl)) Then
             ' Both password boxes are marked, so the user sees the mismatch on each one.
             If oPasswordControl.Text <> oPasswordConfirmControl.Text Then
-                Me.ErrorProvider1.SetError(oPasswordControl, My.Settings.CA_Registration_Password_Mismatch)
-                Me.ErrorProvider1.SetError(oPasswordConfirmControl, My.Settings.CA_Registration_Password_Mismatch)
+                Me.erpRegistration.SetError(oPasswordControl, My.Settings.CA_Registration_Password_Mismatch)
+                Me.erpRegistration.SetError(oPasswordConfirmControl, My.Settings.CA_Registration_Password_Mismatch)
                 pRegErrFlag = True
             End If
         End If
@@ -322,7 +322,7 @@ Partial Public Class ProductActivation
             bUnique = oProductActivation.Decrypt(bUnique)
             If bUnique = "YES" Then
                 'Username is not unique
-                Me.ErrorProvider1.SetError(oUserControl, My.Settings.CA_Registration_Username_NotUnique)
+                Me.erpRegistration.SetError(oUserControl, My.Settings.CA_Registration_Username_NotUnique)
                 pRegErrFlag = True
             End If
         End If
@@ -349,7 +349,7 @@ Partial Public Class ProductActivation
 
             ' Rows are matched to controls by Displayname. If two rows share a Displayname, both
             ' take the value of the first matching control.
-            For Each oControl In Me.tblPanel1.Controls    'tblPanel1
+            For Each oControl In Me.tblRegistration.Controls
                 'Make sure you only pick up controls with a tag  - Label does not have a tag
                 If oControl.Tag Is Nothing Then
                     Continue For

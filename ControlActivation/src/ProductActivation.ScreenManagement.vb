@@ -196,7 +196,7 @@ Partial Public Class ProductActivation
                 lblScreenTitle.Text = My.Settings.Text_Title_SuccessfulActivation
 
                 gcObj1 = pnlSuccessfulActivation
-                tblPanel1.Visible = False
+                tblRegistration.Visible = False
                 btnHelp.Visible = True
                 btnCancel.Visible = True
                 btnCancel.Text = My.Settings.Text_PanelBottom_Exit
@@ -210,7 +210,7 @@ Partial Public Class ProductActivation
                 lblScreenTitle.Text = My.Settings.Text_Title_UnSuccessfulActivation
 
                 gcObj1 = pnlSuccessfulActivation
-                tblPanel1.Visible = False
+                tblRegistration.Visible = False
                 btnHelp.Visible = True
                 btnCancel.Visible = True
                 btnCancel.Text = My.Settings.Text_PanelBottom_Exit
@@ -223,7 +223,7 @@ Partial Public Class ProductActivation
                 lblScreenTitle.Text = My.Settings.Text_Title_RegisterApplication
 
                 gcObj1 = pnlSuccessfulActivation
-                tblPanel1.Visible = False
+                tblRegistration.Visible = False
 
                 btnHelp.Visible = True
                 btnBack.Visible = True
@@ -240,7 +240,7 @@ Partial Public Class ProductActivation
                 lblScreenTitle.Text = My.Settings.Text_Title_RegisterApplication
 
                 gcObj1 = pnlSuccessfulActivation
-                tblPanel1.Visible = True
+                tblRegistration.Visible = True
 
                 btnHelp.Visible = True
                 btnBack.Visible = True
@@ -384,7 +384,7 @@ Partial Public Class ProductActivation
                 txtInstallationID3.Text = oProductActivation.ReformatString(strInstallationID, 4, "-")
 
                 gcObj1 = pnlImportCertificate
-                tblPanel1.Visible = False
+                tblRegistration.Visible = False
                 btnHelp.Visible = True
                 btnBack.Visible = True
                 btnCancel.Visible = True
@@ -400,7 +400,7 @@ Partial Public Class ProductActivation
                 lblScreenTitle.Text = My.Settings.Text_Title_ExportCertificate
 
                 gcObj1 = pnlExportCertificate
-                tblPanel1.Visible = False
+                tblRegistration.Visible = False
                 btnHelp.Visible = True
                 btnBack.Visible = True
                 btnCancel.Visible = True
@@ -443,7 +443,7 @@ Partial Public Class ProductActivation
                 ' tmrProgress runs while the store loads; DidLoadStore stops it.
                 tmrProgress.Enabled = True
 
-                tblPanel1.Visible = False
+                tblRegistration.Visible = False
                 btnHelp.Visible = True
                 btnBack.Visible = True
                 btnCancel.Visible = True

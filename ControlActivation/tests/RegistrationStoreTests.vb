@@ -46,10 +46,10 @@ Public Class RegistrationStoreTests
             form.LoadComboBox(form.LoadXMLReader("<Item Text="""" Value=""0""/><Item Text=""Norway"" Value=""47""/><rk:Group/>"), country)
             Assert.Equal({"", "Norway"}, country.Items.Cast(Of String)())
             country.SelectedIndex = 0
-            Screens.Find(form, "tblPanel1").Controls.AddRange({email, user, password, confirm, country})
+            Screens.Find(form, "tblRegistration").Controls.AddRange({email, user, password, confirm, country})
 
             Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Screens.Click(form, "btnContinue")))
-            Dim errors = CType(Screens.Field(form, "ErrorProvider1"), ErrorProvider)
+            Dim errors = CType(Screens.Field(form, "erpRegistration"), ErrorProvider)
             Assert.Equal("This field must be filled in.", errors.GetError(email))
             Assert.Equal("This user name is already taken.", errors.GetError(user))
             Assert.Equal("The passwords do not match.", errors.GetError(confirm))

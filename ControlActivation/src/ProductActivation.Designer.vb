@@ -94,7 +94,7 @@ Partial Class ProductActivation
         Me.buyReload = New System.Windows.Forms.Button()
         Me.buyOpenInBrowser = New System.Windows.Forms.Button()
         Me.lblBuy = New System.Windows.Forms.Label()
-        Me.ElementHost1 = New System.Windows.Forms.Integration.ElementHost()
+        Me.hostStore = New System.Windows.Forms.Integration.ElementHost()
         Me.pnlActivateAfterPurchase = New System.Windows.Forms.Panel()
         Me.iconAAPDone4 = New System.Windows.Forms.PictureBox()
         Me.iconAAPDone3 = New System.Windows.Forms.PictureBox()
@@ -1083,7 +1083,7 @@ Partial Class ProductActivation
         Me.pnlBuy.Controls.Add(Me.buyReload)
         Me.pnlBuy.Controls.Add(Me.buyOpenInBrowser)
         Me.pnlBuy.Controls.Add(Me.lblBuy)
-        Me.pnlBuy.Controls.Add(Me.ElementHost1)
+        Me.pnlBuy.Controls.Add(Me.hostStore)
         Me.pnlBuy.Location = New System.Drawing.Point(2, 1)
         Me.pnlBuy.Name = "pnlBuy"
         Me.pnlBuy.Size = New System.Drawing.Size(400, 400)
@@ -1128,14 +1128,14 @@ Partial Class ProductActivation
         Me.lblBuy.Text = "Buy"
         Me.lblBuy.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'ElementHost1
+        'hostStore
         '
-        Me.ElementHost1.Location = New System.Drawing.Point(0, 40)
-        Me.ElementHost1.Name = "ElementHost1"
-        Me.ElementHost1.Size = New System.Drawing.Size(400, 300)
-        Me.ElementHost1.TabIndex = 2
-        Me.ElementHost1.Text = "ElementHost1"
-        Me.ElementHost1.Child = Nothing
+        Me.hostStore.Location = New System.Drawing.Point(0, 40)
+        Me.hostStore.Name = "hostStore"
+        Me.hostStore.Size = New System.Drawing.Size(400, 300)
+        Me.hostStore.TabIndex = 2
+        Me.hostStore.Text = "hostStore"
+        Me.hostStore.Child = Nothing
         '
         'pnlActivateAfterPurchase
         '

@@ -47,7 +47,7 @@ Partial Class ProductActivation
     Friend WithEvents lnklblImportCertificate2 As System.Windows.Forms.LinkLabel
     Friend WithEvents SpinningLoader As System.Windows.Forms.PictureBox
     Friend WithEvents pnlBuy As System.Windows.Forms.Panel
-    Friend WithEvents ElementHost1 As System.Windows.Forms.Integration.ElementHost
+    Friend WithEvents hostStore As System.Windows.Forms.Integration.ElementHost
     Friend WithEvents buyCancel As System.Windows.Forms.Button
     Friend WithEvents buyReload As System.Windows.Forms.Button
     Friend WithEvents buyOpenInBrowser As System.Windows.Forms.Button

@@ -411,8 +411,8 @@ Partial Public Class ProductActivation
             Case 13
                 ' A new WPF control and a new controller are created on each visit to this screen,
                 ' and the handlers below are attached to the new controller.
-                _wpfControl = New WpfControlLibrary.UserControl1
-                ElementHost1.Child = _wpfControl
+                _wpfControl = New WpfControlLibrary.StoreBrowser
+                hostStore.Child = _wpfControl
 
                 _FSstoreParameters.OrderProcessType = OrderProcessType.Detail
                 _FSstoreParameters.OrderProcessType = OrderProcessType.Detail
@@ -430,7 +430,7 @@ Partial Public Class ProductActivation
                 AddHandler _FScontroller.DidReceiveOrder, _
                            New DidReceiveOrderEventHandler(AddressOf Me.DidReceiveOrder)
 
-                _FScontroller.WebView = _wpfControl.webBrowser1
+                _FScontroller.WebView = _wpfControl.browser
                 _FScontroller.LoadWithParameters(_FSstoreParameters)
 
                 ' The store panel starts at zero size and is only sized and laid out in
@@ -484,7 +484,7 @@ Partial Public Class ProductActivation
         tmrProgress.Enabled = False
        
 
-        _wpfControl.webBrowser1.Visibility = System.Windows.Visibility.Visible
+        _wpfControl.browser.Visibility = System.Windows.Visibility.Visible
        
         Dim result As Integer
         Dim result1 As Integer
@@ -521,19 +521,19 @@ Partial Public Class ProductActivation
                     .Location = New Point((pnlBuy.Size.Width - lblBuy.Size.Width) / 2, (bottomDist - lblBuy.Size.Height) / 2)
                 End With
 
-                With ElementHost1
+                With hostStore
                     .Size = New Size(pnlBuy.Size.Width, pnlBuy.Size.Height - 2 * bottomDist)
                     .Location = New Point(0, bottomDist)
                 End With
 
                 With _wpfControl
-                    .Width = ElementHost1.Size.Width
-                    .Height = ElementHost1.Size.Height
+                    .Width = hostStore.Size.Width
+                    .Height = hostStore.Size.Height
                 End With
 
-                With _wpfControl.webBrowser1
-                    .Width = ElementHost1.Size.Width
-                    .Height = ElementHost1.Size.Height
+                With _wpfControl.browser
+                    .Width = hostStore.Size.Width
+                    .Height = hostStore.Size.Height
                 End With
 
                 ' result is the cancel button width and result1 a 10-pixel gap. Buttons are placed
@@ -543,15 +543,15 @@ Partial Public Class ProductActivation
                 result1 = 10
 
                 With buyCancel
-                    .Location = New Point(pnlBuy.Size.Width - result - result1, bottomDist + ElementHost1.Size.Height + (bottomDist - buyCancel.Size.Height) / 2)
+                    .Location = New Point(pnlBuy.Size.Width - result - result1, bottomDist + hostStore.Size.Height + (bottomDist - buyCancel.Size.Height) / 2)
                 End With
 
                 With buyReload
-                    .Location = New Point(pnlBuy.Size.Width - 2 * result - 2 * result1, bottomDist + ElementHost1.Size.Height + (bottomDist - buyCancel.Size.Height) / 2)
+                    .Location = New Point(pnlBuy.Size.Width - 2 * result - 2 * result1, bottomDist + hostStore.Size.Height + (bottomDist - buyCancel.Size.Height) / 2)
                 End With
 
                 With buyOpenInBrowser
-                    .Location = New Point(pnlBuy.Size.Width - 2 * result - 3 * result1 - buyOpenInBrowser.Size.Width, bottomDist + ElementHost1.Size.Height + (bottomDist - buyCancel.Size.Height) / 2)
+                    .Location = New Point(pnlBuy.Size.Width - 2 * result - 3 * result1 - buyOpenInBrowser.Size.Width, bottomDist + hostStore.Size.Height + (bottomDist - buyCancel.Size.Height) / 2)
                 End With
 
                 buyCancel.Text = My.Settings.Text_Buy_Cancel

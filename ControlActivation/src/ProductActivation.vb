@@ -73,7 +73,7 @@ Partial Public Class ProductActivation
     Private _FSstoreParametersAllProducts(4) As StoreParameters
     Private _FSsupported As Boolean
     Private _FSnumberOfSupportedProduct As Integer
-    Private _wpfControl As WpfControlLibrary.UserControl1
+    Private _wpfControl As WpfControlLibrary.StoreBrowser
     ''' <summary>
     ''' It is declared Short to match ScreenMode, so the saved value can be copied back without
     ''' conversion.

@@ -12,9 +12,9 @@ Partial Public Class ProductActivation
         sCommand = ""
         ' Index 0 is the executable path. If "-c" appears more than once, the last one wins. A
         ' trailing "-c" with no value is ignored, and sCommand stays "".
-        For readback As Integer = 0 To commandLineArguments.Length - 1
-            If commandLineArguments(readback) = "-c" AndAlso readback + 1 < commandLineArguments.Length Then
-                sCommand = commandLineArguments(readback + 1)
+        For argumentIndex As Integer = 0 To commandLineArguments.Length - 1
+            If commandLineArguments(argumentIndex) = "-c" AndAlso argumentIndex + 1 < commandLineArguments.Length Then
+                sCommand = commandLineArguments(argumentIndex + 1)
             End If
         Next
 
@@ -385,17 +385,17 @@ Partial Public Class ProductActivation
 
         ' These are captured after the left group is sized, and later positions are derived from
         ' them.
-        sx1 = Me.grpLeft.Size.Width
-        sy1 = Me.grpLeft.Size.Height
+        leftGroupWidth = Me.grpLeft.Size.Width
+        leftGroupHeight = Me.grpLeft.Size.Height
 
         With Me.grpTop
-            .Location = New Point(sx1 + 4, 1)
+            .Location = New Point(leftGroupWidth + 4, 1)
             .Size = New Size(482, 42)
             .AutoSize = True
         End With
 
         With Me.grpBottom
-            .Location = New Point(sx1 + 4, sy1 - Me.grpBottom.Size.Height)
+            .Location = New Point(leftGroupWidth + 4, leftGroupHeight - Me.grpBottom.Size.Height)
             .Size = New Size(482, 48)
             .AutoSize = True
         End With

@@ -307,11 +307,11 @@ Partial Public Class ProductActivation
         'We need to validate Username if its unique
         If Not (IsNothing(oUserControl)) Then
             'Check whether this user name is unique
-            Dim bUnique As String
+            Dim sNameTaken As String
             Try
                 ' The name is sent encrypted, and the decrypted reply "YES" means the name is
                 ' already taken.
-                bUnique = oCA.CheckUserName(oProductActivation.Encrypt(oUserControl.Text))
+                sNameTaken = oCA.CheckUserName(oProductActivation.Encrypt(oUserControl.Text))
             Catch exCheckUser As System.Exception
                 Me.tmrProgress.Enabled = False
                 Me.PanelProgress.Visible = False
@@ -319,8 +319,8 @@ Partial Public Class ProductActivation
                 System.Windows.Forms.MessageBox.Show(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30, My.Settings.CA_Information)
                 Exit Function
             End Try
-            bUnique = oProductActivation.Decrypt(bUnique)
-            If bUnique = "YES" Then
+            sNameTaken = oProductActivation.Decrypt(sNameTaken)
+            If sNameTaken = "YES" Then
                 'Username is not unique
                 Me.erpRegistration.SetError(oUserControl, My.Settings.CA_Registration_Username_NotUnique)
                 pRegErrFlag = True
@@ -638,8 +638,8 @@ Partial Public Class ProductActivation
 
     End Sub
     Protected Overrides Sub OnHelpButtonClicked(ByVal e As System.ComponentModel.CancelEventArgs)
-        Dim formSystem As New Status
-        formSystem.ShowDialog()
+        Dim formStatus As New Status
+        formStatus.ShowDialog()
         ' Cancelling keeps the form out of the standard context-help mode, so only the Status
         ' dialog opens.
         e.Cancel = True

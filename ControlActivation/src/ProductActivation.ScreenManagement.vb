@@ -7,17 +7,17 @@ Partial Public Class ProductActivation
 
     Private Sub ScreenSetup()
 
-        Dim gcObj1 As Panel
+        Dim pnlScreen As Panel
         Dim strMsg As String = ""
         Dim returnResult As Integer = 0
         Dim strInstallationID As String = ""
         Dim strKeycode As String = ""
         Dim strLicenseCode As String
-        Dim paraml As StoreParameters
+        Dim product As StoreParameters
 
         ' This is the default target panel. A ScreenMode that matches no Case below ends up
         ' showing the activation-required panel.
-        gcObj1 = pnlActivationRequired
+        pnlScreen = pnlActivationRequired
         pnlActivationRequired.Visible = False
         pnlActivateApplication.Visible = False
         pnlSuccessfulActivation.Visible = False
@@ -48,7 +48,7 @@ Partial Public Class ProductActivation
             Case 0
                 lblScreenTitle.Text = My.Settings.Text_Title_ActivationRequired
 
-                gcObj1 = pnlActivationRequired
+                pnlScreen = pnlActivationRequired
 
                 btnHelp.Visible = True
                 btnContinue.Visible = True
@@ -91,7 +91,7 @@ Partial Public Class ProductActivation
 
                 pnlInstallationID.Visible = False
 
-                gcObj1 = pnlActivateApplication
+                pnlScreen = pnlActivateApplication
 
                 btnHelp.Visible = True
                 btnBack.Visible = True
@@ -135,49 +135,49 @@ Partial Public Class ProductActivation
                 btnAAP4.Text = My.Settings.Text_PanelMain_TrialActivate_Activate
 
                 For Index = 0 To _FSnumberOfPurchasedProducts - 1
-                    paraml = _FSpurchasedProducts(Index)
+                    product = _FSpurchasedProducts(Index)
                     Select Case Index
                         Case 0
                             lblAAP1.Visible = True
-                            lblAAP1.Text = paraml.ProductVerbose
+                            lblAAP1.Text = product.ProductVerbose
 
                             txtAAPlicense1.Visible = True
-                            txtAAPlicense1.Text = paraml.LicenseNumber
+                            txtAAPlicense1.Text = product.LicenseNumber
 
                             ' An activated row shows the done icon in place of its Activate
                             ' button.
-                            btnAAP1.Visible = Not paraml.isActivated
-                            iconAAPDone1.Visible = paraml.isActivated
+                            btnAAP1.Visible = Not product.isActivated
+                            iconAAPDone1.Visible = product.isActivated
 
                         Case 1
                             lblAAP2.Visible = True
-                            lblAAP2.Text = paraml.ProductVerbose
+                            lblAAP2.Text = product.ProductVerbose
 
                             txtAAPlicense2.Visible = True
-                            txtAAPlicense2.Text = paraml.LicenseNumber
+                            txtAAPlicense2.Text = product.LicenseNumber
 
-                            btnAAP2.Visible = Not paraml.isActivated
-                            iconAAPDone2.Visible = paraml.isActivated
+                            btnAAP2.Visible = Not product.isActivated
+                            iconAAPDone2.Visible = product.isActivated
 
                         Case 2
                             lblAAP3.Visible = True
-                            lblAAP3.Text = paraml.ProductVerbose
+                            lblAAP3.Text = product.ProductVerbose
 
                             txtAAPlicense3.Visible = True
-                            txtAAPlicense3.Text = paraml.LicenseNumber
+                            txtAAPlicense3.Text = product.LicenseNumber
 
-                            btnAAP3.Visible = Not paraml.isActivated
-                            iconAAPDone3.Visible = paraml.isActivated
+                            btnAAP3.Visible = Not product.isActivated
+                            iconAAPDone3.Visible = product.isActivated
 
                         Case 3
                             lblAAP4.Visible = True
-                            lblAAP4.Text = paraml.ProductVerbose
+                            lblAAP4.Text = product.ProductVerbose
 
                             txtAAPlicense4.Visible = True
-                            txtAAPlicense4.Text = paraml.LicenseNumber
+                            txtAAPlicense4.Text = product.LicenseNumber
 
-                            btnAAP4.Visible = Not paraml.isActivated
-                            iconAAPDone4.Visible = paraml.isActivated
+                            btnAAP4.Visible = Not product.isActivated
+                            iconAAPDone4.Visible = product.isActivated
                         Case Else
                             'Do Nothing
                     End Select
@@ -186,7 +186,7 @@ Partial Public Class ProductActivation
 
                 pnlInstallationID.Visible = False
 
-                gcObj1 = pnlActivateAfterPurchase
+                pnlScreen = pnlActivateAfterPurchase
 
                 btnHelp.Visible = True
                 btnBack.Visible = False
@@ -195,7 +195,7 @@ Partial Public Class ProductActivation
             Case 2
                 lblScreenTitle.Text = My.Settings.Text_Title_SuccessfulActivation
 
-                gcObj1 = pnlSuccessfulActivation
+                pnlScreen = pnlSuccessfulActivation
                 tblRegistration.Visible = False
                 btnHelp.Visible = True
                 btnCancel.Visible = True
@@ -209,7 +209,7 @@ Partial Public Class ProductActivation
             Case 3
                 lblScreenTitle.Text = My.Settings.Text_Title_UnSuccessfulActivation
 
-                gcObj1 = pnlSuccessfulActivation
+                pnlScreen = pnlSuccessfulActivation
                 tblRegistration.Visible = False
                 btnHelp.Visible = True
                 btnCancel.Visible = True
@@ -222,7 +222,7 @@ Partial Public Class ProductActivation
             Case 10
                 lblScreenTitle.Text = My.Settings.Text_Title_RegisterApplication
 
-                gcObj1 = pnlSuccessfulActivation
+                pnlScreen = pnlSuccessfulActivation
                 tblRegistration.Visible = False
 
                 btnHelp.Visible = True
@@ -239,7 +239,7 @@ Partial Public Class ProductActivation
             Case 4
                 lblScreenTitle.Text = My.Settings.Text_Title_RegisterApplication
 
-                gcObj1 = pnlSuccessfulActivation
+                pnlScreen = pnlSuccessfulActivation
                 tblRegistration.Visible = True
 
                 btnHelp.Visible = True
@@ -267,7 +267,7 @@ Partial Public Class ProductActivation
             Case 5
                 lblScreenTitle.Text = My.Settings.Text_Title_TryApplication & " " & My.Settings.Application_Name
 
-                gcObj1 = pnlTryApplication
+                pnlScreen = pnlTryApplication
 
                 btnHelp.Visible = True
                 btnBack.Visible = True
@@ -280,7 +280,7 @@ Partial Public Class ProductActivation
             Case 6	 ' trial panel
                 lblScreenTitle.Text = TrialType & " " & My.Settings.Application_Name
 
-                gcObj1 = pnlTrialApplication
+                pnlScreen = pnlTrialApplication
 
                 btnHelp.Visible = True
                 btnContinue.Visible = True
@@ -299,7 +299,7 @@ Partial Public Class ProductActivation
 
                 lblScreenTitle.Text = My.Settings.Text_Title_DeActivateApplication & " " & My.Settings.Application_Name
 
-                gcObj1 = pnlDeactivateApplication
+                pnlScreen = pnlDeactivateApplication
 
                 btnHelp.Visible = True
                 btnContinue.Visible = True
@@ -343,7 +343,7 @@ Partial Public Class ProductActivation
                 lnklblWebActivate2.Visible = False
                 lnklblImportCertificate.Visible = False
 
-                gcObj1 = pnlActivateApplication
+                pnlScreen = pnlActivateApplication
 
                 btnHelp.Visible = True
                 btnBack.Visible = True
@@ -351,7 +351,7 @@ Partial Public Class ProductActivation
             Case 9
                 lblScreenTitle.Text = "Remove " & My.Settings.Application_Name
 
-                gcObj1 = pnlManualDeactivation
+                pnlScreen = pnlManualDeactivation
 
                 btnHelp.Visible = True
                 btnBack.Visible = True
@@ -383,7 +383,7 @@ Partial Public Class ProductActivation
                 End If
                 txtInstallationID3.Text = oProductActivation.ReformatString(strInstallationID, 4, "-")
 
-                gcObj1 = pnlImportCertificate
+                pnlScreen = pnlImportCertificate
                 tblRegistration.Visible = False
                 btnHelp.Visible = True
                 btnBack.Visible = True
@@ -399,7 +399,7 @@ Partial Public Class ProductActivation
 
                 lblScreenTitle.Text = My.Settings.Text_Title_ExportCertificate
 
-                gcObj1 = pnlExportCertificate
+                pnlScreen = pnlExportCertificate
                 tblRegistration.Visible = False
                 btnHelp.Visible = True
                 btnBack.Visible = True
@@ -452,13 +452,13 @@ Partial Public Class ProductActivation
                 PicActSuccess.Visible = False
         End Select
 
-        ' Case 13 never assigns gcObj1, so it still holds pnlActivationRequired from the top of
+        ' Case 13 never assigns pnlScreen, so it still holds pnlActivationRequired from the top of
         ' this method. Skipping this block for 13 keeps that panel hidden, and DidLoadStore sizes
         ' the store panel instead.
         If ScreenMode <> 13 Then '/ 3/22/2013 wpf controll error
-            With gcObj1
+            With pnlScreen
                 .Visible = True
-                .Location = New Point(sx1 + 4, 43)
+                .Location = New Point(leftGroupWidth + 4, 43)
                 .Size = New Size(482, 316)
                 .AutoSize = True
             End With
@@ -486,8 +486,8 @@ Partial Public Class ProductActivation
 
         _wpfControl.browser.Visibility = System.Windows.Visibility.Visible
        
-        Dim result As Integer
-        Dim result1 As Integer
+        Dim buttonWidth As Integer
+        Dim buttonGap As Integer
         Dim screenRect As System.Drawing.Rectangle
 
         ' The form takes the whole screen up to 1100 x 700, so on a 1024 x 768 screen it becomes
@@ -536,22 +536,22 @@ Partial Public Class ProductActivation
                     .Height = hostStore.Size.Height
                 End With
 
-                ' result is the cancel button width and result1 a 10-pixel gap. Buttons are placed
-                ' right to left, and reload is given the cancel button's width. With a 1084-wide
-                ' panel and 75-wide buttons, cancel sits at x = 999 and reload at x = 914.
-                result = buyCancel.Size.Width
-                result1 = 10
+                ' buttonWidth is the cancel button width and buttonGap a 10-pixel gap. Buttons are
+                ' placed right to left, and reload is given the cancel button's width. With a
+                ' 1084-wide panel and 75-wide buttons, cancel sits at x = 999 and reload at x = 914.
+                buttonWidth = buyCancel.Size.Width
+                buttonGap = 10
 
                 With buyCancel
-                    .Location = New Point(pnlBuy.Size.Width - result - result1, bottomDist + hostStore.Size.Height + (bottomDist - buyCancel.Size.Height) / 2)
+                    .Location = New Point(pnlBuy.Size.Width - buttonWidth - buttonGap, bottomDist + hostStore.Size.Height + (bottomDist - buyCancel.Size.Height) / 2)
                 End With
 
                 With buyReload
-                    .Location = New Point(pnlBuy.Size.Width - 2 * result - 2 * result1, bottomDist + hostStore.Size.Height + (bottomDist - buyCancel.Size.Height) / 2)
+                    .Location = New Point(pnlBuy.Size.Width - 2 * buttonWidth - 2 * buttonGap, bottomDist + hostStore.Size.Height + (bottomDist - buyCancel.Size.Height) / 2)
                 End With
 
                 With buyOpenInBrowser
-                    .Location = New Point(pnlBuy.Size.Width - 2 * result - 3 * result1 - buyOpenInBrowser.Size.Width, bottomDist + hostStore.Size.Height + (bottomDist - buyCancel.Size.Height) / 2)
+                    .Location = New Point(pnlBuy.Size.Width - 2 * buttonWidth - 3 * buttonGap - buyOpenInBrowser.Size.Width, bottomDist + hostStore.Size.Height + (bottomDist - buyCancel.Size.Height) / 2)
                 End With
 
                 buyCancel.Text = My.Settings.Text_Buy_Cancel

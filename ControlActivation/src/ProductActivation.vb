@@ -44,8 +44,8 @@ Partial Public Class ProductActivation
 
     Private blnCreateForm As Boolean
 
-    Private sx1 As Int32
-    Private sy1 As Int32
+    Private leftGroupWidth As Int32
+    Private leftGroupHeight As Int32
     Private blnReadLicense As Boolean
     Private blnDeactivateImportLicense As Boolean
     ''' <summary>

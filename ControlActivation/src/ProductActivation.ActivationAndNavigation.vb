@@ -328,46 +328,46 @@ Partial Public Class ProductActivation
         ' ...back
         Select Case ScreenMode
             ' Activation or trial
-            Case 1
+            Case Mode.ActivateApplication
                 ' If ScreenPurpose is neither "Install" nor "Trial", the mode is unchanged and the
                 ' same screen is set up again.
                 Select Case ScreenPurpose
-                    Case ("Install") : ScreenMode = 0
-                    Case ("Trial") : ScreenMode = 6
+                    Case ("Install") : ScreenMode = Mode.ActivationRequired
+                    Case ("Trial") : ScreenMode = Mode.TrialApplication
                 End Select
                 ScreenSetup()
 
-            Case 5
+            Case Mode.TryApplication
                 Select Case ScreenPurpose
-                    Case ("Install") : ScreenMode = 0
-                    Case ("Trial") : ScreenMode = 6
+                    Case ("Install") : ScreenMode = Mode.ActivationRequired
+                    Case ("Trial") : ScreenMode = Mode.TrialApplication
                 End Select
                 ScreenSetup()
 
-            Case 8, 9, 12
-                ScreenMode = 7
+            Case Mode.ManualActivation, Mode.ManualDeactivation, Mode.ExportCertificate
+                ScreenMode = Mode.DeactivateApplication
                 ScreenSetup()
 
-            Case 7
-                ScreenMode = 6
+            Case Mode.DeactivateApplication
+                ScreenMode = Mode.TrialApplication
                 ScreenSetup()
 
-            Case 4
-                ScreenMode = 10
+            Case Mode.RegisterApplication
+                ScreenMode = Mode.CheckRegistration
                 ScreenSetup()
 
-            Case 10
-                ScreenMode = 1
+            Case Mode.CheckRegistration
+                ScreenMode = Mode.ActivateApplication
                 ScreenSetup()
 
-            Case 11
+            Case Mode.ImportCertificate
                 ' Mode 11 returns to the deactivation screen (7) or the activation screen (1),
                 ' depending on blnDeactivateImportLicense.
                 If blnDeactivateImportLicense Then
-                    ScreenMode = 7
+                    ScreenMode = Mode.DeactivateApplication
                 Else
 
-                    ScreenMode = 1
+                    ScreenMode = Mode.ActivateApplication
                 End If
                 ScreenSetup()
         End Select
@@ -376,32 +376,32 @@ Partial Public Class ProductActivation
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
         ' No, cancel
         Select Case ScreenMode
-            Case 0 : CloseDown()
-            Case 1 : CloseDown()
-            Case 2, 3 : CloseDown()
-            Case 10 : CloseDown()
-            Case 4 : CloseDown()
-            Case 5 : CloseDown()
-            Case 7 : CloseDown()
-            Case 8 : CloseDown()
-            Case 9 : CloseDown()
-            Case 11 : CloseDown()
-            Case 12 : CloseDown()
-            Case 13 : CloseDown()
-            Case 14 : CloseDown()
+            Case Mode.ActivationRequired : CloseDown()
+            Case Mode.ActivateApplication : CloseDown()
+            Case Mode.SuccessfulActivation, Mode.UnsuccessfulActivation : CloseDown()
+            Case Mode.CheckRegistration : CloseDown()
+            Case Mode.RegisterApplication : CloseDown()
+            Case Mode.TryApplication : CloseDown()
+            Case Mode.DeactivateApplication : CloseDown()
+            Case Mode.ManualActivation : CloseDown()
+            Case Mode.ManualDeactivation : CloseDown()
+            Case Mode.ImportCertificate : CloseDown()
+            Case Mode.ExportCertificate : CloseDown()
+            Case Mode.EmbeddedBuy : CloseDown()
+            Case Mode.ActivateAfterPurchase : CloseDown()
         End Select
     End Sub
 
     Private Sub btnContinue_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnContinue.Click
         ' ...Continue
         Select Case ScreenMode
-            Case 0
+            Case Mode.ActivationRequired
                 If optActivate.Checked Then
-                    ScreenMode = 1
+                    ScreenMode = Mode.ActivateApplication
                     ScreenSetup()
                 ElseIf optTry.Checked Then
                     ' ...the trial terms: btnStartTrial starts the trial once they are accepted
-                    ScreenMode = 5
+                    ScreenMode = Mode.TryApplication
                     ScreenSetup()
                 ElseIf optBuy.Checked Then
                     ' ...buy
@@ -410,7 +410,7 @@ Partial Public Class ProductActivation
                         ' buy screen, mode 13. That screen is used only when _FSsupported is set;
                         ' otherwise the purchase URL opens and the dialog closes.
                         _screenModeBeforeBuy = ScreenMode
-                        ScreenMode = 13
+                        ScreenMode = Mode.EmbeddedBuy
                         ScreenSetup()
                     Else
                         Try
@@ -424,19 +424,19 @@ Partial Public Class ProductActivation
                 End If
 
 
-            Case 6
+            Case Mode.TrialApplication
                 If optTrialActivate.Checked Then
-                    ScreenMode = 1
+                    ScreenMode = Mode.ActivateApplication
                     ScreenSetup()
                 ElseIf optTrialTry.Checked Then
                     ' ...the trial terms: btnStartTrial starts the trial once they are accepted
-                    ScreenMode = 5
+                    ScreenMode = Mode.TryApplication
                     ScreenSetup()
                 ElseIf optTrialBuy.Checked Then
                     ' ...buy
                     If _FSsupported Then
                         _screenModeBeforeBuy = ScreenMode
-                        ScreenMode = 13
+                        ScreenMode = Mode.EmbeddedBuy
                         ScreenSetup()
                     Else
                         Try
@@ -450,7 +450,7 @@ Partial Public Class ProductActivation
 
                 ElseIf optTrialDeactivate.Checked Then
 
-                    ScreenMode = 7
+                    ScreenMode = Mode.DeactivateApplication
                     ScreenSetup()
                     ' Set after ScreenSetup, so it takes precedence over any visibility
                     ' ScreenSetup gives the Back button.
@@ -458,7 +458,7 @@ Partial Public Class ProductActivation
                 End If
 
 
-            Case 4
+            Case Mode.RegisterApplication
                 Dim Retlicense As Boolean
 
 
@@ -473,7 +473,7 @@ Partial Public Class ProductActivation
                     ScreenSetup()
                 End If
 
-            Case 7
+            Case Mode.DeactivateApplication
                 If optDeactivateNo.Checked Then
                     ' ...no, start app
                     Try

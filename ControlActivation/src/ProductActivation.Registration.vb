@@ -555,10 +555,10 @@ Partial Public Class ProductActivation
         Select Case workGetActivationMethod
             'no internet connectivity or user can access internet
             Case 0, 2
-                ScreenMode = 9 'IDI_Manual_RemoveLicense_03
+                ScreenMode = Mode.ManualDeactivation 'IDI_Manual_RemoveLicense_03
                 'internet connectivity via browser oly
             Case 1, 3
-                ScreenMode = 12 'IDI_Manual_RemoveLicense_OnlyBrowser_03
+                ScreenMode = Mode.ExportCertificate 'IDI_Manual_RemoveLicense_OnlyBrowser_03
         End Select
 
         ScreenSetup()
@@ -633,7 +633,7 @@ Partial Public Class ProductActivation
     End Sub
     Private Sub lnklblManualUnlock_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnklblManualUnlock.LinkClicked
 
-        ScreenMode = 8
+        ScreenMode = Mode.ManualActivation
         ScreenSetup()
 
     End Sub
@@ -785,7 +785,7 @@ Partial Public Class ProductActivation
     Private Sub btnRegisterNow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegisterNow.Click
 
         'User chooses to not register, and so redisplay the activation screen, with all buttons clickable
-        ScreenMode = 4
+        ScreenMode = Mode.RegisterApplication
         ScreenSetup()
 
     End Sub

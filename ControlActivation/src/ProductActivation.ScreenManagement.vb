@@ -45,7 +45,7 @@ Partial Public Class ProductActivation
         btnCancel.Enabled = True
 
         Select Case ScreenMode
-            Case 0
+            Case Mode.ActivationRequired
                 lblScreenTitle.Text = My.Settings.Text_Title_ActivationRequired
 
                 pnlScreen = pnlActivationRequired
@@ -56,7 +56,7 @@ Partial Public Class ProductActivation
 
                 If My.Settings.CA_Show_Buy = False Then optBuy.Visible = False
                 If My.Settings.CA_Show_Try = False Then optTry.Visible = False
-            Case 1
+            Case Mode.ActivateApplication
                 ' if user enters invalid license code in card come back to this screen
                 If blnReadLicense = False Then
                     ' The license file is read only on the first visit, so returning here after an
@@ -97,7 +97,7 @@ Partial Public Class ProductActivation
                 btnBack.Visible = True
                 btnCancel.Visible = True
 
-            Case 14
+            Case Mode.ActivateAfterPurchase
 
                 lblScreenTitle.Text = My.Settings.Text_Title_ActivateApplication
                 lblEnterCode.Text = My.Settings.Text_PanelMain_ActivateApplication_EnterLicenseCode
@@ -192,7 +192,7 @@ Partial Public Class ProductActivation
                 btnBack.Visible = False
                 btnCancel.Visible = True
 
-            Case 2
+            Case Mode.SuccessfulActivation
                 lblScreenTitle.Text = My.Settings.Text_Title_SuccessfulActivation
 
                 pnlScreen = pnlSuccessfulActivation
@@ -206,7 +206,7 @@ Partial Public Class ProductActivation
                 PicActFailure.Visible = False
                 PicActSuccess.Visible = True
 
-            Case 3
+            Case Mode.UnsuccessfulActivation
                 lblScreenTitle.Text = My.Settings.Text_Title_UnSuccessfulActivation
 
                 pnlScreen = pnlSuccessfulActivation
@@ -219,7 +219,7 @@ Partial Public Class ProductActivation
                 PicActFailure.Visible = True
                 PicActSuccess.Visible = False
 
-            Case 10
+            Case Mode.CheckRegistration
                 lblScreenTitle.Text = My.Settings.Text_Title_RegisterApplication
 
                 pnlScreen = pnlSuccessfulActivation
@@ -236,7 +236,7 @@ Partial Public Class ProductActivation
                 grpNotRegistered.Visible = True
 
 
-            Case 4
+            Case Mode.RegisterApplication
                 lblScreenTitle.Text = My.Settings.Text_Title_RegisterApplication
 
                 pnlScreen = pnlSuccessfulActivation
@@ -264,7 +264,7 @@ Partial Public Class ProductActivation
                     End Try
                 End If
 
-            Case 5
+            Case Mode.TryApplication
                 lblScreenTitle.Text = My.Settings.Text_Title_TryApplication & " " & My.Settings.Application_Name
 
                 pnlScreen = pnlTryApplication
@@ -277,7 +277,7 @@ Partial Public Class ProductActivation
                 ' The Start Trial button is shown disabled, and nothing in this method enables it.
                 btnStartTrial.Enabled = False
 
-            Case 6	 ' trial panel
+            Case Mode.TrialApplication	 ' trial panel
                 lblScreenTitle.Text = TrialType & " " & My.Settings.Application_Name
 
                 pnlScreen = pnlTrialApplication
@@ -288,7 +288,7 @@ Partial Public Class ProductActivation
                 If My.Settings.CA_Show_Buy = False Then optTrialBuy.Visible = False
                 If My.Settings.CA_Show_Try = False Then optTrialTry.Visible = False
 
-            Case 7
+            Case Mode.DeactivateApplication
                 ' if user enters invalid license code in card come back to this screen
                 strLicenseCode = ""
                 If oProductActivation.ReadLicenseFile(strLicenseCode) Then
@@ -306,7 +306,7 @@ Partial Public Class ProductActivation
                 btnCancel.Text = My.Settings.Text_PanelBottom_Exit
                 btnCancel.Visible = True
 
-            Case 8
+            Case Mode.ManualActivation
                 ' if user enters invalid unlock code in card come back to this screen
                 strLicenseCode = ""
                 ' Unlike screen 1, the license file is reread on every visit here.
@@ -348,7 +348,7 @@ Partial Public Class ProductActivation
                 btnHelp.Visible = True
                 btnBack.Visible = True
 
-            Case 9
+            Case Mode.ManualDeactivation
                 lblScreenTitle.Text = "Remove " & My.Settings.Application_Name
 
                 pnlScreen = pnlManualDeactivation
@@ -358,7 +358,7 @@ Partial Public Class ProductActivation
                 btnCancel.Text = My.Settings.Text_PanelBottom_Exit
                 btnCancel.Visible = True
 
-            Case 11
+            Case Mode.ImportCertificate
                 lblScreenTitle.Text = My.Settings.Text_Title_ImportCertificate
 
                 ' The license number comes from whichever screen the import was reached from: the
@@ -392,7 +392,7 @@ Partial Public Class ProductActivation
                 PicActFailure.Visible = False
                 PicActSuccess.Visible = False
 
-            Case 12
+            Case Mode.ExportCertificate
                 ' Using this form we only export for deactivate licenses
                 txtExportLN.Text = txtDeactivateLN.Text.Trim
 
@@ -408,7 +408,7 @@ Partial Public Class ProductActivation
                 PicActFailure.Visible = False
                 PicActSuccess.Visible = False
 
-            Case 13
+            Case Mode.EmbeddedBuy
                 ' A new WPF control and a new controller are created on each visit to this screen,
                 ' and the handlers below are attached to the new controller.
                 _wpfControl = New WpfControlLibrary.StoreBrowser
@@ -455,7 +455,7 @@ Partial Public Class ProductActivation
         ' Case 13 never assigns pnlScreen, so it still holds pnlActivationRequired from the top of
         ' this method. Skipping this block for 13 keeps that panel hidden, and DidLoadStore sizes
         ' the store panel instead.
-        If ScreenMode <> 13 Then '/ 3/22/2013 wpf controll error
+        If ScreenMode <> Mode.EmbeddedBuy Then '/ 3/22/2013 wpf controll error
             With pnlScreen
                 .Visible = True
                 .Location = New Point(leftGroupWidth + 4, 43)

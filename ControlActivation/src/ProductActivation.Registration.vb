@@ -102,7 +102,7 @@ Partial Public Class ProductActivation
                     ' The Tag format "Displayname|Manditory|Fieldname" is split by position in
                     ' Registration_Process, so the order of the three parts must not change. For
                     ' example, "Email|1|email" marks a mandatory field.
-                    CType(oControl, System.Windows.Forms.TextBox).Tag = rowReg.Item("Displayname").ToString & "|" & rowReg.Item("Manditory").ToString & "|" & rowReg.Item("Fieldname").ToString
+                    oControl.Tag = rowReg.Item("Displayname").ToString & "|" & rowReg.Item("Manditory").ToString & "|" & rowReg.Item("Fieldname").ToString
                     oLabel.Text = rowReg.Item("Displayname").ToString
                     oLabel.Margin = New System.Windows.Forms.Padding(5, 6, 0, 0)
                     oControl.Margin = New System.Windows.Forms.Padding(10, 0, 100, 0)
@@ -117,7 +117,7 @@ Partial Public Class ProductActivation
                     'Create a combobox control
                     oControl = New System.Windows.Forms.ComboBox
                     oLabel = New System.Windows.Forms.Label
-                    CType(oControl, System.Windows.Forms.ComboBox).Tag = rowReg.Item("Displayname").ToString & "|" & rowReg.Item("Manditory").ToString & "|" & rowReg.Item("Fieldname").ToString
+                    oControl.Tag = rowReg.Item("Displayname").ToString & "|" & rowReg.Item("Manditory").ToString & "|" & rowReg.Item("Fieldname").ToString
                     oLabel.Text = rowReg.Item("Displayname").ToString
                     'Retrieve the Combobox options through CA
                     Try
@@ -152,7 +152,7 @@ Partial Public Class ProductActivation
                     oControl = New System.Windows.Forms.TextBox
                     oLabel = New System.Windows.Forms.Label
                     CType(oControl, System.Windows.Forms.TextBox).MaxLength = CType(rowReg.Item("maxlength"), Integer)
-                    CType(oControl, System.Windows.Forms.TextBox).Tag = rowReg.Item("Displayname").ToString & "|" & rowReg.Item("Manditory").ToString & "|" & rowReg.Item("Fieldname").ToString
+                    oControl.Tag = rowReg.Item("Displayname").ToString & "|" & rowReg.Item("Manditory").ToString & "|" & rowReg.Item("Fieldname").ToString
                     oLabel.Text = rowReg.Item("Displayname").ToString
                     oLabel.Margin = New System.Windows.Forms.Padding(5, 6, 0, 0)
                     oControl.Margin = New System.Windows.Forms.Padding(10, 0, 100, 0)
@@ -167,7 +167,7 @@ Partial Public Class ProductActivation
                     oLabel = New System.Windows.Forms.Label
                     CType(oControl, System.Windows.Forms.TextBox).MaxLength = CType(rowReg.Item("maxlength"), Integer)
                     CType(oControl, System.Windows.Forms.TextBox).PasswordChar = "*"c
-                    CType(oControl, System.Windows.Forms.TextBox).Tag = rowReg.Item("Displayname").ToString & "|" & rowReg.Item("Manditory").ToString & "|" & rowReg.Item("Fieldname").ToString
+                    oControl.Tag = rowReg.Item("Displayname").ToString & "|" & rowReg.Item("Manditory").ToString & "|" & rowReg.Item("Fieldname").ToString
                     oLabel.Text = rowReg.Item("Displayname").ToString
                     oLabel.Margin = New System.Windows.Forms.Padding(5, 6, 0, 0)
                     oControl.Margin = New System.Windows.Forms.Padding(10, 0, 100, 0)
@@ -179,7 +179,7 @@ Partial Public Class ProductActivation
                     'This box eventtype = 5 will be used for a checkbox
                     oControl = New System.Windows.Forms.CheckBox
                     oLabel = New System.Windows.Forms.Label
-                    CType(oControl, System.Windows.Forms.CheckBox).Tag = rowReg.Item("Displayname").ToString & "|" & rowReg.Item("Manditory").ToString & "|" & rowReg.Item("Fieldname").ToString
+                    oControl.Tag = rowReg.Item("Displayname").ToString & "|" & rowReg.Item("Manditory").ToString & "|" & rowReg.Item("Fieldname").ToString
                     CType(oControl, System.Windows.Forms.CheckBox).Text = rowReg.Item("Displayname").ToString
                     ' The empty label still fills the first column, so the check box stays in the
                     ' second column.
@@ -511,7 +511,6 @@ Partial Public Class ProductActivation
             Select Case xr.NodeType
                 Case XmlNodeType.Element
                     Dim txt As String = xr.GetAttribute("Text")
-                    Dim value As String = xr.GetAttribute("Value")
                     If xr.HasAttributes = True Then
                         cb.Items.Add(txt)
                     End If
@@ -792,7 +791,7 @@ Partial Public Class ProductActivation
     Private Sub RunApplication()
         Dim strApplication As String
         Dim strparameters As String
-        strApplication = mApplicationPath & "\" & My.Settings.Application_Exe.ToString
+        strApplication = mApplicationPath & "\" & My.Settings.Application_Exe
         strparameters = My.Settings.Application_Parameter
         Try
             System.Diagnostics.Process.Start(strApplication, strparameters)

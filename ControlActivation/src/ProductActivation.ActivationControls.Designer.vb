@@ -18,7 +18,7 @@ Partial Class ProductActivation
     Friend WithEvents lblScreenTitle As System.Windows.Forms.Label
     Friend WithEvents pnlTrialApplication As System.Windows.Forms.Panel
     Friend WithEvents grpTrailPeriod As System.Windows.Forms.GroupBox
-    Friend WithEvents uprgbar As System.Windows.Forms.ProgressBar
+    Friend WithEvents prgTrialPeriod As System.Windows.Forms.ProgressBar
     Friend WithEvents optTrialBuy As System.Windows.Forms.RadioButton
     Friend WithEvents optTrialTry As System.Windows.Forms.RadioButton
     Friend WithEvents optTrialActivate As System.Windows.Forms.RadioButton

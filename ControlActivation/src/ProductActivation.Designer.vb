@@ -18,7 +18,7 @@ Partial Class ProductActivation
         Me.pnlTrialApplication = New System.Windows.Forms.Panel()
         Me.optTrialDeactivate = New System.Windows.Forms.RadioButton()
         Me.grpTrailPeriod = New System.Windows.Forms.GroupBox()
-        Me.uprgbar = New System.Windows.Forms.ProgressBar()
+        Me.prgTrialPeriod = New System.Windows.Forms.ProgressBar()
         Me.optTrialBuy = New System.Windows.Forms.RadioButton()
         Me.optTrialTry = New System.Windows.Forms.RadioButton()
         Me.optTrialActivate = New System.Windows.Forms.RadioButton()
@@ -309,7 +309,7 @@ Partial Class ProductActivation
         '
         'grpTrailPeriod
         '
-        Me.grpTrailPeriod.Controls.Add(Me.uprgbar)
+        Me.grpTrailPeriod.Controls.Add(Me.prgTrialPeriod)
         Me.grpTrailPeriod.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.grpTrailPeriod.Location = New System.Drawing.Point(33, 24)
         Me.grpTrailPeriod.Name = "grpTrailPeriod"
@@ -317,12 +317,12 @@ Partial Class ProductActivation
         Me.grpTrailPeriod.TabIndex = 10
         Me.grpTrailPeriod.TabStop = False
         '
-        'uprgbar
+        'prgTrialPeriod
         '
-        Me.uprgbar.Location = New System.Drawing.Point(7, 15)
-        Me.uprgbar.Name = "uprgbar"
-        Me.uprgbar.Size = New System.Drawing.Size(399, 28)
-        Me.uprgbar.TabIndex = 1
+        Me.prgTrialPeriod.Location = New System.Drawing.Point(7, 15)
+        Me.prgTrialPeriod.Name = "prgTrialPeriod"
+        Me.prgTrialPeriod.Size = New System.Drawing.Size(399, 28)
+        Me.prgTrialPeriod.TabIndex = 1
         '
         'optTrialBuy
         '

@@ -74,7 +74,7 @@ Partial Public Class ProductActivation
                 optTrialDeactivate.Enabled = False
                 optTrialDeactivate.Visible = False
 
-                With Me.uprgbar
+                With Me.prgTrialPeriod
                     .Maximum = My.Settings.Trial_Period_Days
                     .Minimum = 0
                     .Step = 1

@@ -76,17 +76,17 @@ Public Class ProductActivationTests
                 Assert.Equal(6S, Screens.Mode(form))
                 Assert.True(Find(form, "pnlTrialApplication").Visible)
                 Assert.Equal("Trial version of Example Application", Find(form, "lblScreenTitle").Text)
-                Assert.Equal(30, CType(Find(form, "uprgbar"), ProgressBar).Value)
+                Assert.Equal(30, CType(Find(form, "prgTrialPeriod"), ProgressBar).Value)
                 Assert.Equal("Trial period: 40 days left", Find(form, "grpTrailPeriod").Text)
                 Assert.Equal("Continue the Trial of Example Application (40 days left)", Find(form, "optTrialTry").Text)
             End Using
             Using form = OpenWith("Evaluation-Ok", 1, "Uses")
-                Assert.Equal(1, CType(Find(form, "uprgbar"), ProgressBar).Value)
+                Assert.Equal(1, CType(Find(form, "prgTrialPeriod"), ProgressBar).Value)
                 Assert.Equal("Lease period: 1 use left", Find(form, "grpTrailPeriod").Text)
                 Assert.Equal("Continue the Lease of Example Application (1 use left)", Find(form, "optTrialTry").Text)
             End Using
             Using form = OpenWith("Lease-Expired", 0, "Lease")
-                Assert.Equal(0, CType(Find(form, "uprgbar"), ProgressBar).Value)
+                Assert.Equal(0, CType(Find(form, "prgTrialPeriod"), ProgressBar).Value)
                 Assert.Equal("Your lease period has expired", Find(form, "grpTrailPeriod").Text)
                 Assert.False(Find(form, "optTrialTry").Visible)
             End Using

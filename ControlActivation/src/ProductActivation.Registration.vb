@@ -12,7 +12,6 @@ Partial Public Class ProductActivation
     ''' </summary>
     Private Sub Registration_Setup()
 
-        Dim oException As ApplicationException
         Dim sRegDefinition As String
         Dim sTextReader As System.IO.StringReader
         Dim sLicenseCodeNoDelims As String = oProductActivation.RemoveDelimiters(Me.txtLicense.Text)
@@ -36,8 +35,7 @@ Partial Public Class ProductActivation
             Me.tmrProgress.Enabled = False
             Me.PanelProgress.Visible = False
 
-            oException = New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
-            Throw oException
+            Throw New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
 
         End Try
         'Read in the registration definition
@@ -128,8 +126,7 @@ Partial Public Class ProductActivation
                         Me.tmrProgress.Enabled = False
                         Me.PanelProgress.Visible = False
 
-                        oException = New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
-                        Throw oException
+                        Throw New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
                     End Try
                     'Load the combobox options
                     Dim oXMLRead As XmlReader
@@ -212,7 +209,6 @@ Partial Public Class ProductActivation
     ''' </summary>
     Private Function Registration_Process(ByRef pRegErrFlag As Boolean) As Boolean
 
-        Dim oException As ApplicationException
         modVar.SetupWebProxy(oCA)
         'Register Process
         'Write back values in TextBox to Dataset
@@ -423,8 +419,7 @@ Partial Public Class ProductActivation
             sError = "nDisplayInstallationID: Execution error [" & exID.Message & "]"
         End Try
         If sError <> "" Then
-            oException = New ApplicationException(sError)
-            Throw oException
+            Throw New ApplicationException(sError)
         End If
 
         'Get the computer ID.
@@ -439,8 +434,7 @@ Partial Public Class ProductActivation
             sError = "nGetComputerID: Execution error [" & exComputerID.Message & "]"
         End Try
         If sError <> "" Then
-            oException = New ApplicationException(sError)
-            Throw oException
+            Throw New ApplicationException(sError)
         End If
 
         ' The three parts are joined with no separator, so their order is the layout that is sent.

@@ -452,9 +452,9 @@ Partial Public Class ProductActivation
                 PicActSuccess.Visible = False
         End Select
 
-        ' Case 13 never assigns pnlScreen, so it still holds pnlActivationRequired from the top of
-        ' this method. Skipping this block for 13 keeps that panel hidden, and DidLoadStore sizes
-        ' the store panel instead.
+        ' Case EmbeddedBuy never assigns pnlScreen, so it still holds pnlActivationRequired from the
+        ' top of this method. Skipping this block for it keeps that panel hidden, and DidLoadStore
+        ' sizes the store panel instead.
         If ScreenMode <> Mode.EmbeddedBuy Then '/ 3/22/2013 wpf controll error
             With pnlScreen
                 .Visible = True

@@ -60,11 +60,8 @@ Public Class DVRService
 
     Public Function Lock(ByVal _signal As Integer) As String
         Try
-            Select Case 1
-                Case 1
-                    Return GetMedia.Tables(0).Rows.Find(_signal) _
-                    .Item(DS001DataSetTableAdapters.Ⴗ.Ⴐ(2032324530))
-            End Select
+            Return GetMedia.Tables(0).Rows.Find(_signal) _
+                .Item(DS001DataSetTableAdapters.Ⴗ.Ⴐ(2032324530))
         Catch Err As Exception
             Dim ExceptionErrorInfo As New ErrorLogger()
             ExceptionErrorInfo.WriteToErrorLog(Err.ToString, _
@@ -77,12 +74,8 @@ Public Class DVRService
 
     Public Function Active(ByVal _signal As Integer) As Boolean
         Try
-            Select Case 1
-                Case 1
-                    Return GetMedia.Tables(0).Rows.Find(_signal) _
-                    .Item(Ⴄ.Ⴜ(2032324531))
-
-            End Select
+            Return GetMedia.Tables(0).Rows.Find(_signal) _
+                .Item(Ⴄ.Ⴜ(2032324531))
 
         Catch Err As Exception
             Dim ExceptionErrorInfo As New ErrorLogger()
@@ -165,10 +158,9 @@ Public Class DVRService
                 Dim path As String = Application.StartupPath & ႨႭ.ႨႣ(2032324517)
                 Dim permission As New FileIOPermission(FileIOPermissionAccess.AllAccess, path)
                 permission.Assert()
-                Do While ActiveConnection.State = ConnectionState.Closed
+                If ActiveConnection.State = ConnectionState.Closed Then
                     ActiveConnection.Open()
-                    Exit Do
-                Loop
+                End If
                 cmd.ExecuteNonQuery()
                 ActiveConnection.Close()
                 CodeAccessPermission.RevertAssert()
@@ -200,10 +192,9 @@ Public Class DVRService
                 Dim permission As New FileIOPermission(FileIOPermissionAccess.AllAccess, path)
                 permission.Assert()
 
-                Do While ActiveConnection.State = ConnectionState.Closed
+                If ActiveConnection.State = ConnectionState.Closed Then
                     ActiveConnection.Open()
-                    Exit Do
-                Loop
+                End If
 
                 cmd.ExecuteNonQuery()
                 ActiveConnection.Close()
@@ -220,30 +211,25 @@ Public Class DVRService
 
     Public Function GetRecordindgs(ByVal _sort As String) As DataSet
         Try
-            Select Case 1
-                Case 1
-                    Dim ResultSet As New DataSet
-                    Dim queryString As New StringBuilder
-                    queryString.Append(QuavoRix.DS001DataSetTableAdapters.Ⴗ.Ⴐ(2032324536) & _sort)
+            Dim ResultSet As New DataSet
+            Dim queryString As New StringBuilder
+            queryString.Append(QuavoRix.DS001DataSetTableAdapters.Ⴗ.Ⴐ(2032324536) & _sort)
 
-                    Dim cmd As New SqlCeCommand
-                    cmd.CommandType = CommandType.Text
-                    cmd.Connection = ActiveConnection
-                    cmd.CommandText = queryString.ToString
+            Dim cmd As New SqlCeCommand
+            cmd.CommandType = CommandType.Text
+            cmd.Connection = ActiveConnection
+            cmd.CommandText = queryString.ToString
 
-                    Dim path As String = Application.StartupPath & ႨႳ.ႨႥ(2032324518)
-                    Dim permission As New FileIOPermission(FileIOPermissionAccess.AllAccess, path)
-                    permission.Assert()
+            Dim path As String = Application.StartupPath & ႨႳ.ႨႥ(2032324518)
+            Dim permission As New FileIOPermission(FileIOPermissionAccess.AllAccess, path)
+            permission.Assert()
 
-                    Dim da As New SqlCeDataAdapter(queryString.ToString, ActiveConnection)
-                    da.SelectCommand = cmd
-                    da.Fill(ResultSet)
+            Dim da As New SqlCeDataAdapter(queryString.ToString, ActiveConnection)
+            da.SelectCommand = cmd
+            da.Fill(ResultSet)
 
-                    CodeAccessPermission.RevertAssert()
-                    Return ResultSet
-
-
-            End Select
+            CodeAccessPermission.RevertAssert()
+            Return ResultSet
         Catch Err As System.Data.Common.DbException
             CodeAccessPermission.RevertAssert()
             Return Nothing
@@ -254,54 +240,33 @@ Public Class DVRService
     Public Function CheckForRecording(ByVal _id As Integer, ByVal _bcast As DateTime) As Boolean
 
         Try
-            Dim i = 0
-            While 1
+            Dim ResultDVR As New DataSet
+            Dim queryString As New StringBuilder
+            queryString.Append("select * from dvr " & _
+                                    " where entry_id=@id and available=@available")
 
-                Select Case i
-                    Case 0
+            Dim cmd As New SqlCeCommand
+            cmd.CommandType = CommandType.Text
+            cmd.Connection = ActiveConnection
+            cmd.CommandText = queryString.ToString
+            cmd.Parameters.AddWithValue("@id", _id)
+            cmd.Parameters.AddWithValue("@available", CStr(_bcast))
 
-                        Dim ResultDVR As New DataSet
-                        Dim queryString As New StringBuilder
-                        queryString.Append("select * from dvr " & _
-                                                " where entry_id=@id and available=@available")
+            Dim path As String = Application.StartupPath & ႨႭ.ႨႣ(2032324517)
+            Dim permission As New FileIOPermission(FileIOPermissionAccess.AllAccess, path)
+            permission.Assert()
 
-                        Dim cmd As New SqlCeCommand
-                        cmd.CommandType = CommandType.Text
-                        cmd.Connection = ActiveConnection
-                        cmd.CommandText = queryString.ToString
-                        cmd.Parameters.AddWithValue("@id", _id)
-                        cmd.Parameters.AddWithValue("@available", CStr(_bcast))
+            Dim da As New SqlCeDataAdapter(queryString.ToString, ActiveConnection)
+            da.SelectCommand = cmd
+            da.Fill(ResultDVR)
 
-                        Dim path As String = Application.StartupPath & ႨႭ.ႨႣ(2032324517)
-                        Dim permission As New FileIOPermission(FileIOPermissionAccess.AllAccess, path)
-                        permission.Assert()
+            CodeAccessPermission.RevertAssert()
 
-                        Dim da As New SqlCeDataAdapter(queryString.ToString, ActiveConnection)
-                        da.SelectCommand = cmd
-                        da.Fill(ResultDVR)
-
-                        CodeAccessPermission.RevertAssert()
-
-
-                        If ResultDVR.Tables.Item(0).Rows.Count Then
-                            i = 4
-
-                        Else
-
-                            i = 3
-                        End If
-
-                    Case 3
-
-                        Return False
-                    Case 4
-
-                        Return True
-
-
-                End Select
-            End While
-            Return False
+            If ResultDVR.Tables.Item(0).Rows.Count Then
+                Return True
+            Else
+                Return False
+            End If
         Catch Err As Exception
             Return False
         End Try

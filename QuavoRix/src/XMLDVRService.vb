@@ -16,10 +16,6 @@ Public Class XMLDVRService
 
 
         Try
-
-            GoTo startprocess
-startprocess:
-
             Dim ds As New System.Data.DataSet
 
             ' Each request swaps the *webcast* placeholder in DVRInterface for
@@ -33,17 +29,12 @@ startprocess:
         Catch ex As SqlClient.SqlException
             Return ex.ToString
         End Try
-        GoTo skip
-skip:
     End Function
     Sub SendPauseCommand()
 
     End Sub
     Function Delete(ByVal _id As String) As String
         Try
-            GoTo startprocess
-startprocess:
-
             Dim ds As New System.Data.DataSet
 
             ds.ReadXml(My.Settings.DVRInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & "/" & _
@@ -55,14 +46,9 @@ startprocess:
         Catch ex As SqlClient.SqlException
             Return ex.ToString
         End Try
-        GoTo skip
-skip:
     End Function
     Function DeleteByBroadcast(ByVal _id As String) As String
         Try
-            GoTo startprocess
-startprocess:
-
             Dim ds As New System.Data.DataSet
 
             ds.ReadXml(My.Settings.DVRInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & "/" & _
@@ -86,10 +72,6 @@ startprocess:
     End Property
     Function GetRecordindgs(ByVal _sort As String) As System.Data.DataSet
         Try
-            GoTo startprocess
-startprocess:
-
-
             Dim ds As New System.Data.DataSet
 
             ds.ReadXml(My.Settings.DVRInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & "/" & _
@@ -108,9 +90,6 @@ startprocess:
     End Function
     Function GBUsed() As Decimal
         Try
-            GoTo startprocess
-startprocess:
-
             Dim ds As New System.Data.DataSet
 
             ds.ReadXml(My.Settings.DVRInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & "/" & _
@@ -121,8 +100,6 @@ startprocess:
         Catch ex As Exception
             Return 0.00
         End Try
-        GoTo skip
-skip:
     End Function
     ''' <summary>
     ''' Records a broadcast through the DVR interface for this account and device; True once the

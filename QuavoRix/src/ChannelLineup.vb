@@ -25,7 +25,7 @@ Public Class ChannelLineup
             ' 0.
             FirstChan = GetLineup.Tables(0).Rows(0).Item("channel")
         Catch ex As Exception
-            FirstChan = "0"
+            FirstChan = 0
         End Try
         Return FirstChan
     End Function
@@ -33,10 +33,10 @@ Public Class ChannelLineup
     Public Function LastChannel() As Integer
         Dim LastChan As Integer
         Try
-' With no rows, the index is -1, the lookup throws, and the result is 0.
-Start: LastChan = GetLineup.Tables(0).Rows(GetLineup.Tables(0).Rows.Count - 1).Item("channel")
+            ' With no rows, the index is -1, the lookup throws, and the result is 0.
+            LastChan = GetLineup.Tables(0).Rows(GetLineup.Tables(0).Rows.Count - 1).Item("channel")
         Catch ex As Exception
-            LastChan = "0"
+            LastChan = 0
         End Try
         Return LastChan
     End Function
@@ -247,7 +247,7 @@ Start: LastChan = GetLineup.Tables(0).Rows(GetLineup.Tables(0).Rows.Count - 1).I
                 _return = GetLineup.Tables(0).Rows.Find(_channel).Item("slow")
             Catch ex As Exception
             End Try
-Start:      Return _return
+            Return _return
         Catch ex As Exception
             Slow = False
         End Try
@@ -263,7 +263,7 @@ Start:      Return _return
 
     Public Function WidescreenBarBottom(ByVal _channel As Integer) As Decimal
         Try
-Start:      WidescreenBarBottom = GetLineup.Tables(0).Rows.Find(_channel).Item("barbottom")
+            WidescreenBarBottom = GetLineup.Tables(0).Rows.Find(_channel).Item("barbottom")
         Catch ex As Exception
             WidescreenBarBottom = 0
         End Try
@@ -275,7 +275,7 @@ Start:      WidescreenBarBottom = GetLineup.Tables(0).Rows.Find(_channel).Item("
     ''' </summary>
     Public Function Count()
         Try
-Start:      Count = GetLineup.Tables(0).Rows.Count
+            Count = GetLineup.Tables(0).Rows.Count
         Catch ex As Exception
             Count = 0
         End Try
@@ -311,29 +311,22 @@ Start:      Count = GetLineup.Tables(0).Rows.Count
     ''' skipping local channels.
     ''' </summary>
     Public Function ChannelUp(ByVal _channel As Integer, Optional ByVal _skip As Integer = 1) As Integer
-        Dim Ch As Integer = _channel
-        Dim St As String = My.Settings.MyState
         Try
-            Ch = NextChannel(_channel, _skip, St)
-            Return Ch
+            Return NextChannel(_channel, _skip, My.Settings.MyState)
         Catch ex As Exception
             Dim _Logger As New ErrorLogger
             _Logger.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName & " " & Application.ProductVersion)
-            ' "0" converts to the Integer 0, the same value the lookups return on failure.
-            Return "0"
+            Return 0
         End Try
     End Function
 
     Public Function ChannelDown(ByVal _channel As Integer, Optional ByVal _skip As Integer = 1) As Integer
-        Dim Ch As Integer = _channel
-        Dim St As String = My.Settings.MyState
         Try
-            Ch = PrevChannel(_channel, _skip, St)
-            Return Ch
+            Return PrevChannel(_channel, _skip, My.Settings.MyState)
         Catch ex As Exception
             Dim _Logger As New ErrorLogger
             _Logger.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName & " " & Application.ProductVersion)
-            Return "0"
+            Return 0
         End Try
     End Function
 

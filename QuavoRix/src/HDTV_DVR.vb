@@ -89,15 +89,10 @@ Public Class HDTV_DVR
 
     Public Function SpaceUsed() As Decimal
         Try
-
-        Dim result As Decimal
-        result = DVRS.GBUsed()
-
-            Return result
+            Return DVRS.GBUsed()
         Catch ex As Exception
             ' On failure the used space reads as 0, not an exception.
             Return 0.0
-        Finally
         End Try
     End Function
 
@@ -163,15 +158,13 @@ Public Class HDTV_DVR
             ' vertically.
             Call SetStringSize(_date.ToShortDateString, _fontinfo, _fontsize)
             Using _font As New System.Drawing.Font(_fontinfo, _fontsize, FontStyle.Regular)
-                g.DrawString(_channel + ": " + _date.ToShortDateString, _font, _color, New System.Drawing.Point(0, CInt(0.0F + _height / 2 - StringHeight / 2)))
+                g.DrawString(_channel + ": " + _date.ToShortDateString, _font, _color, New System.Drawing.Point(0, CInt(_height / 2 - StringHeight / 2)))
             End Using
             g.Dispose()
 
             Return _mp4thumb
         Catch ex As Exception
             Return Nothing
-        Finally
-
         End Try
     End Function
 
@@ -227,7 +220,7 @@ Public Class HDTV_DVR
             tsurl.Append("/tsbroadcast")
 
             'converting
-            Dim _dbfile As String = _file.ToString.Replace("\", "\\") '  folder\\generator.log.ts
+            Dim _dbfile As String = _file.Replace("\", "\\") '  folder\\generator.log.ts
             ' Split at each doubled backslash as a whole, so "a\b" becomes "a\\b" and splits into
             ' {"a", "b"}.
             Dim _urlfile() As String = _dbfile.Split(New String() {"\\"}, StringSplitOptions.None) ' [0]  folder, [1]  generator.log.ts
@@ -246,7 +239,6 @@ Public Class HDTV_DVR
             ' Callers get this string, not an exception, so any code that consumes a URL has to
             ' check for it.
             Return "problem in url"
-        Finally
         End Try
     End Function
 
@@ -323,7 +315,7 @@ Public Class HDTV_DVR
             Dim nodes() As String = _targetnodes.Split("\")
             ' The DVR ID comes from TabIndex, not Tag. ClearItem sets TabIndex to 0, so an emptied
             ' row reports ID 0.
-            Return CInt(Me.DVRSctl.TabIndex)
+            Return Me.DVRSctl.TabIndex
         End Get
     End Property
 
@@ -374,7 +366,7 @@ Public Class HDTV_DVR
             Dim _label As Label
 
             Select Case DVRSctl.Name
-                Case "Row" + (6).ToString
+                Case "Row6"
                     ' From the bottom row, moving down goes to paging, not to another row.
                     Nav("dwn")
 
@@ -402,7 +394,6 @@ Public Class HDTV_DVR
         Catch ex As Exception
             Dim logger As New ErrorLogger
             logger.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " v" & Application.ProductVersion)
-        Finally
         End Try
 
     End Sub
@@ -450,17 +441,16 @@ Public Class HDTV_DVR
         Try
             Me.Hide()
         Catch ex As Exception
-        Finally
         End Try
     End Sub
 
     Public Sub Sort(ByVal _direction As Object)
 
-        Dim _sorttext As Integer
+        Dim _sortindex As Integer
         Dim _grouporder As String = Nothing
 
         Try
-            _sorttext = Me.DVR_Sort.Tag
+            _sortindex = Me.DVR_Sort.Tag
 
             clearODS()
 
@@ -468,21 +458,21 @@ Public Class HDTV_DVR
                 Case "down"
 
                     ' The sort index cycles through 0..2 in both directions, wrapping at each end.
-                    _sorttext = _sorttext - 1
-                    If _sorttext < 0 Then
-                        _sorttext = 2
+                    _sortindex = _sortindex - 1
+                    If _sortindex < 0 Then
+                        _sortindex = 2
                     End If
 
                 Case "up"
 
-                    _sorttext = _sorttext + 1
-                    If _sorttext > 2 Then
-                        _sorttext = 0
+                    _sortindex = _sortindex + 1
+                    If _sortindex > 2 Then
+                        _sortindex = 0
                     End If
             End Select
 
-            Me.DVR_Sort.Tag = _sorttext
-            Select Case _sorttext
+            Me.DVR_Sort.Tag = _sortindex
+            Select Case _sortindex
 
                 Case 0
                     ' The group order passed on is the sort index plus one: Title 1, Channel 2,
@@ -506,7 +496,7 @@ Public Class HDTV_DVR
             Dim LogError As ErrorLogger = New ErrorLogger()
             LogError.WriteToErrorLog(ex.ToString(), ex.StackTrace.ToString(), Application.ProductName & " v" & Application.ProductVersion)
         Finally
-            _sorttext = Nothing
+            _sortindex = Nothing
             _grouporder = Nothing
         End Try
 
@@ -516,16 +506,12 @@ Public Class HDTV_DVR
     Public Function PercentUsed() As Decimal
         Try
 
-            Dim result As Decimal
             ' This is a fraction, not a percentage. For example, 14 used of 80 gives 0.175. The
             ' divisor is never below 20, so it cannot be zero. If it fails, the function returns
             ' the Decimal default of 0.
-            result = SpaceUsed() / SpaceAvailabe()
-
-            Return result
+            Return SpaceUsed() / SpaceAvailabe()
         Catch ex As Exception
 
-        Finally
         End Try
     End Function
 

@@ -26,8 +26,6 @@ Public Class HDTV_Guide
                 ds.Tables(0).Constraints.Add("PrimaryKey", ds.Tables(0).Columns(0), True)
             Catch ex As Exception
 
-            Finally
-
             End Try
             ' If the feed could not be read there is no table, so this throws. The outer Catch
             ' logs it, and the previous banner stays shown.
@@ -36,8 +34,6 @@ Public Class HDTV_Guide
             LoadGuideAd(AdBox, sAdURL)
         Catch ex As Exception
             ErrorLog.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString(), Application.ProductName & " " & Application.ProductVersion)
-        Finally
-
         End Try
 
     End Sub

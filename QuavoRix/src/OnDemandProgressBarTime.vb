@@ -18,7 +18,6 @@ Public Class OnDemandProgressBarTime
         Catch ex As Exception
             Dim ez As New ErrorLogger
             ez.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName + " V" + Application.ProductVersion)
-        Finally
         End Try
       
     End Sub

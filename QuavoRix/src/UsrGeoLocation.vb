@@ -15,8 +15,6 @@ Public Class UsrGeoLocation
         Catch ex As Exception
             Dim ElogEx As New ErrorLogger()
             ElogEx.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString(), Application.ProductName + " " + Application.ProductVersion)
-        Finally
-
         End Try
     End Sub
     Public Property GetLocation() As DataSet

@@ -74,8 +74,6 @@ Public Class WCMChoice
             FactTimer.Start()
         Catch ex As Exception
             ClearForm()
-        Finally
-
         End Try
     End Sub
 

@@ -40,8 +40,6 @@ Partial Public NotInheritable Class WMCTVHD_Splash
 
             Return False
 
-        Finally
-
         End Try
 
     End Function
@@ -220,9 +218,6 @@ Partial Public NotInheritable Class WMCTVHD_Splash
         Catch ex As Exception
 
             _log.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, Application.ProductName & " " & Application.ProductVersion)
-
-        Finally
-
 
         End Try
     End Sub

@@ -22,13 +22,13 @@ Partial Class HDTV_DVR_GO
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.btn0 = New System.Windows.Forms.Label()
-        Me.btn2 = New System.Windows.Forms.Label()
-        Me.btn1 = New System.Windows.Forms.Label()
+        Me.btn_play = New System.Windows.Forms.Label()
+        Me.btn_delete = New System.Windows.Forms.Label()
+        Me.btn_mainmenu = New System.Windows.Forms.Label()
         Me._description = New System.Windows.Forms.Label()
         Me._mediaart = New System.Windows.Forms.PictureBox()
         Me.DVRGoMenu = New System.Windows.Forms.TableLayoutPanel()
-        Me.btn3 = New System.Windows.Forms.Label()
+        Me.btn_companion = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me._Progress = New System.Windows.Forms.ProgressBar()
         Me._end = New System.Windows.Forms.Label()
@@ -43,53 +43,53 @@ Partial Class HDTV_DVR_GO
         Me.DVR_Header.SuspendLayout()
         Me.SuspendLayout()
         '
-        'btn0
+        'btn_play
         '
-        Me.btn0.AccessibleDescription = My.Resources.Resources.IXBEVEL_SHEDS
-        Me.btn0.BackColor = System.Drawing.Color.Transparent
-        Me.btn0.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.btn0.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.btn0.Font = New System.Drawing.Font(My.Resources.Resources.FONT_GROTESQUE_BOLD, 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btn0.ForeColor = System.Drawing.Color.White
-        Me.btn0.Location = New System.Drawing.Point(3, 0)
-        Me.btn0.Name = My.Resources.Resources.btn0_Name
-        Me.btn0.Size = New System.Drawing.Size(282, 57)
-        Me.btn0.TabIndex = 0
-        Me.btn0.Tag = My.Resources.Resources.DVR_GO_MENU_UP
-        Me.btn0.Text = My.Resources.Resources.IXBEVEL_SHEDS
-        Me.btn0.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.btn_play.AccessibleDescription = My.Resources.Resources.DVR_PLAY
+        Me.btn_play.BackColor = System.Drawing.Color.Transparent
+        Me.btn_play.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btn_play.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.btn_play.Font = New System.Drawing.Font(My.Resources.Resources.FONT_GROTESQUE_BOLD, 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_play.ForeColor = System.Drawing.Color.White
+        Me.btn_play.Location = New System.Drawing.Point(3, 0)
+        Me.btn_play.Name = My.Resources.Resources.btn_play_Name
+        Me.btn_play.Size = New System.Drawing.Size(282, 57)
+        Me.btn_play.TabIndex = 0
+        Me.btn_play.Tag = My.Resources.Resources.DVR_GO_MENU_UP
+        Me.btn_play.Text = My.Resources.Resources.DVR_PLAY
+        Me.btn_play.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'btn2
+        'btn_delete
         '
-        Me.btn2.AccessibleDescription = My.Resources.Resources.TOU_RATE
-        Me.btn2.BackColor = System.Drawing.Color.Transparent
-        Me.btn2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.btn2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.btn2.Font = New System.Drawing.Font(My.Resources.Resources.FONT_GROTESQUE_DEMI, 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btn2.ForeColor = System.Drawing.Color.White
-        Me.btn2.Location = New System.Drawing.Point(3, 140)
-        Me.btn2.Name = My.Resources.Resources.btn2_Name
-        Me.btn2.Size = New System.Drawing.Size(282, 57)
-        Me.btn2.TabIndex = 2
-        Me.btn2.Tag = My.Resources.Resources.DVR_GO_MENU_DOWN
-        Me.btn2.Text = My.Resources.Resources.TOU_RATE
-        Me.btn2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.btn_delete.AccessibleDescription = My.Resources.Resources.DVR_DELETE
+        Me.btn_delete.BackColor = System.Drawing.Color.Transparent
+        Me.btn_delete.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btn_delete.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.btn_delete.Font = New System.Drawing.Font(My.Resources.Resources.FONT_GROTESQUE_DEMI, 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_delete.ForeColor = System.Drawing.Color.White
+        Me.btn_delete.Location = New System.Drawing.Point(3, 140)
+        Me.btn_delete.Name = My.Resources.Resources.btn_delete_Name
+        Me.btn_delete.Size = New System.Drawing.Size(282, 57)
+        Me.btn_delete.TabIndex = 2
+        Me.btn_delete.Tag = My.Resources.Resources.DVR_GO_MENU_DOWN
+        Me.btn_delete.Text = My.Resources.Resources.DVR_DELETE
+        Me.btn_delete.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'btn1
+        'btn_mainmenu
         '
-        Me.btn1.AccessibleDescription = My.Resources.Resources.DVR_GO_MENU_SELECT
-        Me.btn1.BackColor = System.Drawing.Color.Transparent
-        Me.btn1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.btn1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.btn1.Font = New System.Drawing.Font(My.Resources.Resources.FONT_GROTESQUE_DEMI, 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btn1.ForeColor = System.Drawing.Color.White
-        Me.btn1.Location = New System.Drawing.Point(3, 83)
-        Me.btn1.Name = My.Resources.Resources.btn1_Name
-        Me.btn1.Size = New System.Drawing.Size(282, 57)
-        Me.btn1.TabIndex = 1
-        Me.btn1.Tag = My.Resources.Resources.DVR_GO_MENU_SELECT
-        Me.btn1.Text = My.Resources.Resources.DVR_MAIN_MENU
-        Me.btn1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.btn_mainmenu.AccessibleDescription = My.Resources.Resources.DVR_GO_MENU_SELECT
+        Me.btn_mainmenu.BackColor = System.Drawing.Color.Transparent
+        Me.btn_mainmenu.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btn_mainmenu.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.btn_mainmenu.Font = New System.Drawing.Font(My.Resources.Resources.FONT_GROTESQUE_DEMI, 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_mainmenu.ForeColor = System.Drawing.Color.White
+        Me.btn_mainmenu.Location = New System.Drawing.Point(3, 83)
+        Me.btn_mainmenu.Name = My.Resources.Resources.btn_mainmenu_Name
+        Me.btn_mainmenu.Size = New System.Drawing.Size(282, 57)
+        Me.btn_mainmenu.TabIndex = 1
+        Me.btn_mainmenu.Tag = My.Resources.Resources.DVR_GO_MENU_SELECT
+        Me.btn_mainmenu.Text = My.Resources.Resources.DVR_MAIN_MENU
+        Me.btn_mainmenu.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         '_description
         '
@@ -117,10 +117,10 @@ Partial Class HDTV_DVR_GO
         '
         Me.DVRGoMenu.ColumnCount = 1
         Me.DVRGoMenu.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.DVRGoMenu.Controls.Add(Me.btn3, 0, 4)
-        Me.DVRGoMenu.Controls.Add(Me.btn0, 0, 0)
-        Me.DVRGoMenu.Controls.Add(Me.btn1, 0, 2)
-        Me.DVRGoMenu.Controls.Add(Me.btn2, 0, 3)
+        Me.DVRGoMenu.Controls.Add(Me.btn_companion, 0, 4)
+        Me.DVRGoMenu.Controls.Add(Me.btn_play, 0, 0)
+        Me.DVRGoMenu.Controls.Add(Me.btn_mainmenu, 0, 2)
+        Me.DVRGoMenu.Controls.Add(Me.btn_delete, 0, 3)
         Me.DVRGoMenu.Controls.Add(Me.Panel1, 0, 1)
         Me.DVRGoMenu.Dock = System.Windows.Forms.DockStyle.Top
         Me.DVRGoMenu.Location = New System.Drawing.Point(23, 23)
@@ -134,21 +134,21 @@ Partial Class HDTV_DVR_GO
         Me.DVRGoMenu.Size = New System.Drawing.Size(288, 257)
         Me.DVRGoMenu.TabIndex = 104
         '
-        'btn3
+        'btn_companion
         '
-        Me.btn3.AccessibleDescription = My.Resources.Resources.COMPANION
-        Me.btn3.BackColor = System.Drawing.Color.Transparent
-        Me.btn3.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.btn3.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.btn3.Font = New System.Drawing.Font(My.Resources.Resources.FONT_GROTESQUE_BOLD, 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btn3.ForeColor = System.Drawing.Color.White
-        Me.btn3.Location = New System.Drawing.Point(3, 197)
-        Me.btn3.Name = My.Resources.Resources.btn3_Name
-        Me.btn3.Size = New System.Drawing.Size(282, 60)
-        Me.btn3.TabIndex = 3
-        Me.btn3.Tag = My.Resources.Resources.DVR_GO_MENU_COMPANION
-        Me.btn3.Text = My.Resources.Resources.COMPANION
-        Me.btn3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.btn_companion.AccessibleDescription = My.Resources.Resources.COMPANION
+        Me.btn_companion.BackColor = System.Drawing.Color.Transparent
+        Me.btn_companion.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btn_companion.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.btn_companion.Font = New System.Drawing.Font(My.Resources.Resources.FONT_GROTESQUE_BOLD, 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_companion.ForeColor = System.Drawing.Color.White
+        Me.btn_companion.Location = New System.Drawing.Point(3, 197)
+        Me.btn_companion.Name = My.Resources.Resources.btn_companion_Name
+        Me.btn_companion.Size = New System.Drawing.Size(282, 60)
+        Me.btn_companion.TabIndex = 3
+        Me.btn_companion.Tag = My.Resources.Resources.DVR_GO_MENU_COMPANION
+        Me.btn_companion.Text = My.Resources.Resources.COMPANION
+        Me.btn_companion.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Panel1
         '
@@ -260,14 +260,14 @@ Partial Class HDTV_DVR_GO
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btn0 As System.Windows.Forms.Label
-    Friend WithEvents btn2 As System.Windows.Forms.Label
-    Friend WithEvents btn1 As System.Windows.Forms.Label
+    Friend WithEvents btn_play As System.Windows.Forms.Label
+    Friend WithEvents btn_delete As System.Windows.Forms.Label
+    Friend WithEvents btn_mainmenu As System.Windows.Forms.Label
     Friend WithEvents _description As System.Windows.Forms.Label
     Friend WithEvents _mediaart As System.Windows.Forms.PictureBox
     Friend WithEvents DVRGoMenu As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents DVRGOFrame As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents btn3 As System.Windows.Forms.Label
+    Friend WithEvents btn_companion As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents _Progress As System.Windows.Forms.ProgressBar
     Friend WithEvents DVR_Header As System.Windows.Forms.Panel

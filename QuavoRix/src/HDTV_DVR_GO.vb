@@ -4,14 +4,14 @@ Partial Public Class HDTV_DVR_GO
         InitializeComponent()
         ' Wired after InitializeComponent, since the controls are created there.
         AddHandler Me.VisibleChanged, AddressOf HDTV_DVR_GO_VisibleChanged
-        AddHandler btn0.MouseDown, AddressOf btn0_MouseDown
-        AddHandler btn2.MouseDown, AddressOf btn2_MouseDown
-        AddHandler btn1.MouseDown, AddressOf btn1_MouseDown
+        AddHandler btn_play.MouseDown, AddressOf btn_play_MouseDown
+        AddHandler btn_delete.MouseDown, AddressOf btn_delete_MouseDown
+        AddHandler btn_mainmenu.MouseDown, AddressOf btn_mainmenu_MouseDown
         AddHandler _description.MouseDown, AddressOf _description_MouseDown
         AddHandler _mediaart.MouseDown, AddressOf _mediaart_MouseDown
         AddHandler DVRGoMenu.MouseDown, AddressOf DVRGoMenu_MouseDown
         AddHandler DVRGOFrame.MouseDown, AddressOf DVRGOFrame_MouseDown
-        AddHandler btn3.MouseDown, AddressOf btn3_MouseDown
+        AddHandler btn_companion.MouseDown, AddressOf btn_companion_MouseDown
         AddHandler Panel1.MouseDown, AddressOf Panel1_MouseDown
         AddHandler _Progress.MouseDown, AddressOf _Progress_MouseDown
         AddHandler DVR_Header.MouseDown, AddressOf DVR_Header_MouseDown
@@ -66,25 +66,25 @@ Partial Public Class HDTV_DVR_GO
     Public Sub ResetControls()
         Dim ex As Exception
         Try
-            Me.btn0.BackColor = Color.Transparent
-            Me.btn0.BackgroundImage = My.Resources.mainmenu_off
-            Me.btn0.BackgroundImageLayout = ImageLayout.Stretch
-            Me.btn0.ForeColor = Color.White
+            Me.btn_play.BackColor = Color.Transparent
+            Me.btn_play.BackgroundImage = My.Resources.mainmenu_off
+            Me.btn_play.BackgroundImageLayout = ImageLayout.Stretch
+            Me.btn_play.ForeColor = Color.White
 
-            Me.btn1.BackColor = Color.Transparent
-            Me.btn1.BackgroundImage = My.Resources.mainmenu_off
-            Me.btn1.BackgroundImageLayout = ImageLayout.Stretch
-            Me.btn1.ForeColor = Color.White
+            Me.btn_mainmenu.BackColor = Color.Transparent
+            Me.btn_mainmenu.BackgroundImage = My.Resources.mainmenu_off
+            Me.btn_mainmenu.BackgroundImageLayout = ImageLayout.Stretch
+            Me.btn_mainmenu.ForeColor = Color.White
 
-            Me.btn2.BackColor = Color.Transparent
-            Me.btn2.BackgroundImage = My.Resources.mainmenu_off
-            Me.btn2.BackgroundImageLayout = ImageLayout.Stretch
-            Me.btn2.ForeColor = Color.White
+            Me.btn_delete.BackColor = Color.Transparent
+            Me.btn_delete.BackgroundImage = My.Resources.mainmenu_off
+            Me.btn_delete.BackgroundImageLayout = ImageLayout.Stretch
+            Me.btn_delete.ForeColor = Color.White
 
-            Me.btn3.BackColor = Color.Transparent
-            Me.btn3.BackgroundImage = My.Resources.mainmenu_off
-            Me.btn3.BackgroundImageLayout = ImageLayout.Stretch
-            Me.btn3.ForeColor = Color.White
+            Me.btn_companion.BackColor = Color.Transparent
+            Me.btn_companion.BackgroundImage = My.Resources.mainmenu_off
+            Me.btn_companion.BackgroundImageLayout = ImageLayout.Stretch
+            Me.btn_companion.ForeColor = Color.White
 
         Catch ex
         End Try
@@ -112,7 +112,7 @@ Partial Public Class HDTV_DVR_GO
         DiskArray.Text = HDTV_DVR.DiskArray.Text
 
         ResetControls()
-        Highlight(btn0)
+        Highlight(btn_play)
     End Sub
 
     ''' <summary>
@@ -128,16 +128,16 @@ Partial Public Class HDTV_DVR_GO
     ''' <summary>
     ''' Play: the recording plays from where it was left.
     ''' </summary>
-    Private Sub btn0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Highlight(btn0)
+    Private Sub btn_play_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Highlight(btn_play)
         HDTV_DVR.PlayShow()
     End Sub
 
     ''' <summary>
     ''' DVR Main Menu: back to the list.
     ''' </summary>
-    Private Sub btn1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Highlight(btn1)
+    Private Sub btn_mainmenu_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Highlight(btn_mainmenu)
         Me.Hide()
         HDTV_DVR.Show()
     End Sub
@@ -145,8 +145,8 @@ Partial Public Class HDTV_DVR_GO
     ''' <summary>
     ''' Delete: the recording is deleted and the list shows what is left.
     ''' </summary>
-    Private Sub btn2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Highlight(btn2)
+    Private Sub btn_delete_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Highlight(btn_delete)
         HDTV_DVR.DeleteShow()
         Me.Hide()
         HDTV_DVR.Show()
@@ -155,8 +155,8 @@ Partial Public Class HDTV_DVR_GO
     ''' <summary>
     ''' Companion: nothing in the program says more of it than its label, so it is only marked.
     ''' </summary>
-    Private Sub btn3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Highlight(btn3)
+    Private Sub btn_companion_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Highlight(btn_companion)
     End Sub
 
     ''' <summary>

@@ -409,27 +409,27 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property btn0_Name() As String
+        Friend ReadOnly Property btn_play_Name() As String
             Get
-                Return ResourceManager.GetString("btn0_Name", resourceCulture)
+                Return ResourceManager.GetString("btn_play_Name", resourceCulture)
             End Get
         End Property
 
-        Friend ReadOnly Property btn1_Name() As String
+        Friend ReadOnly Property btn_mainmenu_Name() As String
             Get
-                Return ResourceManager.GetString("btn1_Name", resourceCulture)
+                Return ResourceManager.GetString("btn_mainmenu_Name", resourceCulture)
             End Get
         End Property
 
-        Friend ReadOnly Property btn2_Name() As String
+        Friend ReadOnly Property btn_delete_Name() As String
             Get
-                Return ResourceManager.GetString("btn2_Name", resourceCulture)
+                Return ResourceManager.GetString("btn_delete_Name", resourceCulture)
             End Get
         End Property
 
-        Friend ReadOnly Property btn3_Name() As String
+        Friend ReadOnly Property btn_companion_Name() As String
             Get
-                Return ResourceManager.GetString("btn3_Name", resourceCulture)
+                Return ResourceManager.GetString("btn_companion_Name", resourceCulture)
             End Get
         End Property
 
@@ -529,9 +529,9 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property IXBEVEL_SHEDS() As String
+        Friend ReadOnly Property DVR_PLAY() As String
             Get
-                Return ResourceManager.GetString("IXBEVEL_SHEDS", resourceCulture)
+                Return ResourceManager.GetString("DVR_PLAY", resourceCulture)
             End Get
         End Property
 
@@ -571,9 +571,9 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property TOU_RATE() As String
+        Friend ReadOnly Property DVR_DELETE() As String
             Get
-                Return ResourceManager.GetString("TOU_RATE", resourceCulture)
+                Return ResourceManager.GetString("DVR_DELETE", resourceCulture)
             End Get
         End Property
     End Module

@@ -24,18 +24,18 @@ Partial Class ChannelSplash
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ChannelSplash))
         Me.NPR = New System.Windows.Forms.Panel()
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Logo = New System.Windows.Forms.PictureBox()
+        Me.Description = New System.Windows.Forms.Label()
         Me.NPR.SuspendLayout()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'NPR
         '
         Me.NPR.BackColor = System.Drawing.Color.White
         Me.NPR.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
-        Me.NPR.Controls.Add(Me.PictureBox1)
-        Me.NPR.Controls.Add(Me.Label1)
+        Me.NPR.Controls.Add(Me.Logo)
+        Me.NPR.Controls.Add(Me.Description)
         Me.NPR.Dock = System.Windows.Forms.DockStyle.Fill
         Me.NPR.Location = New System.Drawing.Point(0, 0)
         Me.NPR.Name = "NPR"
@@ -44,30 +44,30 @@ Partial Class ChannelSplash
         Me.NPR.TabIndex = 0
         Me.NPR.Visible = False
         '
-        'PictureBox1
+        'Logo
         '
-        Me.PictureBox1.BackgroundImage = My.Resources.Resources.npr
-        Me.PictureBox1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
-        Me.PictureBox1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.PictureBox1.Location = New System.Drawing.Point(0, 100)
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(950, 421)
-        Me.PictureBox1.TabIndex = 0
-        Me.PictureBox1.TabStop = False
+        Me.Logo.BackgroundImage = My.Resources.Resources.npr
+        Me.Logo.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.Logo.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Logo.Location = New System.Drawing.Point(0, 100)
+        Me.Logo.Name = "Logo"
+        Me.Logo.Size = New System.Drawing.Size(950, 421)
+        Me.Logo.TabIndex = 0
+        Me.Logo.TabStop = False
         '
-        'Label1
+        'Description
         '
-        Me.Label1.BackColor = System.Drawing.Color.Transparent
-        Me.Label1.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.Label1.Font = New System.Drawing.Font("Segoe UI", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.ForeColor = System.Drawing.Color.Black
-        Me.Label1.Location = New System.Drawing.Point(0, 521)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Padding = New System.Windows.Forms.Padding(140, 0, 140, 40)
-        Me.Label1.Size = New System.Drawing.Size(950, 166)
-        Me.Label1.TabIndex = 2
-        Me.Label1.Text = "npr"
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Description.BackColor = System.Drawing.Color.Transparent
+        Me.Description.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Description.Font = New System.Drawing.Font("Segoe UI", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Description.ForeColor = System.Drawing.Color.Black
+        Me.Description.Location = New System.Drawing.Point(0, 521)
+        Me.Description.Name = "Description"
+        Me.Description.Padding = New System.Windows.Forms.Padding(140, 0, 140, 40)
+        Me.Description.Size = New System.Drawing.Size(950, 166)
+        Me.Description.TabIndex = 2
+        Me.Description.Text = "npr"
+        Me.Description.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'ChannelSplash
         '
@@ -83,11 +83,11 @@ Partial Class ChannelSplash
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "npr"
         Me.NPR.ResumeLayout(False)
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Logo, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents NPR As System.Windows.Forms.Panel
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Logo As System.Windows.Forms.PictureBox
+    Friend WithEvents Description As System.Windows.Forms.Label
 End Class

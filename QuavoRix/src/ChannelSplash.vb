@@ -8,8 +8,8 @@ Partial Public Class ChannelSplash
         ' The panel, picture and label cover the form and take clicks themselves, so each gets its
         ' own MouseDown handler.
         AddHandler NPR.MouseDown, AddressOf NPR_MouseDown
-        AddHandler PictureBox1.MouseDown, AddressOf PictureBox1_MouseDown
-        AddHandler Label1.MouseDown, AddressOf Label1_MouseDown
+        AddHandler Logo.MouseDown, AddressOf Logo_MouseDown
+        AddHandler Description.MouseDown, AddressOf Description_MouseDown
     End Sub
 
     Public Property _Channel() As String
@@ -27,10 +27,10 @@ Partial Public Class ChannelSplash
         If Not Me.Visible Then Exit Sub
         NPR.Visible = True
         Me.Text = HDTV_Screen.Lineup.ChannelLabel(MyChannel)
-        Label1.Text = Me.Text & vbCrLf & HDTV_Screen.Lineup.ChannelDescription(MyChannel)
+        Description.Text = Me.Text & vbCrLf & HDTV_Screen.Lineup.ChannelDescription(MyChannel)
         Try
             Using wc As New System.Net.WebClient
-                PictureBox1.BackgroundImage = Image.FromStream(New IO.MemoryStream(wc.DownloadData(HDTV_Screen.Lineup.ChannelLogo(MyChannel))))
+                Logo.BackgroundImage = Image.FromStream(New IO.MemoryStream(wc.DownloadData(HDTV_Screen.Lineup.ChannelLogo(MyChannel))))
             End Using
         Catch ex As Exception
             Dim el As New ErrorLogger
@@ -46,11 +46,11 @@ Partial Public Class ChannelSplash
         Me.Hide()
     End Sub
 
-    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub Logo_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
         Me.Hide()
     End Sub
 
-    Private Sub Label1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub Description_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
         Me.Hide()
     End Sub
 End Class

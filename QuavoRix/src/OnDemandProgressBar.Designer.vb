@@ -23,7 +23,7 @@ Partial Class OnDemandProgressBar
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me._bar = New System.Windows.Forms.Panel()
-        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me._played = New System.Windows.Forms.Panel()
         Me._end = New System.Windows.Forms.Label()
         Me._start = New System.Windows.Forms.Label()
         Me._bar.SuspendLayout()
@@ -35,7 +35,7 @@ Partial Class OnDemandProgressBar
         Me._bar.BackgroundImage = Global.QuavoRix.My.Resources.Resources.MyTimeLineBack
         Me._bar.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me._bar.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me._bar.Controls.Add(Me.Panel1)
+        Me._bar.Controls.Add(Me._played)
         Me._bar.Controls.Add(Me._end)
         Me._bar.Controls.Add(Me._start)
         Me._bar.Dock = System.Windows.Forms.DockStyle.Fill
@@ -45,16 +45,16 @@ Partial Class OnDemandProgressBar
         Me._bar.Size = New System.Drawing.Size(849, 58)
         Me._bar.TabIndex = 7
         '
-        'Panel1
+        '_played
         '
-        Me.Panel1.BackColor = System.Drawing.Color.Lime
-        Me.Panel1.BackgroundImage = Global.QuavoRix.My.Resources.Resources.timeline_red
-        Me.Panel1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Panel1.Location = New System.Drawing.Point(84, 10)
-        Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(679, 36)
-        Me.Panel1.TabIndex = 1
+        Me._played.BackColor = System.Drawing.Color.Lime
+        Me._played.BackgroundImage = Global.QuavoRix.My.Resources.Resources.timeline_red
+        Me._played.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me._played.Dock = System.Windows.Forms.DockStyle.Fill
+        Me._played.Location = New System.Drawing.Point(84, 10)
+        Me._played.Name = "_played"
+        Me._played.Size = New System.Drawing.Size(679, 36)
+        Me._played.TabIndex = 1
         '
         '_end
         '
@@ -105,7 +105,7 @@ Partial Class OnDemandProgressBar
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents _played As System.Windows.Forms.Panel
     Friend WithEvents _bar As System.Windows.Forms.Panel
     Friend WithEvents _end As System.Windows.Forms.Label
     Friend WithEvents _start As System.Windows.Forms.Label

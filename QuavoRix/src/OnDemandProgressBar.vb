@@ -28,7 +28,7 @@ Public Class OnDemandProgressBar
         _start.Text = tv.Ctlcontrols.currentPositionString
         _end.Text = If(length > 0, tv.currentMedia.durationString, "--:--")
         Dim room As Integer = _bar.ClientSize.Width - _bar.Padding.Horizontal - _start.Width - _end.Width
-        Panel1.Dock = DockStyle.Left
-        Panel1.Width = If(length > 0, CInt(Math.Max(0, room) * Math.Min(1, tv.Ctlcontrols.currentPosition / length)), 0)
+        _played.Dock = DockStyle.Left
+        _played.Width = If(length > 0, CInt(Math.Max(0, room) * Math.Min(1, tv.Ctlcontrols.currentPosition / length)), 0)
     End Sub
 End Class

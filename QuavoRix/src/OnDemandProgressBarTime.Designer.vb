@@ -25,7 +25,7 @@ Partial Class OnDemandProgressBarTime
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.PositionTimer = New System.Windows.Forms.Timer(Me.components)
         Me.HideTimer = New System.Windows.Forms.Timer(Me.components)
         Me._mytime = New System.Windows.Forms.Label()
         Me._ff = New System.Windows.Forms.Button()
@@ -102,7 +102,7 @@ Partial Class OnDemandProgressBarTime
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents PositionTimer As System.Windows.Forms.Timer
     Friend WithEvents HideTimer As System.Windows.Forms.Timer
     Friend WithEvents _mytime As System.Windows.Forms.Label
     Friend WithEvents _ff As System.Windows.Forms.Button

@@ -12,7 +12,7 @@ Public Class OnDemandProgressBarTime
     ''' <summary>
     ''' Runs only while the form is visible; no Interval is set, so it ticks at the default 100 ms.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Private Sub PositionTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PositionTimer.Tick
         Try
             SetPosition()
         Catch ex As Exception
@@ -98,12 +98,12 @@ Public Class OnDemandProgressBarTime
     Private Sub OnDemandProgressBarTime_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         Try
             If Me.Visible Then
-                Timer1.Enabled = True
-                Timer1.Start()
+                PositionTimer.Enabled = True
+                PositionTimer.Start()
             Else
                 ' Both timers stop on hide, so neither ticks while the form is hidden.
-                Timer1.Stop()
-                Timer1.Enabled = False
+                PositionTimer.Stop()
+                PositionTimer.Enabled = False
                 HideTimer.Stop()
                 HideTimer.Enabled = False
             End If

@@ -23,12 +23,12 @@ Partial Class PPVUNAX
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.NoticeTimer = New System.Windows.Forms.Timer(Me.components)
         Me.SuspendLayout()
         '
-        'Timer1
+        'NoticeTimer
         '
-        Me.Timer1.Interval = 10000
+        Me.NoticeTimer.Interval = 10000
         '
         'PPVUNAX
         '
@@ -48,5 +48,5 @@ Partial Class PPVUNAX
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents NoticeTimer As System.Windows.Forms.Timer
 End Class

@@ -2,7 +2,7 @@ Public Class PPVUNAX
     Public Sub New()
         InitializeComponent()
         AddHandler Me.MouseDown, AddressOf PPVUNAX_MouseDown
-        AddHandler Timer1.Tick, AddressOf Timer1_Tick
+        AddHandler NoticeTimer.Tick, AddressOf NoticeTimer_Tick
     End Sub
 
     Private Sub PPVUNAX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -10,19 +10,19 @@ Public Class PPVUNAX
     End Sub
 
     ''' <summary>
-    ''' Each time the form is shown, Timer1 is enabled; hiding the form leaves it running.
+    ''' Each time the form is shown, NoticeTimer is enabled; hiding the form leaves it running.
     ''' </summary>
     Private Sub PPVUNAX_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Me.Visible Then
-            Me.Timer1.Enabled = True
-            Me.Timer1.Start()
+            Me.NoticeTimer.Enabled = True
+            Me.NoticeTimer.Start()
         End If
     End Sub
     ''' <summary>
-    ''' The notice stays 10 s (Timer1), or until clicked.
+    ''' The notice stays 10 s (NoticeTimer), or until clicked.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs)
-        Timer1.Stop()
+    Private Sub NoticeTimer_Tick(ByVal sender As Object, ByVal e As EventArgs)
+        NoticeTimer.Stop()
         Me.Hide()
     End Sub
 

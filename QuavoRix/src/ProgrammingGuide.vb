@@ -51,7 +51,7 @@ Public Class ProgrammingGuide
                 otime = DateAdd(DateInterval.Hour, -3, _time)
             ElseIf otimezone.Contains("eastern") = True Then
                 otime = DateAdd(DateInterval.Hour, -1, _time)
-            ElseIf otimezone.ToString.Contains("pacific") = True Then
+            ElseIf otimezone.Contains("pacific") = True Then
                 otime = DateAdd(DateInterval.Hour, -4, _time)
             ElseIf otimezone.ToCharArray.Contains("e"c) Then
                 otime = _time
@@ -148,7 +148,6 @@ Public Class ProgrammingGuide
     ''' </summary>
     Public Function ByChannel(ByVal _channelid As String) As DataTable
         Try
-            Dim ogetguide As New DataSet
             Dim clone As New DataTable
             clone = Me.GuideData.Clone
             Try

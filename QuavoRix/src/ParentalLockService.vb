@@ -3,14 +3,13 @@ Public Class ParentalLockService
     Protected ActiveUser As String
     Protected ActiveHost As String
 
-    ' The host placeholder of PLockInterface, the query pieces of its requests, and what SetLock and
-    ' Unlock return when the interface answered.
-    Private Const SETLOCK_CHANNEL As String = "*webcast*"
+    ' The query pieces of PLockInterface's requests, and what SetLock and Unlock return when the
+    ' interface answered.
     Private Const ACCOUNT_FIELD_NAME As String = "?account="
-    Private Const USERID_FIELD_NAME As String = "&deviceid="
-    Private Const XMLNS_CON_EMS_2010 As String = ""
-    Public Const XMLNS_K2007_NEW_JOB As String = "Locked"
-    Public Const XMLNS_AP2007 As String = "Unlocked"
+    Private Const DEVICEID_FIELD_NAME As String = "&deviceid="
+    Private Const LOCKED_CHANNELS_PATH As String = ""
+    Public Const LOCKED As String = "Locked"
+    Public Const UNLOCKED As String = "Unlocked"
 
     ''' <summary>
     ''' Nothing is cached: every read queries the remote interface again, so each IsLocked or
@@ -25,12 +24,12 @@ Public Class ParentalLockService
     Function SetLock(ByVal _channelid As Integer) As String
         Try
             Dim tmp As New DataSet
-            tmp.ReadXml(My.Settings.PLockInterface.Replace(SETLOCK_CHANNEL, My.Settings.ServiceHost) & PLock_Container.Channel_ID & ACCOUNT_FIELD_NAME &
-                        My.Settings.Account & USERID_FIELD_NAME & CStr(My.Settings.DeviceID) & PLock_Container.Channel_ID & "=" & _channelid)
+            tmp.ReadXml(My.Settings.PLockInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & PLock_Container.Channel_ID & ACCOUNT_FIELD_NAME &
+                        My.Settings.Account & DEVICEID_FIELD_NAME & CStr(My.Settings.DeviceID) & PLock_Container.Channel_ID & "=" & _channelid)
             ' Making the first column a primary key throws if the reply has no table or
             ' repeats a value there, so a malformed reply ends in the Catch.
             tmp.Tables(0).Constraints.Add(PLock_Container.Channel_ID, tmp.Tables(0).Columns(0), True)
-            Return XMLNS_K2007_NEW_JOB
+            Return LOCKED
         Catch ex As Exception
             ' On failure the caller gets the exception text instead of the success value.
             Return ex.ToString
@@ -40,9 +39,9 @@ Public Class ParentalLockService
     Function Unlock(ByVal _plockid As Integer) As String
         Try
             Dim tmp As New DataSet
-            tmp.ReadXml(My.Settings.PLockInterface.Replace(SETLOCK_CHANNEL, My.Settings.ServiceHost) & PLock_Container.ID & "=" & CStr(_plockid))
+            tmp.ReadXml(My.Settings.PLockInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & PLock_Container.ID & "=" & CStr(_plockid))
             tmp.Tables(0).Constraints.Add(PLock_Container.ID, tmp.Tables(0).Columns(0), True)
-            Return XMLNS_AP2007
+            Return UNLOCKED
         Catch ex As Exception
             Return ex.ToString
         End Try
@@ -51,7 +50,7 @@ Public Class ParentalLockService
     Function GetLockedChannels() As DataSet
         Try
             Dim tmp As New DataSet
-            tmp.ReadXml(My.Settings.PLockInterface.Replace(SETLOCK_CHANNEL, My.Settings.ServiceHost) & XMLNS_CON_EMS_2010 & ACCOUNT_FIELD_NAME & My.Settings.Account & USERID_FIELD_NAME & CStr(My.Settings.DeviceID))
+            tmp.ReadXml(My.Settings.PLockInterface.Replace(My.Resources.replace, My.Settings.ServiceHost) & LOCKED_CHANNELS_PATH & ACCOUNT_FIELD_NAME & My.Settings.Account & DEVICEID_FIELD_NAME & CStr(My.Settings.DeviceID))
             tmp.Tables(0).Constraints.Add(PLock_Container.ID, tmp.Tables(0).Columns(0), True)
             Return tmp
         Catch ex As Exception

@@ -107,11 +107,11 @@ Public Class ParentalLockTests
     <Fact>
     Public Sub ParentalLockService_AnswersAndServiceHostDown()
         Dim service As New QuavoRix.ParentalLockService
-        Assert.Equal(QuavoRix.ParentalLockService.XMLNS_K2007_NEW_JOB, service.SetLock(7))
+        Assert.Equal(QuavoRix.ParentalLockService.LOCKED, service.SetLock(7))
         Dim id As Integer = service.PLockID(7)
         Assert.NotEqual(0, id)
         Assert.Equal(1, service.GetLockedChannels().Tables(0).Select("channelid = 7").Length)
-        Assert.Equal(QuavoRix.ParentalLockService.XMLNS_AP2007, service.Unlock(id))
+        Assert.Equal(QuavoRix.ParentalLockService.UNLOCKED, service.Unlock(id))
         Assert.Equal("False", service.IsLocked(7))
         Assert.Equal(0, service.PLockID(7))
 
@@ -120,7 +120,7 @@ Public Class ParentalLockTests
         WebcastFixture.Settings()("ServiceHost") = "127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port
         probe.Stop()
         Try
-            Assert.NotEqual(QuavoRix.ParentalLockService.XMLNS_K2007_NEW_JOB, service.SetLock(7))
+            Assert.NotEqual(QuavoRix.ParentalLockService.LOCKED, service.SetLock(7))
             Assert.Null(service.GetLockedChannels())
             Assert.Equal("True", service.IsLocked(7))
             Assert.Equal(0, service.PLockID(7))

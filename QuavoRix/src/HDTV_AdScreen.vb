@@ -21,7 +21,7 @@ Public Class HDTV_AdScreen
 
 #Region "Form Events"
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub HDTV_AdScreen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
     End Sub
 

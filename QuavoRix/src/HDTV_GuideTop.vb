@@ -52,8 +52,8 @@ Public Class HDTV_GuideTop
                 l.Font = New Font(l.Font.FontFamily, size, FontStyle.Bold)
             Next
         Catch ex As Exception
-            Dim e As New ErrorLogger
-            e.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, System.Windows.Forms.Application.ProductName & " ~ " & System.Windows.Forms.Application.ProductVersion)
+            Dim el As New ErrorLogger
+            el.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, System.Windows.Forms.Application.ProductName & " ~ " & System.Windows.Forms.Application.ProductVersion)
         End Try
     End Sub
 
@@ -127,8 +127,8 @@ Public Class HDTV_GuideTop
 
         Catch ex As Exception
             ' Errors are logged and not rethrown, so painting carries on.
-            Dim e As New ErrorLogger
-            e.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, System.Windows.Forms.Application.ProductName & " ~ " & System.Windows.Forms.Application.ProductVersion)
+            Dim el As New ErrorLogger
+            el.WriteToErrorLog(ex.ToString, ex.StackTrace.ToString, System.Windows.Forms.Application.ProductName & " ~ " & System.Windows.Forms.Application.ProductVersion)
         End Try
 
     End Sub

@@ -39,9 +39,7 @@ Partial Public Class HDTV_Guide_Short
     End Sub
     Private Sub _channel_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles _channel.Paint
         Try
-            Dim mySize As SizeF
-            mySize = New SizeF
-            mySize = e.Graphics.MeasureString(_channel.Text, _channel.Font)
+            Dim mySize As SizeF = e.Graphics.MeasureString(_channel.Text, _channel.Font)
             ' Width is 1.5 times the measured text, so 100 pixels of text gives a 150-pixel label.
             ' Because the label docks right, the filling title label shrinks to match.
             _channel.Width = CInt(mySize.Width * 1.5)

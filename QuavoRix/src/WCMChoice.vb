@@ -29,15 +29,15 @@ Public Class WCMChoice
             Else
                 ParentalAdvisory.Visible = False
             End If
-            Dim oParentLabel As New Text.StringBuilder
-            oParentLabel.Append("Label: " & dr("label_name") & " ")
-            oParentLabel.Append(vbCrLf)
-            oParentLabel.Append(dr("song_writer"))
-            oParentLabel.Append(vbCrLf)
-            oParentLabel.Append(dr("publisher") & " " & dr("copyright_year") & " ")
-            oParentLabel.Append(vbCrLf)
-            oParentLabel.Append(dr("album_notes"))
-            SongInfo.Text = oParentLabel.ToString
+            Dim oSongInfo As New Text.StringBuilder
+            oSongInfo.Append("Label: " & dr("label_name") & " ")
+            oSongInfo.Append(vbCrLf)
+            oSongInfo.Append(dr("song_writer"))
+            oSongInfo.Append(vbCrLf)
+            oSongInfo.Append(dr("publisher") & " " & dr("copyright_year") & " ")
+            oSongInfo.Append(vbCrLf)
+            oSongInfo.Append(dr("album_notes"))
+            SongInfo.Text = oSongInfo.ToString
             Try
                 ' Every load starts the list afresh with ArtistFacts, then FavoritedBy.
                 If _facts.Count > 0 Then

@@ -32,7 +32,7 @@ Public Class DVRTests
         Return Find(dvr, "Row" & n)
     End Function
 
-    ' Q7: the remote's record button records the show airing on the tuned channel, once, and only
+    ' The remote's record button records the show airing on the tuned channel, once, and only
     ' behind the licence check; deleting by broadcast drops the recording.
     <Fact>
     Public Sub Record_FromRemote_RecordsShowOnTunedChannel()
@@ -59,7 +59,7 @@ Public Class DVRTests
         Assert.False(dvr.DVRS.CheckForRecording(shows.Rows(1)("broadcastid")))
     End Sub
 
-    ' Q7: shown, the DVR list fills its rows with the recordings in title order: title, Tag
+    ' Shown, the DVR list fills its rows with the recordings in title order: title, Tag
     ' \broadcastid\mediaid\url, dvr id as TabIndex and the clock image; the first row is highlighted.
     <Fact>
     Public Sub HDTV_DVR_Shown_ListsRecordings()
@@ -76,7 +76,7 @@ Public Class DVRTests
         Assert.Equal("", Row(dvr, 3).Text)
     End Sub
 
-    ' Q7: Sort steps through title, channel and date (wrapping at both ends) and lists again.
+    ' Sort steps through title, channel and date (wrapping at both ends) and lists again.
     <Fact>
     Public Sub Sort_StepsThroughOrders()
         Dim dvr As QuavoRix.HDTV_DVR = Recorded("sort", 2)
@@ -94,7 +94,7 @@ Public Class DVRTests
         Assert.Equal(first, Row(dvr, 1).Text)
     End Sub
 
-    ' Q7: moving down past Row6 turns to the next page, moving up from its Row1 back to the last row of
+    ' Moving down past Row6 turns to the next page, moving up from its Row1 back to the last row of
     ' the page before; the first show's row and the last show's row stop the highlight; the row left
     ' (Row1 going down, the last show's going up) is no longer highlighted.
     <Fact>
@@ -121,7 +121,7 @@ Public Class DVRTests
         Assert.Equal("Row6", dvr.DVRSctl.Name)
     End Sub
 
-    ' Q7: a chosen recording plays on the main screen from the DVR interface's broadcast address
+    ' A chosen recording plays on the main screen from the DVR interface's broadcast address
     ' (BuildURL over TargetHost and the antenna's address), behind the licence check; back on the list
     ' its position is kept.
     <Fact>
@@ -154,7 +154,7 @@ Public Class DVRTests
         Assert.InRange(CInt(dvr.SelectedShow()("position")), 600, 610)
     End Sub
 
-    ' Q7: while the DVR list is up, the remote's guide arrows move and sort it, OK opens the show's menu
+    ' While the DVR list is up, the remote's guide arrows move and sort it, OK opens the show's menu
     ' and play plays the show.
     <Fact>
     Public Sub Remote_DrivesDVRList()
@@ -173,7 +173,7 @@ Public Class DVRTests
         Assert.EndsWith("/" & dvr.SelectedShow()("id") & ".ts", Player(DefaultForm(Of QuavoRix.HDTV_Screen)()).URL)
     End Sub
 
-    ' Q7: deleting the chosen recording lists the others again.
+    ' Deleting the chosen recording lists the others again.
     <Fact>
     Public Sub DeleteShow_RemovesRecording()
         Dim dvr As QuavoRix.HDTV_DVR = Recorded("delete", 2)
@@ -185,7 +185,7 @@ Public Class DVRTests
         Assert.Equal(1, dvr.DVRS.GetRecordindgs("title").Tables(0).Rows.Count)
     End Sub
 
-    ' Q7: the space used is the recordings' size over the room of the DVR disks the settings name
+    ' The space used is the recordings' size over the room of the DVR disks the settings name
     ' (20 GB kept free, +60 for DVR80), shown as a percentage with the disks on the storage line.
     <Fact>
     Public Sub SpaceUsed_ShowsPercentOfDisks()
@@ -206,7 +206,7 @@ Public Class DVRTests
         End Try
     End Sub
 
-    ' Q8: a recording added to the dvr table is found by its id and broadcast time, and is gone once deleted.
+    ' A recording added to the dvr table is found by its id and broadcast time, and is gone once deleted.
     <Fact>
     Public Sub DVRService_AddCheckDelete_OnDatabaseFile()
         Dim dvr As New QuavoRix.DVRService
@@ -219,7 +219,7 @@ Public Class DVRTests
         Assert.False(dvr.CheckForRecording(501, aired))
     End Sub
 
-    ' Q8: the table adapter fills, inserts, updates and deletes rows of its table in the same database.
+    ' The table adapter fills, inserts, updates and deletes rows of its table in the same database.
     <Fact>
     Public Sub TableAdapter_FillInsertUpdateDelete()
         Dim schema As New QuavoRix.DVRService

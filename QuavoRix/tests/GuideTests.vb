@@ -1,4 +1,4 @@
-' Tests of the program guide, its info pop-up and reminders (jobs Q5, Q6), driven through the remote's
+' Tests of the program guide, its info pop-up and reminders, driven through the remote's
 ' guide buttons against the webcast stand-in, behind the licence check (the test sets DeviceOk).
 Public Class GuideTests
     Implements IClassFixture(Of WebcastFixture), IDisposable
@@ -24,7 +24,7 @@ Public Class GuideTests
         Return DefaultForm(Of QuavoRix.HDTV_Guide)()
     End Function
 
-    ' Q5: the guide button opens the grid on the tuned channel and the ones after it, each show a
+    ' The guide button opens the grid on the tuned channel and the ones after it, each show a
     ' cell in its listing colour, the selection on what is on now, shown on the guide's top part, and
     ' a banner ad from the served GuideAds.
     <Fact>
@@ -43,7 +43,7 @@ Public Class GuideTests
         Assert.NotNull(Find(Guide, "AdBox").BackgroundImage)
     End Sub
 
-    ' Q5: one channel's shows come in a table of their own and the guide's data keeps every show; a
+    ' One channel's shows come in a table of their own and the guide's data keeps every show; a
     ' listing that can't be fetched leaves the last one in place.
     <Fact>
     Public Sub Listing_KeepsEveryShow_AndTheLastListingWhenUnreachable()
@@ -63,7 +63,7 @@ Public Class GuideTests
         End Try
         Assert.Equal({count, count}, {listing.GuideData.Rows.Count, listing.GetGuide.Tables(0).Rows.Count})
     End Sub
-    ' Q5: the remote's arrows move the selection (down a channel, right to the next show, never left
+    ' The remote's arrows move the selection (down a channel, right to the next show, never left
     ' of the current half hour) and its page buttons page four channels, wrapping round the lineup.
     <Fact>
     Public Sub GuideButtons_MoveAndPageThroughGrid()
@@ -87,7 +87,7 @@ Public Class GuideTests
         Assert.Equal("103  Cinema One", Find(Guide, "ChannelLabel1").Text)
     End Sub
 
-    ' Issue 13: down from the last row pages on and selects the next page's first row, up from the
+    ' Down from the last row pages on and selects the next page's first row, up from the
     ' first row pages back and selects the last row; the column stays.
     <Fact>
     Public Sub GuideUpDown_PastPageEdge_SelectsNearestRowOfNextPage()
@@ -118,7 +118,7 @@ Public Class GuideTests
         Return Guide.SelectedShow()
     End Function
 
-    ' Q5: OK on a show opens its info pop-up with its title, channel, time and description; back
+    ' OK on a show opens its info pop-up with its title, channel, time and description; back
     ' returns to the guide.
     <Fact>
     Public Sub GuideOk_OpensShowInfo_BackReturnsToGuide()
@@ -136,7 +136,7 @@ Public Class GuideTests
         Assert.True(Guide.Visible)
     End Sub
 
-    ' Q5: a description longer than its space shows more, which unfolds it; less folds it back.
+    ' A description longer than its space shows more, which unfolds it; less folds it back.
     <Fact>
     Public Sub InfoMoreLess_UnfoldsLongDescription()
         OpenNextShowInfo()
@@ -154,7 +154,7 @@ Public Class GuideTests
         Assert.Equal(folded, info.Height)
     End Sub
 
-    ' Q5: watch in a show's info tunes its channel and leaves the guide.
+    ' Watch in a show's info tunes its channel and leaves the guide.
     <Fact>
     Public Sub InfoWatch_TunesShowsChannel()
         OpenNextShowInfo()
@@ -165,7 +165,7 @@ Public Class GuideTests
         Assert.Equal(4, WebcastFixture.Settings()("LastChannel"))
     End Sub
 
-    ' Q6: reminder in a future show's info, then SET, keeps a reminder timed for the show's start;
+    ' Reminder in a future show's info, then SET, keeps a reminder timed for the show's start;
     ' when the timer comes due the reminder box names the show, and TUNE plays its channel.
     <Fact>
     Public Sub SetReminder_ComesUpAtStart_AndTunes()
@@ -192,7 +192,7 @@ Public Class GuideTests
         Assert.Equal("http://" & _webcast.Host & "/media/live/4.ts", CType(Find(DefaultForm(Of QuavoRix.HDTV_Screen)(), "TV"), AxWMPLib.AxWindowsMediaPlayer).URL)
     End Sub
 
-    ' Q6: CANCEL in the set-reminder box keeps no reminder; in the reminder box SLEEP puts it off by
+    ' CANCEL in the set-reminder box keeps no reminder; in the reminder box SLEEP puts it off by
     ' SleepMinutes and CANCEL drops it.
     <Fact>
     Public Sub ReminderChoices_CancelKeepsNone_SleepPutsOff()
@@ -219,7 +219,7 @@ Public Class GuideTests
         Assert.Equal(1, setter.Reminders.Rows.Count)
     End Sub
 
-    ' Issue 14: of two reminders due together, the second waits while the box shows the first and
+    ' Of two reminders due together, the second waits while the box shows the first and
     ' comes up when the box is answered.
     <Fact>
     Public Sub TwoRemindersDueTogether_ComeUpOneAfterTheOther()

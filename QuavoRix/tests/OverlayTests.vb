@@ -10,7 +10,7 @@ Public Class OverlayTests
         CloseAll()
     End Sub
 
-    ' Q2: buffering shows the loading screen, or on a channel the lineup marks slow the be-patient
+    ' Buffering shows the loading screen, or on a channel the lineup marks slow the be-patient
     ' notice, until it ends; the media change names the channel; a double click goes full screen
     ' with its notice.
     <Fact>
@@ -32,7 +32,7 @@ Public Class OverlayTests
         screen.WindowState = FormWindowState.Normal
     End Sub
 
-    ' Q4: each channel brings the screens its lineup entry names and hides the last channel's:
+    ' Each channel brings the screens its lineup entry names and hides the last channel's:
     ' pay-per-view and locked channels show their notice and stay silent, widescreen bars take their
     ' fraction of the picture, a splash shows the channel's label.
     <Fact>
@@ -58,7 +58,7 @@ Public Class OverlayTests
         Assert.Equal("100", Find(DefaultForm(Of QuavoRix.DisplayChannel)(), "Channel").Text)
     End Sub
 
-    ' Q4: on the music channel the stream names the song; its screen shows album and label from the
+    ' On the music channel the stream names the song; its screen shows album and label from the
     ' song info, then rotates the artist facts (after the ArtistFacts and FavoritedBy entries).
     <Fact>
     Public Sub MusicChannel_ShowsSongTheStreamNames()
@@ -74,7 +74,7 @@ Public Class OverlayTests
         Assert.Equal(song.Tables(0).Rows(0)("artist_facts_1"), Find(music, "artist_facts").Text)
     End Sub
 
-    ' Q4: the courtesy channel plays its preview on the ad screen under the courtesy badge; a clip
+    ' The courtesy channel plays its preview on the ad screen under the courtesy badge; a clip
     ' that would run past the show's end switches to the end credits; Escape leaves the ad screen.
     <Fact>
     Public Sub CourtesyChannel_AdScreenEndCreditsAndEscape()

@@ -22,7 +22,7 @@ Public Class ParentalLockTests
         Next
     End Sub
 
-    ' Q9: Yes on the lock screen the remote's Lock opens locks the tuned channel; tuning it again
+    ' Yes on the lock screen the remote's Lock opens locks the tuned channel; tuning it again
     ' asks for the code and keeps it silent: a wrong code shows the invalid-code message (its timer
     ' running), the right one entered on the remote removes the lock and plays the channel.
     <Fact>
@@ -60,7 +60,7 @@ Public Class ParentalLockTests
         End Try
     End Sub
 
-    ' Q9: in service mode (F12 on the main screen) the service code unlocks local channels, so
+    ' In service mode (F12 on the main screen) the service code unlocks local channels, so
     ' channel up/down pass every local channel; any other code locks them, and up/down pass over
     ' the locals not of MyState (CA: 5, 7 for TX).
     <Fact>

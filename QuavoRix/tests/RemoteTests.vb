@@ -54,7 +54,7 @@ Public Class RemoteTests
         CloseAll()
     End Sub
 
-    ' Q3: channel up and down, a three-digit number on the pad, volume up with its meter, mute, and
+    ' Channel up and down, a three-digit number on the pad, volume up with its meter, mute, and
     ' power off (player stopped behind the powered-off screen) and on (the last channel again).
     <Fact>
     Public Sub Remote_ChangesChannelVolumeAndPower()
@@ -144,7 +144,7 @@ Public Class RemoteTests
         Assert.Equal(102, WebcastFixture.Settings()("LastChannel"))
     End Sub
 
-    ' Q3: info shows the banner and time, ratings the channel's rating, pause the paused player with
+    ' Info shows the banner and time, ratings the channel's rating, pause the paused player with
     ' its time and bar, stop hides them; keys reach the same buttons.
     <Fact>
     Public Sub Remote_InfoRatingsAndPlayOverlays()

@@ -67,7 +67,7 @@ Public Class StartTests
         OpenForm(Of QuavoRix.HowToRegisterDevice)()?.Close()
     End Sub
 
-    ' Q1: the stand-in refuses the device, so the check leaves DeviceOk False and shows the
+    ' The stand-in refuses the device, so the check leaves DeviceOk False and shows the
     ' not-authorized screen with the server's reason, and the registration help.
     <Fact>
     Public Sub CheckMyLicense_Refused_ShowsNotAuthorizedScreens()
@@ -83,7 +83,7 @@ Public Class StartTests
         CloseRefusalScreens()
     End Sub
 
-    ' Q1: the splash's sponsor line comes from the first row of the service host's SplashAd list.
+    ' The splash's sponsor line comes from the first row of the service host's SplashAd list.
     <Fact>
     Public Sub GetSponsor_ShowsFirstSponsorFromSplashAd()
         Using splash As New QuavoRix.WMCTVHD_Splash
@@ -94,7 +94,7 @@ Public Class StartTests
         End Using
     End Sub
 
-    ' Q10: the start-up location lookup asks its fixed outside host through the web proxy (here the
+    ' The start-up location lookup asks its fixed outside host through the web proxy (here the
     ' stand-in's) for the address in IPAddress; state names give the abbreviations the lineup's codes use.
     <Fact>
     Public Sub UsrGeoLocation_AsksLocationServiceThroughProxy()
@@ -113,7 +113,7 @@ Public Class StartTests
         End Try
     End Sub
 
-    ' Q1: a save (service mode's, or at exit) keeps a setting not read or assigned before it, which
+    ' A save (service mode's, or at exit) keeps a setting not read or assigned before it, which
     ' Mono's save alone would empty.
     <Fact>
     Public Sub SettingsSave_KeepsSettingNotReadBefore()
@@ -121,7 +121,7 @@ Public Class StartTests
         Assert.Equal("Silver", WebcastFixture.Settings()("PlayerSkin"))
     End Sub
 
-    ' Q1: with no service host answering, the check still refuses: DeviceOk stays False and the
+    ' With no service host answering, the check still refuses: DeviceOk stays False and the
     ' not-authorized screen shows the error.
     <Fact>
     Public Sub CheckMyLicense_NoServiceHost_Refuses()
@@ -144,7 +144,7 @@ Public Class StartTests
         End Try
     End Sub
 
-    ' Q2: behind the refused check nothing is tuned; once the test itself marks the device
+    ' Behind the refused check nothing is tuned; once the test itself marks the device
     ' authorized, the main screen plays the channel's tuneString from the served lineup, keeps it as
     ' LastChannel, and the Up key tunes the next channel.
     <Fact>

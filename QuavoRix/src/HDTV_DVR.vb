@@ -99,7 +99,7 @@ Public Class HDTV_DVR
 
     Public Function RecordingImage(ByVal _showheight As Integer) As System.Drawing.Image
 
-        Dim MP4 As New Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
+        Dim thumbnailAbort As New Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
         Dim _width As Integer
         Dim _height As Integer
         Dim _thumbheight As Integer
@@ -119,7 +119,7 @@ Public Class HDTV_DVR
             ratio = _thumbheight / _height
             _thumbwidth = System.Convert.ToInt32(ratio * _width)
 
-            _mp4thumb = _poster.GetThumbnailImage(_thumbwidth, _thumbheight, MP4, IntPtr.Zero)
+            _mp4thumb = _poster.GetThumbnailImage(_thumbwidth, _thumbheight, thumbnailAbort, IntPtr.Zero)
 
             Return _mp4thumb
         Catch ex As Exception
@@ -132,20 +132,20 @@ Public Class HDTV_DVR
             _thumbwidth = 0
             _thumbheight = 0
             ratio = Nothing
-            MP4 = Nothing
+            thumbnailAbort = Nothing
         End Try
     End Function
 
     Public Function ShowTimeImage(ByVal _date As Date, ByVal _width As Single, ByVal _height As Single, ByVal _color As Brush, ByVal _channel As String) As System.Drawing.Image
 
         Try
-            Dim MP4 As New Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
+            Dim thumbnailAbort As New Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
             'exception: illegal parameters
             Dim _tile As System.Drawing.Image = My.Resources.TimeTile
-            Dim _mp4thumb As System.Drawing.Image = _tile.GetThumbnailImage(_width, _height, MP4, IntPtr.Zero)
+            Dim _timethumb As System.Drawing.Image = _tile.GetThumbnailImage(_width, _height, thumbnailAbort, IntPtr.Zero)
             _tile.Dispose()
 
-            Dim g As Drawing.Graphics = Drawing.Graphics.FromImage(_mp4thumb)
+            Dim g As Drawing.Graphics = Drawing.Graphics.FromImage(_timethumb)
 
             g.SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighQuality
 
@@ -162,7 +162,7 @@ Public Class HDTV_DVR
             End Using
             g.Dispose()
 
-            Return _mp4thumb
+            Return _timethumb
         Catch ex As Exception
             Return Nothing
         End Try

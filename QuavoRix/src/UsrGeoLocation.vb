@@ -9,8 +9,8 @@ Public Class UsrGeoLocation
     Public LocData As New DataTable
     Public Sub New()
         Try
-            Dim IPAddress As String = "http://api.wipmania.com/" + My.Settings.IPAddress + "?xml"
-            XMLGeoLoc.ReadXml(IPAddress)
+            Dim LookupURL As String = "http://api.wipmania.com/" + My.Settings.IPAddress + "?xml"
+            XMLGeoLoc.ReadXml(LookupURL)
             XMLGeoLoc.Tables(0).Constraints.Add("LastUsed", XMLGeoLoc.Tables(0).Columns(13), True)
         Catch ex As Exception
             Dim ElogEx As New ErrorLogger()

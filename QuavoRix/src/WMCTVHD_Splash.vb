@@ -188,7 +188,7 @@ Partial Public NotInheritable Class WMCTVHD_Splash
 
     Public Sub GetSponsor()
 
-        Dim Strings As New DataSet
+        Dim SplashAds As New DataSet
         Dim ws As String
         Dim sp As String
 
@@ -197,14 +197,14 @@ Partial Public NotInheritable Class WMCTVHD_Splash
 
             ws = My.Settings.SplashAd.Replace(My.Resources.replace, My.Settings.ServiceHost)
 
-            Strings.ReadXml(ws)
+            SplashAds.ReadXml(ws)
 
             ' Duplicate values in the first column make this throw, so the label keeps its
             ' designer text.
-            Strings.Tables(0).Constraints.Add("Id_Constraint", Strings.Tables(0).Columns(0), True)
+            SplashAds.Tables(0).Constraints.Add("Id_Constraint", SplashAds.Tables(0).Columns(0), True)
 
             ' Only the first row is read; an empty table throws and is logged.
-            With Strings.Tables(0).Rows(0)
+            With SplashAds.Tables(0).Rows(0)
 
                 sp = .Item(My.Resources.lbl_sponsor)
 

@@ -4,13 +4,12 @@ Public Class TrustAllCertificatePolicy
     Public Shared DefaultValidate As Boolean = False
     Public Function CheckValidationResult(srvPoint As ServicePoint, cert As X509Certificate, request As WebRequest, problem As Integer) As Boolean _
      Implements ICertificatePolicy.CheckValidationResult
-        Dim Validate As Boolean = False
         Try
             ' Accepts the certificate only when the reported problem code is 0; any other code
             ' rejects it.
             Return problem = 0
         Catch ex As Exception
         End Try
-        Return Validate
+        Return False
     End Function
 End Class

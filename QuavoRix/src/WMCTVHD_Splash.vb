@@ -8,7 +8,7 @@ Partial Public NotInheritable Class WMCTVHD_Splash
 
     Protected _log As New ErrorLogger
     Protected _increment As Integer
-#Region "EMBEDDED SCRIPT - WMCTVHD_Splash.vb: Splash"
+#Region "Splash"
 
     Public GotSponsor As Boolean
  

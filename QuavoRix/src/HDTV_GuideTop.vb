@@ -119,7 +119,7 @@ Public Class HDTV_GuideTop
             Dim sizeConstraint As New SizeF(_label.Width - 10, 5000)
 
             g = Graphics.FromHwnd(_label.Handle)
-            stringSize = g.MeasureString(_label.Text, _label.Font, sizeConstraint)
+            stringSize = g.MeasureString(Me.Text, _label.Font, sizeConstraint)
             g.Dispose()
 
             ' The label only ever grows here; it never shrinks back for shorter text.

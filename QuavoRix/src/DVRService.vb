@@ -262,11 +262,7 @@ Public Class DVRService
 
             CodeAccessPermission.RevertAssert()
 
-            If ResultDVR.Tables.Item(0).Rows.Count Then
-                Return True
-            Else
-                Return False
-            End If
+            Return ResultDVR.Tables.Item(0).Rows.Count > 0
         Catch Err As Exception
             Return False
         End Try
